@@ -1,0 +1,54 @@
+Partial Class frmMain
+	Inherits System.Windows.Forms.Form
+
+    Friend WithEvents miUtilities As ToolStripMenuItem
+    Friend WithEvents MoveLoanRecordsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents CopyAssessmentAreaToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As ToolStripSeparator
+    Friend WithEvents RepairSubmissionToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As ToolStripSeparator
+    Friend WithEvents EncryptionUtilityToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As ToolStripSeparator
+    Friend WithEvents BackupMaintenanceToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As ToolStripSeparator
+    Friend WithEvents miConfigOpts As ToolStripMenuItem
+    Friend WithEvents miBatchEdit As ToolStripMenuItem
+    Friend WithEvents miMiscUpdate As ToolStripMenuItem
+    Friend WithEvents miMiscDelete As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As ToolStripSeparator
+    Friend WithEvents miMiscAdd As ToolStripMenuItem
+    Friend WithEvents lblName As Label
+    Friend WithEvents lblYearTxt As Label
+    Friend WithEvents lblYear As Label
+    Friend WithEvents lblAgencyTxt As Label
+    Friend WithEvents miOtherUnsecUpdate As ToolStripMenuItem
+    Friend WithEvents lblAgency As Label
+    Friend WithEvents lblRIDTxt As Label
+    Friend WithEvents lblNameTxt As Label
+    Friend WithEvents miOtherLinesUpdate As ToolStripMenuItem
+    Friend WithEvents miOtherLinesDelete As ToolStripMenuItem
+    Friend WithEvents miMisc As ToolStripMenuItem
+    Friend WithEvents miOtherLinesAdd As ToolStripMenuItem
+    Friend WithEvents miOtherUnsecDelete As ToolStripMenuItem
+    Friend WithEvents OtherOptionalToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents miOtherLines As ToolStripMenuItem
+    Friend WithEvents miReports As ToolStripMenuItem
+    Friend WithEvents miErrorRpt As ToolStripMenuItem
+    Friend WithEvents miDataListingRpt As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As ToolStripSeparator
+    Friend WithEvents miIRS As ToolStripMenuItem
+    Friend WithEvents miCompSumRpt As ToolStripMenuItem
+    Friend WithEvents miSubListRpt As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As ToolStripSeparator
+    Friend WithEvents miInVsOutRpt As ToolStripMenuItem
+    Friend WithEvents miTractRpt As ToolStripMenuItem
+    Friend WithEvents miBorrowerRpt As ToolStripMenuItem
+    Friend WithEvents miBusFarmRpt As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As ToolStripSeparator
+    Friend WithEvents miSubStatusRpt As ToolStripMenuItem
+    Friend WithEvents HowToUseHelpToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As ToolStripSeparator
+    Friend WithEvents WhereToMailSubmissionsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents miHelp As ToolStripMenuItem
+    Friend WithEvents ContentsToolStripMenuItem As ToolStripMenuItem
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents QAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProcessFlowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AboutCRAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pnlInstInfo As System.Windows.Forms.Panel
+    Friend WithEvents lblRID As System.Windows.Forms.Label
+    Friend WithEvents miOtherUnsecAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miAsmtAreaDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miBusLoans As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miBusAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miBusUpdate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miBusDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miAsmtAreaUpdate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miAsmtArea As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miAsmtAreaAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miFarmAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miFarmUpdate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miFarmDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miFarmLoans As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDeleteSub As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miExport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miOpenSub As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuMain As System.Windows.Forms.MenuStrip
+    Friend WithEvents miFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miNewSub As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miPrintSetup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miUpdateTransmittal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miCommDevLoans As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miCommDevAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miCommDevUpdate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miCommDevDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miConsortiumLoans As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miConsortiumAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miConsortiumUpdate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miConsortiumDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miConsumerLoans As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miVehicle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miVehicleAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miVehicleUpdate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miVehicleDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miCredit As System.Windows.Forms.ToolStripMenuItem
+End Class
