@@ -431,7 +431,7 @@ Public Class classBatchEdit
                         ' Progress is x out of numbertocompute, rounded: 3 of 8 gives 37.5, which
                         ' Math.Round takes to 38 (ties go to the even number), and 2 of 8 gives
                         ' 25.
-                        percentComplete = CType(Math.Round(CType((x / numbertocompute) * 100, Single), System.Single), Integer)
+                        percentComplete = CType(Math.Round(CType((x / numbertocompute) * 100, Single)), Integer)
                         ' Progress is reported only when it rises, so types that round to the same
                         ' percentage send no repeat event.
                         If percentComplete > highestPercentageReached Then

@@ -163,7 +163,7 @@ Public Class classExportCRA
             End If
 
             If liStZeroRecs.Count > 0 Then
-                If Not listZeroRecs(liStZeroRecs) Then
+                If Not listZeroRecords(liStZeroRecs) Then
                     MessageBox.Show("Export canceled!", "N O T I C E", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Return True
                 End If
@@ -1309,7 +1309,7 @@ Public Class classExportCRA
     ''' <summary>
     ''' Returns True when the user chooses OK to continue with the listed types empty.
     ''' </summary>
-    Private Shared Function listZeroRecs(ByVal sliStZeroRecs As List(Of String)) As Boolean
+    Private Shared Function listZeroRecords(ByVal sliStZeroRecs As List(Of String)) As Boolean
 
         Dim sMsg As New System.Text.StringBuilder
         Dim i As Integer = 0

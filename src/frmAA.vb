@@ -1877,7 +1877,7 @@ Public Class frmAA
             Dim aaEdit As New frmEditErrors
             If Not str = "" Then
                 AAComplete = False
-                assessment.status = classAA.AAStatus.error
+                assessment.status = classAA.AssessmentStatus.Errors
                 aaEdit.AAEdits = str
                 aaEdit.ShowDialog(Me)
                 MessageBox.Show("This Assessment Area is incomplete or contains errors.  " & _
@@ -1885,14 +1885,14 @@ Public Class frmAA
                                 "before you can export the submission to the Federal Reserve " & _
                                 "Board.", "M E S S A G E", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ElseIf str = "error" Then
-                assessment.status = classAA.AAStatus.error
+                assessment.status = classAA.AssessmentStatus.Errors
                 MessageBox.Show("This Assessment Area is incomplete or contains errors.  " & _
                                 "All Assessment Areas must be complete and error-free " & _
                                 "before you can export the submission to the Federal Reserve " & _
                                 "Board.", "M E S S A G E", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 AAComplete = False
             Else
-                assessment.status = classAA.AAStatus.complete
+                assessment.status = classAA.AssessmentStatus.Complete
                 MessageBox.Show("This Assessment Area is complete and error-free.", "M E S S A G E", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Information)
                 AAComplete = True
@@ -1902,7 +1902,7 @@ Public Class frmAA
         Else
             ' A military area has no geography list to validate and is always marked complete.
             assessment.ValidityEditCodes = ""
-            assessment.status = classAA.AAStatus.complete
+            assessment.status = classAA.AssessmentStatus.Complete
             MessageBox.Show("This Assessment Area is complete and error-free.", "M E S S A G E", _
                             MessageBoxButtons.OK, MessageBoxIcon.Information)
             AAComplete = True

@@ -63,11 +63,6 @@ Partial Public Class frmMain
     End Sub
 
 
-    ''' <summary>
-    ''' Auto lets the runtime choose the character set, which resolves to the Unicode
-    ''' SetDefaultPrinterW on Windows NT-based systems.
-    ''' </summary>
-    Private Declare Auto Function SetDefaultPrinter Lib "winspool.drv" (ByVal name As String) As Boolean
     Private Sub btnErrorRpt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miErrorRpt.Click, btnErrorRpt.Click
         frmErrReport.ShowDialog()
     End Sub
