@@ -3,6 +3,14 @@ Imports COMMON
 
 Public Class classExportCRA
 
+    ' Export's ExTo (1 fixed-width) and ExType (5 web service) as the web-service form names them.
+    Public Enum ExportTarget
+        ExportTypeCRA = 1
+    End Enum
+    Public Enum ExportMode
+        ExportModeEncrypted = 5
+    End Enum
+
     ''' <summary>
     ''' Runs every pre-export check and confirmation in a fixed order, then hands off to the status
     ''' form or the web-service form. It returns False only when the export location is invalid.

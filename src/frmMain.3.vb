@@ -23,7 +23,7 @@ Partial Public Class frmMain
                         MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
-    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If classDESApp.subChanged = True Then
             Dim tmp As String
             ' The backup is named RID-agencyCode-year. It runs only when there are unsaved changes
@@ -40,7 +40,7 @@ Partial Public Class frmMain
 #End Region
 
 
-    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' Demand throws when the app lacks unrestricted file access. The form then closes and
             ' skips the rest of load.

@@ -23,23 +23,23 @@ Partial Public Class frmMain
         ' it had before.
         Select Case sender.Name
             Case "miBusDelete"
-                loanType = ClassLoan.LoanType.BusLoan
+                loanType = 1
             Case "miFarmDelete"
-                loanType = ClassLoan.LoanType.FarmLoan
+                loanType = 2
             Case "miOtherLinesDelete"
-                loanType = ClassLoan.LoanType.LinesLoan
+                loanType = 3
             Case "miMiscDelete"
-                loanType = ClassLoan.LoanType.SbaLoan
+                loanType = 9
             Case "miVehicleDelete"
-                loanType = ClassLoan.LoanType.VehicleLoan
+                loanType = 5
             Case "miHomeDelete"
-                loanType = ClassLoan.LoanType.HomeLoan
+                loanType = 4
             Case "miCreditDelete"
-                loanType = ClassLoan.LoanType.CreditLoan
-            Case "miOtherSecDelete"
-                loanType = ClassLoan.LoanType.OtherLoan
+                loanType = 6
+            Case "miOtherSecDel"
+                loanType = 7
             Case "miOtherUnsecDelete"
-                loanType = ClassLoan.LoanType.OtherUnsecLoan
+                loanType = 8
         End Select
         frmLoan.Show()
     End Sub

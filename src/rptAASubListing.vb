@@ -10,7 +10,7 @@ Public Class rptAASubListing
 
     Private Sub Detail1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail1.Format
         Dim objData As New DataSet
-        Dim subGeo As New rptAASubListingGeo
+        Dim subGeo As New rptAAGeographies
         Dim cReports As New classReport
 
         ' Each assessment area row gets its own sub-listing and query.
