@@ -30,8 +30,8 @@ Public Module classDESApp
     Public mode As UserMode
     ' The open submission changed since it was opened or backed up.
     Public subChanged As Boolean
-    ' Activity years this release accepts: first and last year of the range.
-    Public validYears As String = "2025-2026"
+    ' Activity year this release accepts.
+    Public validYears As String = "2026"
 
     ' Options (names as in options.txt). Folders are relative to the current directory, like data\.
     Public blnBranch As Boolean = False

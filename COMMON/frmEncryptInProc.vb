@@ -48,7 +48,9 @@ Public Class frmEncryptInProc
             classSubmission.LogError("EncryptInProc - " & ex.Message)
             MessageBox.Show("The submission file could not be encrypted." & Environment.NewLine & ex.Message, "E R R O R", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
-        Me.Close()
+        ' Closed after Shown returns, so the dialog can be shown again (Mono raises Shown only once
+        ' for a dialog closed inside its Shown handler).
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
     End Sub
 
 End Class

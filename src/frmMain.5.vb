@@ -262,14 +262,14 @@ Partial Public Class frmMain
                 My.Application.Info.DirectoryPath.ToString)
         ' error.log is read from the program folder. When it is absent, a warning is shown and
         ' Notepad is not started.
-        If File.Exists(Application.StartupPath + "\error.log") = False Then
+        If File.Exists(Application.StartupPath + "/error.log") = False Then
             MessageBox.Show("There is no error log to view at this time.", _
                             "W A R N I N G", _
                             MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
 
         End If
-        Call System.Diagnostics.Process.Start("notepad.exe", Application.StartupPath + "\error.log")
+        Call System.Diagnostics.Process.Start("notepad.exe", Application.StartupPath + "/error.log")
     End Sub
 
 End Class

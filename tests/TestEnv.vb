@@ -1,0 +1,107 @@
+Imports COMMON
+
+''' <summary>
+''' Test helpers: a fresh data folder as the current directory (the program's paths are relative
+''' to it), a made-up bank's submission, and answers for the modal boxes a job shows.
+''' </summary>
+Public Module TestEnv
+
+    ''' <summary>The program's output folder, where the build puts data\template.sdf and data\CENSUS.sdf.</summary>
+    Public ReadOnly ProgramDir As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "src", "bin", "Debug", "net48"))
+
+    Private ReadOnly answers As New Queue(Of Object)
+    Private WithEvents answerTimer As Timer
+
+    ''' <summary>
+    ''' Makes a new folder with the data files and the option folders, makes it the current
+    ''' directory and gives the program a new, empty submission object.
+    ''' </summary>
+    Public Function NewWorkFolder() As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "cra-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(dir, "data"))
+        For Each f As String In {"template.sdf", "CENSUS.sdf"}
+            File.Copy(Path.Combine(ProgramDir, "data", f), Path.Combine(dir, "data", f))
+        Next
+        For Each d As String In {strAutobackDir, strEncSubDir, strImExDir}
+            Directory.CreateDirectory(Path.Combine(dir, d))
+        Next
+        Directory.SetCurrentDirectory(dir)
+        answers.Clear()
+        subChanged = False
+        submission = New CRA.classSubmission
+        Return dir
+    End Function
+
+    ''' <summary>A complete transmittal sheet for a made-up bank.</summary>
+    Public Function MadeUpBank(Optional ByVal rid As String = "0000012345") As classTransmittal
+        Return New classTransmittal With {.RID = rid, .agencyCode = "1", .year = validYears.Substring(0, 4),
+            .taxID = "12-3456789", .institutionName = "Made Up Savings Bank", .streetAddress = "1 Main Street",
+            .city = "Annapolis", .state = "MD", .zipCode = "21401", .contactName = "Pat Jones",
+            .contactPhone = "410-555-0100", .contactFax = "410-555-0101", .contactEmail = "pat@madeup.example"}
+    End Function
+
+    ''' <summary>Creates the made-up bank's submission file and opens it, as the transmittal sheet's Save does.</summary>
+    Public Function OpenNewSubmission(Optional ByVal rid As String = "0000012345") As classTransmittal
+        Dim ts As classTransmittal = MadeUpBank(rid)
+        Assert.True(classSubmission.CreateSubmissionFile(ts))
+        Assert.True(submission.AddTransmittal(ts))
+        submission.Load(ts.RID & "-" & ts.agencyCode & "-" & ts.year)
+        Assert.NotNull(submission.Transmittal)
+        Return submission.Transmittal
+    End Function
+
+    ''' <summary>Rows of a query on a submission or census file.</summary>
+    Public Function Query(ByVal file As String, ByVal sql As String) As DataTable
+        Dim ds As New DataSet
+        Using cn As New SqlServerCe.SqlCeConnection("Data Source=" & file & ";")
+            Dim da As New SqlServerCe.SqlCeDataAdapter(sql, cn)
+            da.Fill(ds)
+        End Using
+        Return ds.Tables(0)
+    End Function
+
+    ''' <summary>
+    ''' Answers the next modal windows (message boxes and dialogs) in order: a DialogResult closes
+    ''' the window with that result; an Action(Of Form) is run on it (and must close it).
+    ''' </summary>
+    Public Sub Answer(ByVal ParamArray results() As Object)
+        For Each r As Object In results
+            answers.Enqueue(r)
+        Next
+        If answerTimer Is Nothing Then answerTimer = New Timer With {.Interval = 150}
+        answerTimer.Start()
+    End Sub
+
+    ''' <summary>Answers still waiting: a job showed fewer modal windows than the test expected.</summary>
+    Public ReadOnly Property Unanswered As Integer
+        Get
+            Return answers.Count
+        End Get
+    End Property
+
+    Private Sub answerTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles answerTimer.Tick
+        If answers.Count = 0 Then answerTimer.Stop() : Return
+        For i As Integer = Application.OpenForms.Count - 1 To 0 Step -1
+            Dim f As Form = Application.OpenForms(i)
+            If f.Modal AndAlso f.Visible Then
+                Dim r As Object = answers.Dequeue()
+                If TypeOf r Is DialogResult Then
+                    f.DialogResult = CType(r, DialogResult)
+                Else
+                    CType(r, Action(Of Form))(f)
+                End If
+                Return
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Lets queued window messages and background-worker completions run for a while.</summary>
+    Public Sub Pump(Optional ByVal until As Func(Of Boolean) = Nothing, Optional ByVal seconds As Integer = 20)
+        Dim stopAt As Date = Date.Now.AddSeconds(seconds)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop Until (until IsNot Nothing AndAlso until()) OrElse Date.Now > stopAt
+    End Sub
+
+End Module
