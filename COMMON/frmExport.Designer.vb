@@ -93,27 +93,27 @@ Partial Class frmExport
         '
         'lblRespID
         '
+        Me.lblRespID.AutoSize = True
         Me.lblRespID.Location = New System.Drawing.Point(110, 25)
         Me.lblRespID.Name = "lblRespID"
-        Me.lblRespID.Size = New System.Drawing.Size(245, 13)
         '
         'lblAgency
         '
+        Me.lblAgency.AutoSize = True
         Me.lblAgency.Location = New System.Drawing.Point(110, 50)
         Me.lblAgency.Name = "lblAgency"
-        Me.lblAgency.Size = New System.Drawing.Size(245, 13)
         '
         'lblYear
         '
+        Me.lblYear.AutoSize = True
         Me.lblYear.Location = New System.Drawing.Point(110, 75)
         Me.lblYear.Name = "lblYear"
-        Me.lblYear.Size = New System.Drawing.Size(245, 13)
         '
         'lblName
         '
+        Me.lblName.AutoSize = True
         Me.lblName.Location = New System.Drawing.Point(110, 100)
         Me.lblName.Name = "lblName"
-        Me.lblName.Size = New System.Drawing.Size(245, 13)
         '
         'btnBegin
         '
@@ -144,8 +144,6 @@ Partial Class frmExport
         '
         'frmExport
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(564, 402)
         Me.Controls.Add(Me.grpExOpts)
         Me.Controls.Add(Me.btnBegin)

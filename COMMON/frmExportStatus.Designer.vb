@@ -63,8 +63,6 @@ Partial Class frmExportStatus
         '
         'frmExportStatus
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(606, 175)
         Me.ControlBox = False
         Me.Controls.Add(Me.lblTxtPctC)

@@ -93,27 +93,27 @@ Partial Class frmExportWebService
         '
         'lblRespID
         '
+        Me.lblRespID.AutoSize = True
         Me.lblRespID.Location = New System.Drawing.Point(110, 22)
         Me.lblRespID.Name = "lblRespID"
-        Me.lblRespID.Size = New System.Drawing.Size(335, 13)
         '
         'lblAgency
         '
+        Me.lblAgency.AutoSize = True
         Me.lblAgency.Location = New System.Drawing.Point(110, 46)
         Me.lblAgency.Name = "lblAgency"
-        Me.lblAgency.Size = New System.Drawing.Size(335, 13)
         '
         'lblYear
         '
+        Me.lblYear.AutoSize = True
         Me.lblYear.Location = New System.Drawing.Point(110, 70)
         Me.lblYear.Name = "lblYear"
-        Me.lblYear.Size = New System.Drawing.Size(335, 13)
         '
         'lblName
         '
+        Me.lblName.AutoSize = True
         Me.lblName.Location = New System.Drawing.Point(110, 94)
         Me.lblName.Name = "lblName"
-        Me.lblName.Size = New System.Drawing.Size(335, 13)
         '
         'grpMain
         '
@@ -227,8 +227,6 @@ Partial Class frmExportWebService
         '
         'frmExportWebService
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(606, 411)
         Me.Controls.Add(Me.grpCurSub)
         Me.Controls.Add(Me.grpMain)

@@ -102,27 +102,27 @@ Partial Class frmImport
         '
         'lblRespID
         '
+        Me.lblRespID.AutoSize = True
         Me.lblRespID.Location = New System.Drawing.Point(100, 22)
         Me.lblRespID.Name = "lblRespID"
-        Me.lblRespID.Size = New System.Drawing.Size(195, 13)
         '
         'lblAgency
         '
+        Me.lblAgency.AutoSize = True
         Me.lblAgency.Location = New System.Drawing.Point(100, 46)
         Me.lblAgency.Name = "lblAgency"
-        Me.lblAgency.Size = New System.Drawing.Size(195, 13)
         '
         'lblYear
         '
+        Me.lblYear.AutoSize = True
         Me.lblYear.Location = New System.Drawing.Point(100, 70)
         Me.lblYear.Name = "lblYear"
-        Me.lblYear.Size = New System.Drawing.Size(195, 13)
         '
         'lblName
         '
+        Me.lblName.AutoSize = True
         Me.lblName.Location = New System.Drawing.Point(100, 94)
         Me.lblName.Name = "lblName"
-        Me.lblName.Size = New System.Drawing.Size(195, 13)
         '
         'grpTgtFile
         '
@@ -199,8 +199,6 @@ Partial Class frmImport
         '
         'frmImport
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(468, 451)
         Me.Controls.Add(Me.grpImportOptions)
         Me.Controls.Add(Me.btnBegin)

@@ -101,7 +101,7 @@ Public Class classExportCRA
             ' The .enc check replaces everything after the last dot, so "C:\out\cra.dat" checks
             ' "C:\out\cra.enc". filePath must contain a dot: with none, LastIndexOf returns -1 and
             ' Substring throws.
-            If IO.File.Exists(filePath.Substring(0, filePath.LastIndexOf(".")) & ".enc") Then
+            If IO.File.Exists(filePath.Substring(0, filePath.LastIndexOf(".")) & ".ENC") Then
                 If MessageBox.Show("Selected target file " & filePath.Substring(0, filePath.LastIndexOf(".")) & ".ENC already exists!" & vbCrLf & "Overwrite target File (old data will be lost)?", "W A R N I N G", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Cancel Then
                     MessageBox.Show("Export canceled!", "N O T I C E", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Return True

@@ -63,9 +63,9 @@ Partial Class frmExportOther
         '
         'btnBrowse
         '
-        Me.btnBrowse.Location = New System.Drawing.Point(276, 30)
+        Me.btnBrowse.Location = New System.Drawing.Point(276, 29)
         Me.btnBrowse.Name = "btnBrowse"
-        Me.btnBrowse.Size = New System.Drawing.Size(78, 20)
+        Me.btnBrowse.Size = New System.Drawing.Size(78, 23)
         Me.btnBrowse.TabIndex = 1
         Me.btnBrowse.Text = "B&rowse"
         Me.btnBrowse.UseVisualStyleBackColor = True

@@ -1,4 +1,3 @@
-Imports System.IO
 Imports COMMON
 ''' <summary>
 ''' Dialog for an export for other purposes: the transmittal and the chosen record types, fixed

@@ -31,15 +31,15 @@ Namespace GrapeCity.ActiveReports.Document
             End Try
         End Function
 
-        ''' <summary>Draws page <paramref name="index"/> with its top left corner at (left, top), in inches.</summary>
-        Friend Sub DrawPage(g As Graphics, index As Integer, left As Single, top As Single)
-            g.PageUnit = GraphicsUnit.Inch
-            g.FillRectangle(Brushes.White, left, top, PaperWidth, PaperHeight)
-            Using fmt As New StringFormat(StringFormatFlags.NoWrap)
+        ''' <summary>Draws page <paramref name="index"/> with its top left corner at (left, top) in inches;
+        ''' <paramref name="scale"/> is the graphics' units per inch.</summary>
+        Friend Sub DrawPage(g As Graphics, index As Integer, left As Single, top As Single, scale As Single)
+            g.FillRectangle(Brushes.White, left * scale, top * scale, PaperWidth * scale, PaperHeight * scale)
+            Using fmt As New StringFormat(StringFormatFlags.NoWrap Or StringFormatFlags.NoClip)
                 For Each t In Pages(index)
                     fmt.Alignment = CType(t.Align, StringAlignment)
                     Using f As New Font("Arial", t.Size, If(t.Bold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Point)
-                        g.DrawString(t.Text, f, Brushes.Black, New RectangleF(left + t.X, top + t.Y, t.Width, t.Height * 2), fmt)
+                        g.DrawString(t.Text, f, Brushes.Black, New RectangleF((left + t.X) * scale, (top + t.Y) * scale, t.Width * scale, t.Height * 2 * scale), fmt)
                     End Using
                 Next
             End Using
@@ -75,7 +75,8 @@ Namespace GrapeCity.ActiveReports.Document
         End Sub
 
         Protected Overrides Sub OnPrintPage(e As PrintPageEventArgs)
-            doc.DrawPage(e.Graphics, pageIndex, -e.PageSettings.HardMarginX / 100, -e.PageSettings.HardMarginY / 100)
+            e.Graphics.PageUnit = GraphicsUnit.Point
+            doc.DrawPage(e.Graphics, pageIndex, -e.PageSettings.HardMarginX / 100, -e.PageSettings.HardMarginY / 100, 72)
             pageIndex += 1
             e.HasMorePages = pageIndex < doc.Pages.Count
             MyBase.OnPrintPage(e)

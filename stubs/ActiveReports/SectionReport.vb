@@ -78,6 +78,9 @@ Namespace GrapeCity.ActiveReports
             For Each s In Sections
                 If TypeOf s Is PageHeader OrElse TypeOf s Is PageFooter Then Continue For
                 For Each row In If(TypeOf s Is Detail, rows, New List(Of DataRow) From {Nothing})
+                    If breakPending AndAlso bodyOnPage Then NewPage()
+                    breakPending = False
+                    If stopped Then Return
                     Dim items As New List(Of PageText)
                     Dim height As Single = Render(s, row, items)
                     If s.Visible Then place(items, height)
@@ -144,14 +147,9 @@ Namespace GrapeCity.ActiveReports
                                If(m.Groups(3).Success, runDate.ToString(m.Groups(3).Value), runDate.ToString())))
         End Function
 
-        ' Puts a section's items on the page, starting a new page when it doesn't fit or after a page
-        ' break; a section taller than a page is split between its items.
+        ' Puts a section's items on the page, starting a new page when it doesn't fit; a section taller
+        ' than a page is split between its items.
         Private Sub Place(items As List(Of PageText), height As Single)
-            If breakPending Then
-                breakPending = False
-                If bodyOnPage Then NewPage()
-            End If
-            If stopped Then Return
             If y + height > bottom AndAlso bodyOnPage Then NewPage()
             If stopped Then Return
             Dim shift As Single = 0

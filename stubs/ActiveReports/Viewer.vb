@@ -25,7 +25,7 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
             If Document Is Nothing Then Return
             For i As Integer = 0 To Document.Pages.Count - 1
                 Document.DrawPage(e.Graphics, i, Gap + AutoScrollPosition.X / e.Graphics.DpiX,
-                                  Gap + i * (Document.PaperHeight + Gap) + AutoScrollPosition.Y / e.Graphics.DpiY)
+                                  Gap + i * (Document.PaperHeight + Gap) + AutoScrollPosition.Y / e.Graphics.DpiY, e.Graphics.DpiX)
             Next
         End Sub
 
