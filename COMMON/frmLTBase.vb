@@ -25,6 +25,23 @@ Public Class frmLTBase
     ''' </summary>
     Protected FormSaved As Boolean
 
+    ''' <summary>
+    ''' The screens make themselves children of the program's MDI window in Load. Joining that
+    ''' window before this one is first made keeps Mono from remaking it during Load, which leaves
+    ''' a window behind that fails once the screen is closed.
+    ''' </summary>
+    Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+        If value AndAlso MdiParent Is Nothing AndAlso Not IsHandleCreated Then
+            For Each parent As Form In Application.OpenForms
+                If parent.IsMdiContainer Then
+                    MdiParent = parent
+                    Exit For
+                End If
+            Next
+        End If
+        MyBase.SetVisibleCore(value)
+    End Sub
+
     Protected Overridable Sub frmLTBase_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FormChanged = False
         FormSaved = False

@@ -86,11 +86,18 @@ Public Class frmSubmissionManager
     End Sub
 
     ''' <summary>
-    ''' Exit leaves the program, as its name says.
+    ''' Exit leaves the program. That waits until this dialog has returned to its caller, since
+    ''' Mono ends only the innermost message loop on exit.
     ''' </summary>
     Protected Overridable Sub btnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Me.DialogResult = DialogResult.Cancel
-        Application.Exit()
+        Dim exitTimer As New Timer With {.Interval = 100}
+        AddHandler exitTimer.Tick, Sub()
+                                       If Me.Modal Then Return
+                                       exitTimer.Dispose()
+                                       Application.Exit()
+                                   End Sub
+        exitTimer.Start()
     End Sub
 
 End Class

@@ -176,7 +176,7 @@ Public Class frmBorrowerIncome
         If printSetup.ShowDialog = DialogResult.OK Then
             If Not printSetup.PrinterSettings.IsDefaultPrinter Then
                 Dim printerName As String = printSetup.PrinterSettings.PrinterName
-                SetDefaultPrinter(printerName)
+                Try : SetDefaultPrinter(printerName) : Catch ex As TypeLoadException : End Try
             End If
         End If
     End Sub

@@ -142,7 +142,7 @@ Public Class frmCompositeSummary
             ' the chosen printer is already the default.
             If printSetup.PrinterSettings.IsDefaultPrinter = False Then
                 strPrinter = printSetup.PrinterSettings.PrinterName
-                SetDefaultPrinter(strPrinter)
+                Try : SetDefaultPrinter(strPrinter) : Catch ex As TypeLoadException : End Try
             End If
         End If
 

@@ -249,7 +249,7 @@ Public Class frmDataListingReport
         If printSetup.ShowDialog = DialogResult.OK Then
             If printSetup.PrinterSettings.IsDefaultPrinter = False Then
                 ' This changes the Windows default printer for the user, not only for this dialog.
-                SetDefaultPrinter(printSetup.PrinterSettings.PrinterName)
+                Try : SetDefaultPrinter(printSetup.PrinterSettings.PrinterName) : Catch ex As TypeLoadException : End Try
             End If
         End If
 
@@ -895,11 +895,11 @@ Public Class frmDataListingReport
 
             ' The folder is relative to the current directory, which can differ from the startup
             ' path used for help.
-            pdfPathStr = System.Environment.CurrentDirectory & "\PDFReports\"
+            pdfPathStr = System.Environment.CurrentDirectory & "/PDFReports/"
             pdfFileStr = pdfPathStr & fileStr
 
-            If Not System.IO.Directory.Exists(Environment.CurrentDirectory & "\PDFReports") Then
-                System.IO.Directory.CreateDirectory(Environment.CurrentDirectory & "\PDFReports")
+            If Not System.IO.Directory.Exists(Environment.CurrentDirectory & "/PDFReports") Then
+                System.IO.Directory.CreateDirectory(Environment.CurrentDirectory & "/PDFReports")
             End If
 
             If Not exList Is Nothing Then

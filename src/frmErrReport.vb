@@ -232,7 +232,7 @@ Public Class frmErrReport
             ' The choice takes effect by making the selected printer the system default. The print
             ' step in RunWorkerCompleted passes no printer of its own.
             If Not printSetup.PrinterSettings.IsDefaultPrinter Then
-                SetDefaultPrinter(printSetup.PrinterSettings.PrinterName)
+                Try : SetDefaultPrinter(printSetup.PrinterSettings.PrinterName) : Catch ex As TypeLoadException : End Try
             End If
         End If
 
@@ -936,10 +936,10 @@ Public Class frmErrReport
 
             ' The folder is relative to the process working directory, unlike the help file, which
             ' is located through StartupPath.
-            FullPath = Environment.CurrentDirectory & "\PDFReports\" & reportType
+            FullPath = Environment.CurrentDirectory & "/PDFReports/" & reportType
 
-            If Directory.Exists(Environment.CurrentDirectory & "\PDFReports") = False Then
-                Directory.CreateDirectory(Environment.CurrentDirectory & "\PDFReports")
+            If Directory.Exists(Environment.CurrentDirectory & "/PDFReports") = False Then
+                Directory.CreateDirectory(Environment.CurrentDirectory & "/PDFReports")
             End If
 
             If Not exList Is Nothing Then

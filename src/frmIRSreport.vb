@@ -134,7 +134,7 @@ Public Class frmIRSreport
                 Dim PrinterName As String
                 PrinterName = printSetup.PrinterSettings.PrinterName
                 'Set the already existing printer as the default printer
-                SetDefaultPrinter(PrinterName)
+                Try : SetDefaultPrinter(PrinterName) : Catch ex As TypeLoadException : End Try
             End If
         End If
     End Sub
@@ -572,12 +572,12 @@ Public Class frmIRSreport
                 ' The folder sits under the current working directory, not under
                 ' Application.StartupPath as the help file does, so its location follows wherever
                 ' the process was started from.
-                Dim filePath As String = Environment.CurrentDirectory + "\PDFReports\" + fileName
+                Dim filePath As String = Environment.CurrentDirectory + "/PDFReports/" + fileName
                 If rpt.PdfExport1 Is Nothing Then
                     rpt.PdfExport1 = New PdfExport
                 End If
-                If Not Directory.Exists(Environment.CurrentDirectory + "\PDFReports") Then
-                    Directory.CreateDirectory(Environment.CurrentDirectory + "\PDFReports")
+                If Not Directory.Exists(Environment.CurrentDirectory + "/PDFReports") Then
+                    Directory.CreateDirectory(Environment.CurrentDirectory + "/PDFReports")
                 End If
                 rpt.PdfExport1.Export(rpt.Document, filePath)
                 Cursor.Current = Cursors.Arrow

@@ -195,7 +195,7 @@ Public Class frmInVsOutAA
         ' This changes the Windows default printer for the user, and the change lasts after the
         ' program closes. Printing below shows no print dialog, so this is how the chosen printer
         ' is reached.
-        SetDefaultPrinter(printerName)
+        Try : SetDefaultPrinter(printerName) : Catch ex As TypeLoadException : End Try
       End If
     End If
   End Sub

@@ -233,7 +233,7 @@ Public Class frmRevenueReport
             Else
                 Dim nPrinterName As String
                 nPrinterName = printSetup.PrinterSettings.PrinterName
-                SetDefaultPrinter(nPrinterName)
+                Try : SetDefaultPrinter(nPrinterName) : Catch ex As TypeLoadException : End Try
             End If
 
         End If

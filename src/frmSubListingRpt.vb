@@ -153,7 +153,7 @@ Public Class frmSubListingRpt
                 ' Print is called without a dialog, so the printer picked here takes effect only
                 ' by becoming the user's system-wide default. The dialog's own settings are not
                 ' passed to the reports.
-                SetDefaultPrinter(name)
+                Try : SetDefaultPrinter(name) : Catch ex As TypeLoadException : End Try
             End If
         End If
     End Sub

@@ -195,7 +195,7 @@ Partial Public Class frmSubStatusRpt
         ' Printing uses the default printer, per the comment below.
         If printSetup.ShowDialog = Windows.Forms.DialogResult.OK AndAlso Not printSetup.PrinterSettings.IsDefaultPrinter Then
             Dim printerName As String = Me.printSetup.PrinterSettings.PrinterName
-            SetDefaultPrinter(printerName)
+            Try : SetDefaultPrinter(printerName) : Catch ex As TypeLoadException : End Try
         End If
     End Sub
 

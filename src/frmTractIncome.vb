@@ -212,7 +212,7 @@ Public Class frmTractIncome
     Private Sub btnSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetup.Click
         If printSetup.ShowDialog() = Windows.Forms.DialogResult.OK Then
             If Not printSetup.PrinterSettings.IsDefaultPrinter Then
-                SetDefaultPrinter(printSetup.PrinterSettings.PrinterName)
+                Try : SetDefaultPrinter(printSetup.PrinterSettings.PrinterName) : Catch ex As TypeLoadException : End Try
             End If
         End If
     End Sub

@@ -32,6 +32,24 @@ Public Module TestEnv
         Return dir
     End Function
 
+    ''' <summary>
+    ''' Shows a new main window as the program's default instance (the one its code reaches as
+    ''' frmMain); the registry value its Load reads is seeded first by the program's stand-in.
+    ''' Its Load gives the program a new, empty submission object.
+    ''' </summary>
+    Public Function ShowMainWindow() As CRA.frmMain
+        Static seeded As Boolean
+        If Not seeded Then
+            Process.Start("mono", """" & Path.Combine(ProgramDir, "RegistrySeed.exe") & """").WaitForExit()
+            seeded = True
+        End If
+        CRA.My.MyProject.Forms.frmMain = Nothing
+        Dim main As CRA.frmMain = CRA.My.MyProject.Forms.frmMain
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+
     ''' <summary>A complete transmittal sheet for a made-up bank.</summary>
     Public Function MadeUpBank(Optional ByVal rid As String = "0000012345") As classTransmittal
         Return New classTransmittal With {.RID = rid, .agencyCode = "1", .year = validYears.Substring(0, 4),
