@@ -42,6 +42,13 @@ Public Class frmLTBase
         MyBase.SetVisibleCore(value)
     End Sub
 
+    ''' <summary>
+    ''' A screen with nothing to show closes itself in Load; Mono still moves it afterwards.
+    ''' </summary>
+    Protected Overrides Sub OnLocationChanged(ByVal e As EventArgs)
+        If Not IsDisposed Then MyBase.OnLocationChanged(e)
+    End Sub
+
     Protected Overridable Sub frmLTBase_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FormChanged = False
         FormSaved = False

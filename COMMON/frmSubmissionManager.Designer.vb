@@ -105,7 +105,8 @@ Partial Class frmSubmissionManager
         '
         'frmSubmissionManager
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        ' AutoScaleDimensions are set by the program's designer for this form: setting them here too
+        ' would scale the controls twice where the font differs from the designer's.
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(252, 280)
         Me.Controls.Add(Me.lbSubmissions)

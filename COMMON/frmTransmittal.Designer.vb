@@ -282,7 +282,8 @@ Partial Class frmTransmittal
         '
         'frmTransmittal
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        ' AutoScaleDimensions are set by the program's designer for this form: setting them here too
+        ' would scale the controls twice where the font differs from the designer's.
         Me.ClientSize = New System.Drawing.Size(700, 445)
         Me.Controls.Add(Me.grpRespInfo)
         Me.Controls.Add(Me.grpRespAddress)

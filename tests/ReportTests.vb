@@ -99,8 +99,8 @@ Public Class ReportTests
                                           CType(f.Controls.Find(button, True)(0), Button).PerformClick()
                                           Pump(Function() Unanswered = 0 AndAlso Not worker.IsBusy, 60)
                                       Loop
-                                  Finally
                                       done = True
+                                  Finally
                                       f.Close()
                                   End Try
                               End Sub)
@@ -208,22 +208,21 @@ Public Class ReportTests
         Answer(DialogResult.OK)
         Dim printed As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim before As Date = Date.Now
-        ' choosing a printer that is not the default one calls SetDefaultPrinter, a Windows call
+        ' The printer setup picks a printer other than the default, which calls SetDefaultPrinter, a Windows call.
         Dim pickPrinter As New Action(Of Form)(Sub(d As Form)
-                                                   CRA.My.MyProject.Forms.frmSubStatusRpt.printSetup.PrinterSettings.PrinterName = "Front Desk"
-                                                   d.DialogResult = DialogResult.OK
+                                                   Dim printers As ComboBox = d.Controls(0).Controls.OfType(Of ComboBox).First()
+                                                   printers.SelectedItem = printers.Items.Cast(Of String).First(Function(p) p <> New Drawing.Printing.PrinterSettings().PrinterName)
+                                                   d.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
                                                End Sub)
         Dim pages = RunReport(CRA.My.MyProject.Forms.frmMain.miSubStatusRpt, Nothing, "btnPreview", "view", "btnSetup", pickPrinter, "btnPrint", DialogResult.OK)
         Dim expected() As String = {"Transmittal Sheet 1 0 0 0 1", "Assessment Area 0 0 2 0 2", "Small Business 0 1 3 0 4",
                                     "Community Development Composite 0 0 1 0 1", "Total 1 1 8 0 10"}
         Has(pages.Single(), expected)
-        Dim pdf As String = Nothing
-        Pump(Function()
-                 pdf = If(Directory.Exists(printed), Directory.GetFiles(printed, "*.pdf").FirstOrDefault(Function(f) File.GetLastWriteTime(f) >= before), Nothing)
-                 Return pdf IsNot Nothing
-             End Function, 60)
-        Assert.NotNull(pdf)
-        Has(PdfText(pdf), expected)
+        ' The printout: a PDF that the CUPS PDF printer writes into the user's PDF folder.
+        Dim printout As Func(Of String) = Function() If(Directory.Exists(printed), Directory.GetFiles(printed, "*.pdf").Where(Function(f) File.GetLastWriteTime(f) >= before) _
+            .Select(AddressOf PdfText).FirstOrDefault(Function(t) t.Contains("Submission Status Report")), Nothing)
+        Pump(Function() printout() IsNot Nothing, 60)
+        Has(printout(), expected)
     End Sub
 
 End Class

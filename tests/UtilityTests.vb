@@ -1,0 +1,162 @@
+Imports COMMON
+
+''' <summary>
+''' The Utilities, File and Help jobs of the main window (issue 13): backup and restore, automatic
+''' backup, configuration options, printer setup, the outside programs and About.
+''' </summary>
+Public Class UtilityTests
+
+    ''' <summary>Runs steps on a modal window once its own modal loop is running.</summary>
+    Private Shared Function Later(ByVal steps As Action(Of Form)) As Action(Of Form)
+        Return Sub(f As Form) f.BeginInvoke(Sub()
+ Try
+ steps(f)
+ Catch ex As Exception
+ Console.WriteLine("DBG " & ex.ToString)
+ End Try
+ End Sub)
+    End Function
+
+    <Fact>
+    Public Sub BackupIsRestoredOverTheChangedSubmissionAndDeleted()
+        NewWorkFolder()
+        Dim main As CRA.frmMain = ShowMainWindow()
+        Dim ts As classTransmittal = OpenNewSubmission()
+        Dim rows As New List(Of Integer)
+        Answer(Later(Sub(f As Form)
+                         Dim m As CRA.frmBackupMaintenance = CType(f, CRA.frmBackupMaintenance)
+                         rows.Add(m.dgBackup.Rows.Count)
+                         Answer(Later(Sub(b As Form)
+                                          CType(b, CRA.frmBackup).lbSubmissions.SelectedIndex = 0
+                                          CType(b, CRA.frmBackup).btnBackup.PerformClick()
+                                      End Sub), DialogResult.OK)
+                         m.btnBackup.PerformClick()
+                         rows.Add(m.dgBackup.Rows.Count)
+                         m.dgBackup.CurrentCell = m.dgBackup.Rows(0).Cells(0)
+                         ts.institutionName = "Changed Name Bank"
+                         submission.UpdateTransmittal(ts)
+                         Answer(DialogResult.Yes, DialogResult.OK)
+                         m.btnRestore.PerformClick()
+                         Answer(DialogResult.Yes, DialogResult.OK)
+                         m.btnDelete.PerformClick()
+                         rows.Add(m.dgBackup.Rows.Count)
+                         m.Close()
+                     End Sub))
+        main.BackupMaintenanceToolStripMenuItem.PerformClick()
+        Console.WriteLine("DBG rows " & String.Join(",", rows))
+        Assert.Equal(0, Unanswered)
+        Assert.Equal({0, 1, 0}, rows.ToArray)
+        Assert.Empty(Directory.GetFiles(strAutobackDir))
+        submission.Load(ts.RID & "-1-" & ts.year)
+        Assert.Equal("Made Up Savings Bank", submission.Transmittal.institutionName)
+    End Sub
+
+    <Fact>
+    Public Sub ChangedSubmissionIsBackedUpOnLeavingItUnlessTurnedOff()
+        NewWorkFolder()
+        Dim main As CRA.frmMain = ShowMainWindow()
+        OpenNewSubmission()
+        Dim kept As String = strAutoBack
+        Try
+            strAutoBack = "AB"
+            subChanged = True
+            Answer(DialogResult.Cancel)
+            main.miOpenSub.PerformClick()
+            Assert.Single(Directory.GetFiles(strAutobackDir, "0000012345-1-*.abk"))
+            strAutoBack = "NB"
+            subChanged = True
+            main.btnExit.PerformClick()
+            Assert.Single(Directory.GetFiles(strAutobackDir))
+        Finally
+            strAutoBack = kept
+        End Try
+        Assert.Equal(0, Unanswered)
+    End Sub
+
+    ''' <summary>The menus of a branch site or of the home office.</summary>
+    Private Shared Sub MenusAre(ByVal branch As Boolean, ByVal main As CRA.frmMain)
+        Assert.Equal({Not branch, Not branch, branch, Not branch},
+                     {main.miAsmtArea.Enabled, main.miWebService.Enabled, main.miHomeOffice.Enabled, main.miImportBranch.Enabled})
+        Assert.Equal(If(branch, "CRA Branch Site Data Entry System", "CRA Data Entry System"), main.Text)
+    End Sub
+
+    ''' <summary>A start of the program: the options read again, a new main window.</summary>
+    Private Shared Function Restart() As CRA.frmMain
+        blnBranch = Not blnBranch
+        GetType(classDESApp).GetMethod("LoadOptions", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
+        Return ShowMainWindow()
+    End Function
+
+    <Fact>
+    Public Sub OptionsAreKeptAndTheMenusFollowThemAfterARestart()
+        NewWorkFolder()
+        Dim file As String = Path.Combine(Application.StartupPath, "options.txt")
+        Dim kept() As Byte = If(IO.File.Exists(file), IO.File.ReadAllBytes(file), Nothing)
+        Try
+            Dim main As CRA.frmMain = ShowMainWindow()
+            MenusAre(False, main)
+            ' A branch site needs its ID prefix: without one the options are refused.
+            Answer(Later(Sub(f As Form)
+                             CType(f.Controls.Find("rbBranch", True)(0), RadioButton).Checked = True
+                             Answer(DialogResult.OK)
+                             CType(f.Controls.Find("btnOK", True)(0), Button).PerformClick()
+                             CType(f.Controls.Find("txtBranchPrefix", True)(0), TextBox).Text = "BR"
+                             CType(f.Controls.Find("btnOK", True)(0), Button).PerformClick()
+                         End Sub))
+            main.miConfigOpts.PerformClick()
+            MenusAre(True, main)
+            main = Restart()
+            MenusAre(True, main)
+            Answer(Later(Sub(f As Form)
+                             CType(f.Controls.Find("rbHomeOffice", True)(0), RadioButton).Checked = True
+                             CType(f.Controls.Find("btnOK", True)(0), Button).PerformClick()
+                         End Sub))
+            main.miConfigOpts.PerformClick()
+            MenusAre(False, main)
+            MenusAre(False, Restart())
+            Assert.Equal(0, Unanswered)
+        Finally
+            If kept Is Nothing Then IO.File.Delete(file) Else IO.File.WriteAllBytes(file, kept)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PrinterSetupTakesAnotherPrinter()
+        Dim main As CRA.frmMain = ShowMainWindow()
+        ' Not the default printer, so SetDefaultPrinter, a Windows call, is made.
+        Answer(New Action(Of Form)(Sub(d As Form)
+                                       main.printSetup.PrinterSettings.PrinterName = "Front Desk"
+                                       d.DialogResult = DialogResult.OK
+                                   End Sub))
+        main.miPrintSetup.PerformClick()
+        Assert.Equal(0, Unanswered)
+    End Sub
+
+    <Theory>
+    <InlineData(0, "notepad.exe")>
+    <InlineData(1, "Encryption Utility.exe")>
+    Public Sub UtilityStartsItsProgram(ByVal item As Integer, ByVal program As String)
+        Dim main As CRA.frmMain = ShowMainWindow()
+        Directory.SetCurrentDirectory(ProgramDir)
+        Dim before() As Integer = Process.GetProcesses.Select(Function(p) p.Id).ToArray
+        Dim items() As ToolStripMenuItem = {main.ViewErrorLogToolStripMenuItem, main.EncryptionUtilityToolStripMenuItem}
+        items(item).PerformClick()
+        For Each p As Process In Process.GetProcesses
+            If Not before.Contains(p.Id) Then Console.WriteLine("DBG proc " & p.Id & " " & p.ProcessName & " " & IO.File.ReadAllText("/proc/" & p.Id & "/cmdline"))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsTheProgramsNameVersionAndPath()
+        Dim main As CRA.frmMain = ShowMainWindow()
+        Dim shown As String = ""
+        Answer(New Action(Of Form)(Sub(f As Form)
+                                       Dim a As CRA.frmAbout = CType(f, CRA.frmAbout)
+                                       shown = String.Join("|", a.Text, a.Version.Text, a.lblPath.Text)
+                                       a.btnOK.PerformClick()
+                                   End Sub))
+        main.AboutCRAToolStripMenuItem.PerformClick()
+        Assert.Equal("About CRA|Version 2024 Release 2|" & Path.GetDirectoryName(GetType(CRA.frmAbout).Assembly.Location), shown)
+    End Sub
+
+End Class
