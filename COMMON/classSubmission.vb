@@ -102,11 +102,13 @@ Public Class classSubmission
 
     ''' <summary>
     ''' Copies a backup file back over its submission; the submission name is the first 17
-    ''' characters of the backup's file name.
+    ''' characters of the backup's file name. The open submission, if it is that one, is read again.
     ''' </summary>
     Public Shared Function RestoreBackupFile(ByVal backupFilePath As String) As Boolean
         Try
-            File.Copy(backupFilePath, Path.Combine("data", Path.GetFileName(backupFilePath).Substring(0, 17) & ".sdf"), True)
+            Dim name As String = Path.GetFileName(backupFilePath).Substring(0, 17)
+            File.Copy(backupFilePath, Path.Combine("data", name & ".sdf"), True)
+            If classDESApp.submission.Transmittal IsNot Nothing AndAlso SubmissionName(classDESApp.submission.Transmittal) = name Then classDESApp.submission.Load(name)
             Return True
         Catch ex As Exception
             LogError(Date.Now.ToShortDateString & " RestoreBackupFile failed - " & ex.Message)

@@ -42,7 +42,7 @@ Partial Class frmSubmissionManager
         '
         Me.lblSelectedInstName.Location = New System.Drawing.Point(12, 200)
         Me.lblSelectedInstName.Name = "lblSelectedInstName"
-        Me.lblSelectedInstName.Size = New System.Drawing.Size(228, 28)
+        Me.lblSelectedInstName.Size = New System.Drawing.Size(151, 28)
         Me.lblSelectedInstName.TabIndex = 8
         '
         'btnNew

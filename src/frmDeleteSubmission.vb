@@ -7,7 +7,7 @@ Public Class frmDeleteSubmission
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Try
                 ' The path is relative to the current directory. A missing file raises no error.
-                System.IO.File.Delete("data\" + strRay + ".sdf")
+                System.IO.File.Delete("data/" + strRay + ".sdf")
             Catch ex As Exception
                 ' Any exception is reported as a file in use, and logged.
                 Windows.Forms.MessageBox.Show("Submission " + strRay + " could not be deleted because it is being used by another process" + Environment.NewLine + "or is open by another user.", "M E S S A G E", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)

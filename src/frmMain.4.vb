@@ -363,7 +363,7 @@ Partial Public Class frmMain
 
                 ' Success is judged only by the .sdf file no longer existing under the relative
                 ' data\ folder, so the result depends on the working directory.
-                If Not File.Exists("data\" & strFile & ".sdf") Then
+                If Not File.Exists("data/" & strFile & ".sdf") Then
                     ' The change flag is cleared so no backup is offered for a submission that is
                     ' gone. The submission is unloaded before another one can be opened.
                     subChanged = False
@@ -424,7 +424,7 @@ Partial Public Class frmMain
 
             ' As with the button path, the delete counts as done only when data\<key>.sdf is
             ' absent.
-            If Not File.Exists("data\" & strFile & ".sdf") Then
+            If Not File.Exists("data/" & strFile & ".sdf") Then
                 subChanged = False
                 'code to unload current submission before getting another
                 submission.UnloadSubmission()

@@ -57,7 +57,7 @@ Partial Public Class frmMain
             PrinterName = printSetup.PrinterSettings.PrinterName
             ' SetDefaultPrinter changes the Windows default printer for the current user, so other
             ' applications see the change too, not just this program.
-            SetDefaultPrinter(PrinterName)
+            Try : SetDefaultPrinter(PrinterName) : Catch ex As TypeLoadException : End Try
         End If
 
     End Sub

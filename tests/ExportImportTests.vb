@@ -12,9 +12,7 @@ Public Class ExportImportTests
     ''' the community development record and two small business loans.
     ''' </summary>
     Private Function OpenBank() As classTransmittal
-        Process.Start("mono", Path.Combine(ProgramDir, "RegistrySeed.exe")).WaitForExit()
-        main = CRA.My.MyProject.Forms.frmMain
-        main.Show()
+        main = ShowMainWindow()
         NewWorkFolder()
         Dim ts As classTransmittal = OpenNewSubmission()
         ts.status = classTransmittal.TSStatus.Complete
@@ -87,11 +85,14 @@ Public Class ExportImportTests
         Return wait
     End Function
 
-    ''' <summary>The upload stand-in, listening, its uploads going to folder; the program pointed at it.</summary>
+    ''' <summary>
+    ''' The upload stand-in listening on a port of its own (one started by hand keeps the usual one),
+    ''' its uploads going to folder, and the program pointed at it.
+    ''' </summary>
     Private Shared Function StartUploadServer(ByVal folder As String) As Process
-        CRA.My.MySettings.Default("CRA_CRASubmitService_DataUploadProxy") = "http://127.0.0.1:8731/DataUploadProxy.asmx"
+        CRA.My.MySettings.Default("CRA_CRASubmitService_DataUploadProxy") = "http://127.0.0.1:8732/DataUploadProxy.asmx"
         Dim exe As String = Path.Combine(ProgramDir, "..", "..", "..", "..", "stubs", "DataUploadService", "bin", "Debug", "net48", "DataUploadService.exe")
-        Dim server As Process = Process.Start(New ProcessStartInfo("mono", """" & exe & """ """ & folder & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim server As Process = Process.Start(New ProcessStartInfo("mono", """" & exe & """ """ & folder & """ http://127.0.0.1:8732/") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Assert.StartsWith("Listening", server.StandardOutput.ReadLine())
         Return server
     End Function
@@ -100,22 +101,21 @@ Public Class ExportImportTests
     Public Sub ExportForOtherPurposesWritesTheChosenTypesDelimited()
         OpenBank()
         Dim target As String = Path.GetFullPath(Path.Combine(strImExDir, "OTHER.TXT"))
-        Answer(Click("btnContinue"), Choose("btnOk", "optOther"),
-               New Action(Of Form)(Sub(f)
-                                       Dim o As CRA.frmExportOther = CType(f, CRA.frmExportOther)
-                                       o.optDelimited.Checked = True
-                                       o.txtFldSep.Text = "|"
-                                       o.txtTxtDelim.Text = """"
-                                       o.txtFile.Text = target
-                                       Click("btnSelect")(f)
-                                   End Sub),
-               New Action(Of Form)(Sub(f)
-                                       Dim r As CRA.frmRecordType = CType(f, CRA.frmRecordType)
-                                       r.lstRecordType.ClearSelected()
-                                       r.lstRecordType.SelectedItem = "Small Business"
-                                       r.btnOK.PerformClick()
-                                   End Sub),
-               Click("btnBegin"), DialogResult.OK, DialogResult.OK, After(Of CRA.frmExportStatus)(DialogResult.No))
+        Answer(Click("btnContinue"), Choose("btnOk", "optOther"), New Action(Of Form)(
+            Sub(f)
+                Dim o As CRA.frmExportOther = CType(f, CRA.frmExportOther)
+                o.optDelimited.Checked = True
+                o.txtFldSep.Text = "|"
+                o.txtTxtDelim.Text = """"
+                o.txtFile.Text = target
+                Click("btnSelect")(f)
+            End Sub), New Action(Of Form)(
+            Sub(f)
+                Dim r As CRA.frmRecordType = CType(f, CRA.frmRecordType)
+                r.lstRecordType.ClearSelected()
+                r.lstRecordType.SelectedItem = "Small Business"
+                r.btnOK.PerformClick()
+            End Sub), Click("btnBegin"), DialogResult.OK, DialogResult.OK, After(Of CRA.frmExportStatus)(DialogResult.No))
         main.btnExport.PerformClick()
         Assert.Equal(0, Unanswered)
 
@@ -172,11 +172,11 @@ Public Class ExportImportTests
     Public Sub PlainExportImportsIntoAFreshDataFolderWithTheSameTables()
         OpenBank()
         Dim dat As String = Path.GetFullPath(Path.Combine(strImExDir, "CRA.DAT"))
-        Answer(New Action(Of Form)(Sub(f)
-                                       CType(f, CRA.frmExportOther).txtFile.Text = dat
-                                       Click("btnBegin")(f)
-                                   End Sub),
-               DialogResult.OK, DialogResult.OK, DialogResult.OK, After(Of CRA.frmExportStatus)(DialogResult.No))
+        Answer(New Action(Of Form)(
+            Sub(f)
+                CType(f, CRA.frmExportOther).txtFile.Text = dat
+                Click("btnBegin")(f)
+            End Sub), DialogResult.OK, DialogResult.OK, DialogResult.OK, After(Of CRA.frmExportStatus)(DialogResult.No))
         main.miOtherPurposes.PerformClick()
         Assert.Equal(0, Unanswered)
         Dim exported As String = Path.GetFullPath(submission.Filename)
@@ -200,11 +200,11 @@ Public Class ExportImportTests
             Dim sent() As Byte = Nothing, receipt As String = Nothing
             AddHandler CRA.My.MyProject.Forms.frmExportWebService.bwData.RunWorkerCompleted,
                 Sub() sent = File.ReadAllBytes(Directory.GetFiles(strEncSubDir, "*temp")(0))
-            Answer(Click("btnContinue"), Click("btnBegin"), DialogResult.Yes, DialogResult.OK, DialogResult.OK,
-                   After(Of CRA.frmExportWebService)(New Action(Of Form)(Sub(f)
-                                                                             receipt = f.Controls.Find("txtResult", True)(0).Text
-                                                                             f.Close()
-                                                                         End Sub)))
+            Answer(Click("btnContinue"), Click("btnBegin"), DialogResult.Yes, DialogResult.OK, DialogResult.OK, After(Of CRA.frmExportWebService)(New Action(Of Form)(
+                Sub(f)
+                    receipt = String.Concat(f.Controls.Find("txtResult", True).Select(Function(t) t.Text))
+                    f.Close()
+                End Sub)))
             main.miWebService.PerformClick()
             Assert.Equal(0, Unanswered)
 

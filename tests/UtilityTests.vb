@@ -9,12 +9,12 @@ Public Class UtilityTests
     ''' <summary>Runs steps on a modal window once its own modal loop is running.</summary>
     Private Shared Function Later(ByVal steps As Action(Of Form)) As Action(Of Form)
         Return Sub(f As Form) f.BeginInvoke(Sub()
- Try
- steps(f)
- Catch ex As Exception
- Console.WriteLine("DBG " & ex.ToString)
- End Try
- End Sub)
+                                                Try
+                                                    steps(f)
+                                                Finally
+                                                    f.Close()
+                                                End Try
+                                            End Sub)
     End Function
 
     <Fact>
@@ -22,32 +22,32 @@ Public Class UtilityTests
         NewWorkFolder()
         Dim main As CRA.frmMain = ShowMainWindow()
         Dim ts As classTransmittal = OpenNewSubmission()
-        Dim rows As New List(Of Integer)
+        Dim seen As New List(Of String)
         Answer(Later(Sub(f As Form)
                          Dim m As CRA.frmBackupMaintenance = CType(f, CRA.frmBackupMaintenance)
-                         rows.Add(m.dgBackup.Rows.Count)
+                         seen.Add(m.dgBackup.Rows.Count & " backups")
                          Answer(Later(Sub(b As Form)
                                           CType(b, CRA.frmBackup).lbSubmissions.SelectedIndex = 0
                                           CType(b, CRA.frmBackup).btnBackup.PerformClick()
                                       End Sub), DialogResult.OK)
                          m.btnBackup.PerformClick()
-                         rows.Add(m.dgBackup.Rows.Count)
-                         m.dgBackup.CurrentCell = m.dgBackup.Rows(0).Cells(0)
+                         seen.Add(m.dgBackup.Rows.Count & " backups")
                          ts.institutionName = "Changed Name Bank"
                          submission.UpdateTransmittal(ts)
+                         submission.Load(ts.RID & "-1-" & ts.year)
+                         seen.Add(submission.Transmittal.institutionName)
+                         ' The user picks the backup in the list.
+                         m.dgBackup.CurrentCell = m.dgBackup.Rows(0).Cells(0)
                          Answer(DialogResult.Yes, DialogResult.OK)
                          m.btnRestore.PerformClick()
                          Answer(DialogResult.Yes, DialogResult.OK)
                          m.btnDelete.PerformClick()
-                         rows.Add(m.dgBackup.Rows.Count)
-                         m.Close()
+                         seen.Add(m.dgBackup.Rows.Count & " backups")
                      End Sub))
         main.BackupMaintenanceToolStripMenuItem.PerformClick()
-        Console.WriteLine("DBG rows " & String.Join(",", rows))
         Assert.Equal(0, Unanswered)
-        Assert.Equal({0, 1, 0}, rows.ToArray)
+        Assert.Equal({"0 backups", "1 backups", "Changed Name Bank", "0 backups"}, seen.ToArray)
         Assert.Empty(Directory.GetFiles(strAutobackDir))
-        submission.Load(ts.RID & "-1-" & ts.year)
         Assert.Equal("Made Up Savings Bank", submission.Transmittal.institutionName)
     End Sub
 
@@ -123,27 +123,46 @@ Public Class UtilityTests
     <Fact>
     Public Sub PrinterSetupTakesAnotherPrinter()
         Dim main As CRA.frmMain = ShowMainWindow()
-        ' Not the default printer, so SetDefaultPrinter, a Windows call, is made.
+        Dim picked As String = ""
+        ' The last printer listed is not the default one (PDF, PDF2), so SetDefaultPrinter, a Windows call, is made.
         Answer(New Action(Of Form)(Sub(d As Form)
-                                       main.printSetup.PrinterSettings.PrinterName = "Front Desk"
-                                       d.DialogResult = DialogResult.OK
+                                       Dim printers As ComboBox = d.Controls(0).Controls.OfType(Of ComboBox).Single
+                                       printers.SelectedIndex = printers.Items.Count - 1
+                                       picked = CStr(printers.SelectedItem)
+                                       d.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
                                    End Sub))
         main.miPrintSetup.PerformClick()
-        Assert.Equal(0, Unanswered)
+        Assert.Equal(picked, main.printSetup.PrinterSettings.PrinterName)
     End Sub
 
+    ''' <summary>The command line of a process started by this one, "" for any other.</summary>
+    Private Shared Function ChildCommandLine(ByVal p As Process) As String
+        Try
+            If File.ReadAllText("/proc/" & p.Id & "/stat").Split(")"c).Last.Split(" "c)(2) = CStr(Process.GetCurrentProcess.Id) Then
+                Return File.ReadAllText("/proc/" & p.Id & "/cmdline").Replace(vbNullChar, " ").Trim
+            End If
+        Catch
+        End Try
+        Return ""
+    End Function
+
     <Theory>
-    <InlineData(0, "notepad.exe")>
+    <InlineData(0, "notepad.exe /error.log")>
     <InlineData(1, "Encryption Utility.exe")>
     Public Sub UtilityStartsItsProgram(ByVal item As Integer, ByVal program As String)
         Dim main As CRA.frmMain = ShowMainWindow()
+        ' The program runs from its own folder, where its stand-ins for the Windows programs are.
         Directory.SetCurrentDirectory(ProgramDir)
-        Dim before() As Integer = Process.GetProcesses.Select(Function(p) p.Id).ToArray
+        program = program.Replace(" /", " " & Application.StartupPath & "/")
         Dim items() As ToolStripMenuItem = {main.ViewErrorLogToolStripMenuItem, main.EncryptionUtilityToolStripMenuItem}
         items(item).PerformClick()
-        For Each p As Process In Process.GetProcesses
-            If Not before.Contains(p.Id) Then Console.WriteLine("DBG proc " & p.Id & " " & p.ProcessName & " " & IO.File.ReadAllText("/proc/" & p.Id & "/cmdline"))
-        Next
+        Dim started As Process = Nothing
+        Pump(Function()
+                 started = Process.GetProcesses.FirstOrDefault(Function(p) ChildCommandLine(p).EndsWith(program))
+                 Return started IsNot Nothing
+             End Function, 10)
+        Assert.NotNull(started)
+        started.Kill()
     End Sub
 
     <Fact>

@@ -1,11 +1,11 @@
 ' Stand-in for the regulator's upload web service (the SOAP 1.1 service src/CRASubmitService/Reference.vb
 ' calls, namespace http://www.ffiec.gov/) and for its page of current software releases (My.Settings.VersionURL).
-' It listens on 127.0.0.1, answers ValidateTransmittal, InitializeDataUpload, SendDataChunk, CancelDataUpload
-' and HelloWorld, rebuilds each uploaded file from its chunks in a folder (first argument, default "uploads"),
-' checks its size, MD5 and transmittal record against the validated one, and answers every GET with DES.txt.
+' It listens on http://127.0.0.1:8731/ (or the address a second argument gives), answers
+' ValidateTransmittal, InitializeDataUpload, SendDataChunk, CancelDataUpload and HelloWorld, rebuilds
+' each uploaded file from its chunks in a folder (first argument, default "uploads"), checks its size,
+' MD5 and transmittal record against the validated one, and answers every GET with DES.txt.
 Module DataUploadService
 
-    Const Prefix As String = "http://127.0.0.1:8731/"
     ReadOnly ns As XNamespace = "http://www.ffiec.gov/"
     ReadOnly soap As XNamespace = "http://schemas.xmlsoap.org/soap/envelope/"
 
@@ -25,11 +25,12 @@ Module DataUploadService
 
     Sub Main(ByVal args As String())
         folder = Path.GetFullPath(If(args.Length > 0, args(0), "uploads"))
+        Dim prefix As String = If(args.Length > 1, args(1), "http://127.0.0.1:8731/")
         Directory.CreateDirectory(folder)
         Dim listener As New HttpListener
-        listener.Prefixes.Add(Prefix)
+        listener.Prefixes.Add(prefix)
         listener.Start()
-        Console.WriteLine("Listening on " & Prefix & ", uploads go to " & folder)
+        Console.WriteLine("Listening on " & prefix & ", uploads go to " & folder)
         Do
             Dim context As HttpListenerContext = listener.GetContext()
             Dim answer As String
