@@ -49,7 +49,7 @@ Public Class frmMoveLar
     ''' or close). The counts are cleared so another move starts from zero.
     ''' </summary>
     Private Sub BackgroundMoveLar_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundMoveLar.RunWorkerCompleted
-        Dim duplogfilename As String = Application.StartupPath + "\duplog.txt"
+        Dim duplogfilename As String = Application.StartupPath + "/duplog.txt"
         btnStop.Visible = False
         If UpdateCount > 0 Then pgbMoveLar.Visible = True Else pgbMoveLar.Visible = False
 
@@ -325,7 +325,7 @@ Public Class frmMoveLar
         Me.ErrorFlag = False
         Me.ExceptionFlag = False
 
-        Dim duplogfile As String = Application.StartupPath + "\duplog.txt"
+        Dim duplogfile As String = Application.StartupPath + "/duplog.txt"
 
         '**
         '** setting counts for the progress bar

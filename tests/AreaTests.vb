@@ -37,6 +37,7 @@ Public Class AreaTests
     ''' <summary>Clicks a cell of the geography list.</summary>
     Private Shared Sub Cell(ByVal aa As CRA.frmAA, ByVal column As Integer, ByVal row As Integer)
         aa.dgGeoList.Focus()
+        aa.dgGeoList(column, row).Selected = True
         aa.dgGeoList.CurrentCell = aa.dgGeoList(column, row)
     End Sub
 
@@ -110,7 +111,7 @@ Public Class AreaTests
             Dim v() As String = l.Split(" "c)
             Assert.True(submission.AddLoan(New CRA.classLoan With {.loanType = "1", .loanNumber = v(0), .loanAmount = "100", .actionTakenType = "1",
                 .actionTakenDate = v(5), .msa = v(1), .state = v(2), .county = v(3), .tract = v(4), .revenueCode = "1", .incomeAmount = "0000",
-                .affiliateCode = "2", .syntaxEdits = "", .qualityEdits = "", .validityEdits = ""}))
+                .affiliateCode = "2", .syntaxEdits = "", .qualityEdits = "", .validityEdits = "", .status = classLoan.LoanStatus.Complete}))
         Next
     End Sub
 
@@ -143,17 +144,18 @@ Public Class AreaTests
         Assert.Equal({"000004", "00001150", "000002", "00000075"}, {cd.lblInstTotal.Text, cd.lblInstAmtTotal.Text, cd.lblAffTotal.Text, cd.lblAffAmtTotal.Text})
         Answer(DialogResult.OK, DialogResult.OK)
         Tool(cd, "tbsiSave")
-        Console.WriteLine(String.Join(vbLf, Rows("select * from CommDevLoan")))
+        Assert.Equal({"10|000004|00001150|000002|00000075|000003|00000900|000001|00000250|000002|00000075|000000|00000000||||2"}, Rows("select * from CommDevLoan"))
 
         main.miCommDevUpdate.PerformClick()
         cd = CRA.My.MyProject.Forms.frmCDloan
         Assert.Equal("000003", cd.txtInstOrig.Text)
         cd.txtInstOrig.SelectAll()
         Type(cd.txtInstOrig, "5")
-        Type(cd.txtInstAmtOrig, "0")
+        cd.txtInstAmtOrig.SelectAll()
+        Type(cd.txtInstAmtOrig, "9000")
         Answer(DialogResult.OK, DialogResult.OK)
         Tool(cd, "tbsiSave")
-        Console.WriteLine(String.Join(vbLf, Rows("select * from CommDevLoan")))
+        Assert.Equal({"10|000006|00009250|000005|00009000"}, Rows("select LoanType, LoanCnt, LoanAmt, OrigCnt, OrigAmt from CommDevLoan"))
 
         main.miCommDevDelete.PerformClick()
         Answer(DialogResult.Yes, DialogResult.OK)
@@ -163,7 +165,250 @@ Public Class AreaTests
     End Sub
 
     <Fact>
-    Public Sub ScratchEnd()
+    Public Sub CommunityDevelopmentRecordIsEditedAndPrinted()
+        Dim main As CRA.frmMain = OpenMain()
+        Dim stored As New CRA.classLoan With {.loanType = "10", .InstOrig = "3", .InstOrigAmt = "900", .InstPurch = "1", .InstPurchAmt = "250",
+            .InstTotal = "4", .InstTotalAmt = "1150", .AffOrig = "2", .AffOrigAmt = "75", .AffPurch = "0", .AffPurchAmt = "0", .AffTotal = "2", .AffTotalAmt = "75"}
+        submission.LoanEdit(stored)
+        Assert.True(submission.NewCommDevLoan(stored))
+        main.miCommDevUpdate.PerformClick()
+        Dim cd As CRA.frmCDloan = CRA.My.MyProject.Forms.frmCDloan
+        Dim since As Date = Date.Now
+        Dim messages As New List(Of String)
+        Dim read As New Action(Of Form)(Sub(f As Form)
+                                            messages.Add(f.Controls.OfType(Of Label).Last.Text)
+                                            f.DialogResult = DialogResult.OK
+                                        End Sub)
+        Answer(read, read)
+        Tool(cd, "tbsiEdit")
+        Tool(cd, "tbsiPrint")
+        Assert.Equal({"This Community Development Composite record is complete.", "The record has been printed successfully."}, messages)
+        Dim page As String = Printed(since, "Community Development Screen Print")
+        For Each s As String In {"Made Up Savings Bank", "0000012345", "Complete", "3 1 4", "900 250 1150", "2 0 2", "75 0 75"}
+            Assert.Contains(s, page)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub CompositeScreenRefusesAMissingOrSecondRecordAndStoresOneWithErrorsAsSuch()
+        Dim main As CRA.frmMain = OpenMain()
+        Answer(DialogResult.OK)
+        main.miConsortiumUpdate.PerformClick()
+        Assert.False(Application.OpenForms.OfType(Of CRA.frmCDloan).Any(Function(f) f.Visible))
+        ' An amount originated without a count: the edit list is shown and the record is stored as in error.
+        main.miConsortiumAdd.PerformClick()
+        Dim cd As CRA.frmCDloan = CRA.My.MyProject.Forms.frmCDloan
+        Assert.False(cd.grpAffiliate.Visible)
+        Type(cd.txtInstOrig, "0") : Type(cd.txtInstAmtOrig, "500") : Type(cd.txtInstPurch, "0") : Type(cd.txtInstAmtPurch, "0")
+        Dim listed As String = Nothing
+        Answer(DialogResult.OK, New Action(Of Form)(Sub(f As Form)
+                                                        listed = CType(f, CRA.frmEditErrors).Edits
+                                                        f.Close()
+                                                    End Sub), DialogResult.OK)
+        Tool(cd, "tbsiSave")
+        Assert.StartsWith("V717", listed)
+        Assert.Equal({"11|000000|00000500|V717, |1"}, Rows("select LoanType, LoanCnt, LoanAmt, ValidityEditCodes, Status from CommDevLoan"))
+        Answer(DialogResult.OK)
+        main.miConsortiumAdd.PerformClick()
+        Assert.False(Application.OpenForms.OfType(Of CRA.frmCDloan).Any(Function(f) f.Visible))
+        Assert.Equal(0, Unanswered)
+    End Sub
+
+    <Fact>
+    Public Sub TwoAssessmentAreasAreAddedWithGeographiesFromTheCensusLists()
+        Dim main As CRA.frmMain = OpenMain()
+        main.miAsmtAreaAdd.PerformClick()
+        Dim aa As CRA.frmAA = CRA.My.MyProject.Forms.frmAA
+        Type(aa.txtAADesc, "Baltimore")
+        AddGeography(aa, 0, "24", "003", "7022")
+        Assert.Equal({"Maryland", "Anne Arundel County", "Baltimore-Columbia-Towson, MD"}, {aa.txtState.Text, aa.txtCounty.Text, aa.txtMSA.Text})
+        AddGeography(aa, 1, "", "005", "")
+        AddGeography(aa, 2, "", "510", "")
+        ' A line inserted above the second one and removed again.
+        Cell(aa, 3, 1)
+        Press(aa.btnInsert)
+        Assert.Equal(4, aa.dsGeo.Tables(0).Rows.Count)
+        Press(aa.btnRemove)
+        Dim dbg = Function(r As DialogResult) New Action(Of Form)(Sub(f As Form)
+                                                                        Console.WriteLine("MODAL " & f.GetType.Name & " " & f.Text & " : " & String.Join(" / ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
+                                                                        f.DialogResult = r
+                                                                    End Sub)
+        Answer(dbg(DialogResult.Yes), dbg(DialogResult.OK), dbg(DialogResult.No))
+        Tool(aa, "tbsiSave")
+        Console.WriteLine(String.Join(vbLf, Rows("select * from AssessmentArea")) & vbLf & String.Join(vbLf, Rows("select * from AssessmentGeographies")))
+        Assert.Equal("2", aa.lblAANumber.Text)
+        Type(aa.txtAADesc, "Richmond")
+        AddGeography(aa, 0, "51", "087", "2001.04")
+        AddGeography(aa, 1, "", "760", "")
+        AddGeography(aa, 2, "", "013", "1001")
+        Answer(DialogResult.Yes, DialogResult.OK, DialogResult.No)
+        Tool(aa, "tbsiSave")
+        Assert.True(aa.IsDisposed)
+        Assert.Equal({"1|2|Baltimore|1|1|", "2|2|Richmond|1|1|"}, Rows("select * from AssessmentArea"))
+        Assert.Equal({"1|1|+|24|003|7022.00|12580|", "1|2|+|24|005||12580|", "1|3|+|24|510||12580|",
+                      "2|1|+|51|087|2001.04|40060|", "2|2|+|51|760||40060|", "2|3|+|51|013|1001.00|47894|"}, Rows("select * from AssessmentGeographies"))
+        Assert.Equal(0, Unanswered)
+    End Sub
+
+    <Fact>
+    Public Sub MilitaryAreaReplacesTheOthersAndNoMoreAreasCanBeAdded()
+        Dim main As CRA.frmMain = OpenMain()
+        StoreTwoAreas()
+        main.miAsmtAreaUpdate.PerformClick()
+        Dim aa As CRA.frmAA = CRA.My.MyProject.Forms.frmAA
+        Answer(DialogResult.OK)
+        Dim click As MethodInfo = GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+        click.Invoke(aa.chkMilitary, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+        Assert.True(aa.chkMilitary.Checked)
+        Assert.False(aa.grpGeoList.Visible)
+        Answer(DialogResult.Yes, DialogResult.OK)
+        Tool(aa, "tbsiSave")
+        Assert.Equal({"1|2|Baltimore|2|1|"}, Rows("select * from AssessmentArea"))
+        Assert.Empty(Rows("select * from AssessmentGeographies"))
+        Answer(DialogResult.OK)
+        main.miAsmtAreaAdd.PerformClick()
+        Assert.False(Application.OpenForms.OfType(Of CRA.frmAA).Any(Function(f) f.Visible))
+        Assert.Equal(0, Unanswered)
+    End Sub
+
+    <Fact>
+    Public Sub AssessmentAreaIsFoundChangedAndStored()
+        Dim main As CRA.frmMain = OpenMain()
+        StoreTwoAreas()
+        main.miAsmtAreaUpdate.PerformClick()
+        Dim aa As CRA.frmAA = CRA.My.MyProject.Forms.frmAA
+        Dim shown As Func(Of String) = Function() aa.lblAANumber.Text & " " & aa.txtAADesc.Text & " " & aa.dsGeo.Tables(0).Rows.Count
+        Assert.Equal("1 Baltimore 3", shown())
+        Tool(aa, "tbsiNext")
+        Assert.Equal("2 Richmond 3", shown())
+        Tool(aa, "tbsiPrev")
+        Assert.Equal("1 Baltimore 3", shown())
+        Answer(New Action(Of Form)(Sub(f As Form)
+                                       CType(f, CRA.frmFindAA).txtAANumber.Text = "2"
+                                       CType(f, CRA.frmFindAA).btnFind.PerformClick()
+                                   End Sub))
+        Tool(aa, "tbsiFind")
+        Assert.Equal("2 Richmond 3", shown())
+        ' The third geography goes, the first gets another county, and the description changes.
+        Cell(aa, 3, 2)
+        Press(aa.btnRemove)
+        Cell(aa, 4, 0)
+        Answer(Pick("760"))
+        Press(aa.btnList)
+        aa.txtAADesc.SelectAll()
+        Type(aa.txtAADesc, "Richmond city")
+        Answer(DialogResult.Yes, DialogResult.OK, DialogResult.No)
+        Tool(aa, "tbsiSave")
+        Assert.True(aa.IsDisposed)
+        Assert.Equal({"1|2|Baltimore|1|1|", "2|2|Richmond city|1|1|"}, Rows("select * from AssessmentArea"))
+        Assert.Equal({"2|1|+|51|760|2001.04|40060|", "2|2|+|51|760||40060|"}, Rows("select * from AssessmentGeographies where AsmtNumber = '2'"))
+        Assert.Equal(0, Unanswered)
+    End Sub
+
+    <Fact>
+    Public Sub DeletingAnAssessmentAreaRenumbersTheOneAfterIt()
+        Dim main As CRA.frmMain = OpenMain()
+        StoreTwoAreas()
+        main.miAsmtAreaDelete.PerformClick()
+        Answer(DialogResult.Yes, DialogResult.OK, DialogResult.No)
+        Tool(CRA.My.MyProject.Forms.frmAA, "tbsiDelete")
+        Assert.Equal({"1|2|Richmond|1|1|"}, Rows("select * from AssessmentArea"))
+        Assert.Equal({"1|1|+|51|087|2001.04|40060|", "1|2|+|51|760||40060|", "1|3|-|51|760|0205.00|40060|"}, Rows("select * from AssessmentGeographies"))
+        Assert.Equal(0, Unanswered)
+    End Sub
+
+    <Fact>
+    Public Sub AssessmentAreaScreenIsPrinted()
+        Dim main As CRA.frmMain = OpenMain()
+        StoreTwoAreas()
+        main.miAsmtAreaUpdate.PerformClick()
+        Dim since As Date = Date.Now
+        Answer(DialogResult.OK)
+        Tool(CRA.My.MyProject.Forms.frmAA, "tbsiPrint")
+        Dim page As String = Printed(since, "Assessment Area Screen Print")
+        For Each s As String In {"Made Up Savings Bank", "Baltimore", "1 + 24 003 7022.00 12580", "2 + 24 005 12580", "3 + 24 510 12580"}
+            Assert.Contains(s, page)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AssessmentAreasAreCopiedIntoAnotherSubmission()
+        Dim main As CRA.frmMain = OpenMain()
+        Dim source As String = Path.GetFileNameWithoutExtension(submission.Filename)
+        StoreTwoAreas()
+        OpenNewSubmission("0000067890")
+        Dim target As String = submission.Filename
+        submission.Load(source)
+        Answer(New Action(Of Form)(Sub(f As Form)
+                                       f.BeginInvoke(Sub()
+                                                         CType(f, CRA.frmCopyAA).ddlTo.SelectedItem = Path.GetFileNameWithoutExtension(target)
+                                                         CType(f, CRA.frmCopyAA).btnBegin.PerformClick()
+                                                     End Sub)
+                                   End Sub), DialogResult.OK, DialogResult.OK)
+        main.CopyAssessmentAreaToolStripMenuItem.PerformClick()
+        Assert.Equal(Rows("select * from AssessmentArea"), Rows("select * from AssessmentArea", target))
+        Assert.Equal(6, Rows("select * from AssessmentGeographies", target).Length)
+        Assert.Equal(Rows("select * from AssessmentGeographies"), Rows("select * from AssessmentGeographies", target))
+        Assert.Equal(0, Unanswered)
+    End Sub
+
+    <Fact>
+    Public Sub BatchMsaChangeFillsInMsasFromTheCensusAndPrintsTheAuditTrail()
+        Dim main As CRA.frmMain = OpenMain()
+        StoreLoans("B1 NA 24 003 7022.00 20260315", "B2 NA 24 011 9551.00 20260315", "B3 47894 51 013 1001.00 20260315")
+        StoreArea("1", "Richmond", "1", "+ 51 087 2001.04 NA", "+ 51 760  40060")
+        Dim since As Date = Date.Now
+        Answer(New Action(Of Form)(Sub(f As Form)
+                                       CType(f, CRA.frmBatchMsa).chkAuditTrail.Checked = True
+                                       CType(f, CRA.frmBatchMsa).btnBegin.PerformClick()
+                                   End Sub), DialogResult.OK)
+        main.BatchMSAMDChangeToolStripMenuItem.PerformClick()
+        Assert.Equal({"B1|12580|3", "B2|NA|2", "B3|47894|2"}, Rows("select LoanNumber, MSA_Code, Status from Loan order by LoanNumber"))
+        Assert.Equal({"1|40060", "2|40060"}, Rows("select Number, MSACode from AssessmentGeographies"))
+        Dim trail As String = Printed(since, "CHANGED LAR RECORD: B1")
+        For Each s As String In {"Batch MSA/MD Change Audit Trail Report", "CHANGED LAR RECORD: B1 Previous MSA/MD Value = NA New MSA/MD Value = 12580",
+                                 "CHANGED ASMT AREA/GEO RECORD # 1/1: Previous MSA/MD Value = NA New MSA/MD Value = 40060",
+                                 "ASMT Records changed: 1", "LOAN Records found: 3", "LOAN Records changed: 1"}
+            Assert.Contains(s, trail)
+        Next
+        Assert.Equal(0, Unanswered)
+    End Sub
+
+    <Fact>
+    Public Sub MoveLoanRecordsMovesTheYearsLoansAndLogsTheDuplicates()
+        Dim main As CRA.frmMain = OpenMain()
+        Dim source As String = Path.GetFileNameWithoutExtension(submission.Filename)
+        StoreLoans("M1 12580 24 003 7022.00 20260315", "M2 12580 24 003 7022.00 20260401", "M3 12580 24 003 7022.00 20250615")
+        Answer(DialogResult.OK)
+        main.MoveLoanRecordsToolStripMenuItem.PerformClick()
+        OpenNewSubmission("0000067890")
+        StoreLoans("M2 40060 51 087 2001.04 20260101")
+        Dim target As String = submission.Filename
+        submission.Load(source)
+        ' The program's folder holds its stand-in for Notepad, which View starts.
+        File.Copy(Path.Combine(ProgramDir, "notepad.exe"), "notepad.exe")
+        Dim log As String = Path.Combine(Application.StartupPath, "duplog.txt")
+        File.Delete(log)
+        Answer(New Action(Of Form)(Sub(f As Form)
+                                       f.BeginInvoke(Sub()
+                                                         CType(f, CRA.frmMoveLar).cboSubmissionTo.SelectedItem = Path.GetFileNameWithoutExtension(target)
+                                                         CType(f, CRA.frmMoveLar).btnBegin.PerformClick()
+                                                     End Sub)
+                                   End Sub),
+               New Action(Of Form)(Sub(f As Form) CType(f, CRA.frmMoveLarMsg).btnView.PerformClick()),
+               New Action(Of Form)(Sub(f As Form) CType(f, CRA.frmMoveLar).btnCancel.PerformClick()))
+        main.MoveLoanRecordsToolStripMenuItem.PerformClick()
+        Assert.Equal({"M2|20260401", "M3|20250615"}, Rows("select LoanNumber, ActionDate from Loan order by LoanNumber"))
+        Assert.Equal({"M1|20260315|3", "M2|20260101|2"}, Rows("select LoanNumber, ActionDate, Status from Loan order by LoanNumber", target))
+        Assert.Contains("Duplicate loan number encountered: M2" & vbCrLf & "1,M2,100,1,20260401,12580,24,003,7022.00,1,0000,2,", File.ReadAllText(log))
+        Dim notepad As Process = Nothing
+        Pump(Function()
+                 notepad = Process.GetProcesses.FirstOrDefault(Function(p) File.Exists("/proc/" & p.Id & "/cmdline") AndAlso File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("notepad.exe" & vbNullChar & log))
+                 Return notepad IsNot Nothing
+             End Function, 10)
+        Assert.NotNull(notepad)
+        notepad.Kill()
+        Assert.Equal(0, Unanswered)
     End Sub
 
 End Class

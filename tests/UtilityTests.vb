@@ -82,6 +82,7 @@ Public Class UtilityTests
 
     ''' <summary>A start of the program: the options read again, a new main window.</summary>
     Private Shared Function Restart() As CRA.frmMain
+        ' The value in memory is turned over, so that only the file can give the right one.
         blnBranch = Not blnBranch
         GetType(classDESApp).GetMethod("LoadOptions", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
         Return ShowMainWindow()
@@ -124,7 +125,7 @@ Public Class UtilityTests
     Public Sub PrinterSetupTakesAnotherPrinter()
         Dim main As CRA.frmMain = ShowMainWindow()
         Dim picked As String = ""
-        ' The last printer listed is not the default one (PDF, PDF2), so SetDefaultPrinter, a Windows call, is made.
+        ' The last printer listed is picked: when it is not the default one, SetDefaultPrinter, a Windows call, is made.
         Answer(New Action(Of Form)(Sub(d As Form)
                                        Dim printers As ComboBox = d.Controls(0).Controls.OfType(Of ComboBox).Single
                                        printers.SelectedIndex = printers.Items.Count - 1
@@ -152,10 +153,15 @@ Public Class UtilityTests
     Public Sub UtilityStartsItsProgram(ByVal item As Integer, ByVal program As String)
         Dim main As CRA.frmMain = ShowMainWindow()
         ' The program runs from its own folder, where its stand-ins for the Windows programs are.
+        Dim here As String = Directory.GetCurrentDirectory
         Directory.SetCurrentDirectory(ProgramDir)
         program = program.Replace(" /", " " & Application.StartupPath & "/")
         Dim items() As ToolStripMenuItem = {main.ViewErrorLogToolStripMenuItem, main.EncryptionUtilityToolStripMenuItem}
-        items(item).PerformClick()
+        Try
+            items(item).PerformClick()
+        Finally
+            Directory.SetCurrentDirectory(here)
+        End Try
         Dim started As Process = Nothing
         Pump(Function()
                  started = Process.GetProcesses.FirstOrDefault(Function(p) ChildCommandLine(p).EndsWith(program))
