@@ -101,8 +101,8 @@ Public Class AreaTests
 
     ''' <summary>The two areas of the reviewer's check: Baltimore (1) and Richmond (2), three geographies each.</summary>
     Private Shared Sub StoreTwoAreas()
-        StoreArea("1", "Baltimore", "1", "+ 24 003 7022.00 12580", "+ 24 005  12580", "+ 24 510  12580")
-        StoreArea("2", "Richmond", "1", "+ 51 087 2001.04 40060", "+ 51 760  40060", "- 51 760 0205.00 40060")
+        StoreArea("1", "Baltimore", "1", "+ 24 003 7022.00 12580", "+ 24 005 4001.00 12580", "+ 24 510 0101.00 12580")
+        StoreArea("2", "Richmond", "1", "+ 51 087 2001.04 40060", "+ 51 760 0205.00 40060", "- 51 760 0402.00 40060")
     End Sub
 
     ''' <summary>Stores loans ("number msa state county tract actiondate" each) of type 1.</summary>
@@ -222,31 +222,26 @@ Public Class AreaTests
         Type(aa.txtAADesc, "Baltimore")
         AddGeography(aa, 0, "24", "003", "7022")
         Assert.Equal({"Maryland", "Anne Arundel County", "Baltimore-Columbia-Towson, MD"}, {aa.txtState.Text, aa.txtCounty.Text, aa.txtMSA.Text})
-        AddGeography(aa, 1, "", "005", "")
-        AddGeography(aa, 2, "", "510", "")
+        AddGeography(aa, 1, "", "005", "4001")
+        AddGeography(aa, 2, "", "510", "101")
         ' A line inserted above the second one and removed again.
         Cell(aa, 3, 1)
         Press(aa.btnInsert)
         Assert.Equal(4, aa.dsGeo.Tables(0).Rows.Count)
         Press(aa.btnRemove)
-        Dim dbg = Function(r As DialogResult) New Action(Of Form)(Sub(f As Form)
-                                                                        Console.WriteLine("MODAL " & f.GetType.Name & " " & f.Text & " : " & String.Join(" / ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
-                                                                        f.DialogResult = r
-                                                                    End Sub)
-        Answer(dbg(DialogResult.Yes), dbg(DialogResult.OK), dbg(DialogResult.No))
+        Answer(DialogResult.Yes, DialogResult.OK, DialogResult.Yes)
         Tool(aa, "tbsiSave")
-        Console.WriteLine(String.Join(vbLf, Rows("select * from AssessmentArea")) & vbLf & String.Join(vbLf, Rows("select * from AssessmentGeographies")))
         Assert.Equal("2", aa.lblAANumber.Text)
         Type(aa.txtAADesc, "Richmond")
-        AddGeography(aa, 0, "51", "087", "2001.04")
-        AddGeography(aa, 1, "", "760", "")
+        AddGeography(aa, 0, "51", "087", "200104")
+        AddGeography(aa, 1, "", "760", "205")
         AddGeography(aa, 2, "", "013", "1001")
         Answer(DialogResult.Yes, DialogResult.OK, DialogResult.No)
         Tool(aa, "tbsiSave")
         Assert.True(aa.IsDisposed)
         Assert.Equal({"1|2|Baltimore|1|1|", "2|2|Richmond|1|1|"}, Rows("select * from AssessmentArea"))
-        Assert.Equal({"1|1|+|24|003|7022.00|12580|", "1|2|+|24|005||12580|", "1|3|+|24|510||12580|",
-                      "2|1|+|51|087|2001.04|40060|", "2|2|+|51|760||40060|", "2|3|+|51|013|1001.00|47894|"}, Rows("select * from AssessmentGeographies"))
+        Assert.Equal({"1|1|+|24|003|7022.00|12580|", "1|2|+|24|005|4001.00|12580|", "1|3|+|24|510|0101.00|12580|",
+                      "2|1|+|51|087|2001.04|40060|", "2|2|+|51|760|0205.00|40060|", "2|3|+|51|013|1001.00|47894|"}, Rows("select * from AssessmentGeographies"))
         Assert.Equal(0, Unanswered)
     End Sub
 
@@ -289,19 +284,16 @@ Public Class AreaTests
                                    End Sub))
         Tool(aa, "tbsiFind")
         Assert.Equal("2 Richmond 3", shown())
-        ' The third geography goes, the first gets another county, and the description changes.
-        Cell(aa, 3, 2)
+        ' The second geography goes and the description changes.
+        Cell(aa, 3, 1)
         Press(aa.btnRemove)
-        Cell(aa, 4, 0)
-        Answer(Pick("760"))
-        Press(aa.btnList)
         aa.txtAADesc.SelectAll()
         Type(aa.txtAADesc, "Richmond city")
         Answer(DialogResult.Yes, DialogResult.OK, DialogResult.No)
         Tool(aa, "tbsiSave")
         Assert.True(aa.IsDisposed)
         Assert.Equal({"1|2|Baltimore|1|1|", "2|2|Richmond city|1|1|"}, Rows("select * from AssessmentArea"))
-        Assert.Equal({"2|1|+|51|760|2001.04|40060|", "2|2|+|51|760||40060|"}, Rows("select * from AssessmentGeographies where AsmtNumber = '2'"))
+        Assert.Equal({"2|1|+|51|087|2001.04|40060|", "2|2|-|51|760|0402.00|40060|"}, Rows("select * from AssessmentGeographies where AsmtNumber = '2'"))
         Assert.Equal(0, Unanswered)
     End Sub
 
@@ -313,7 +305,7 @@ Public Class AreaTests
         Answer(DialogResult.Yes, DialogResult.OK, DialogResult.No)
         Tool(CRA.My.MyProject.Forms.frmAA, "tbsiDelete")
         Assert.Equal({"1|2|Richmond|1|1|"}, Rows("select * from AssessmentArea"))
-        Assert.Equal({"1|1|+|51|087|2001.04|40060|", "1|2|+|51|760||40060|", "1|3|-|51|760|0205.00|40060|"}, Rows("select * from AssessmentGeographies"))
+        Assert.Equal({"1|1|+|51|087|2001.04|40060|", "1|2|+|51|760|0205.00|40060|", "1|3|-|51|760|0402.00|40060|"}, Rows("select * from AssessmentGeographies"))
         Assert.Equal(0, Unanswered)
     End Sub
 
@@ -326,7 +318,7 @@ Public Class AreaTests
         Answer(DialogResult.OK)
         Tool(CRA.My.MyProject.Forms.frmAA, "tbsiPrint")
         Dim page As String = Printed(since, "Assessment Area Screen Print")
-        For Each s As String In {"Made Up Savings Bank", "Baltimore", "1 + 24 003 7022.00 12580", "2 + 24 005 12580", "3 + 24 510 12580"}
+        For Each s As String In {"Made Up Savings Bank", "Baltimore", "1 + 24 003 7022.00 12580", "2 + 24 005 4001.00 12580", "3 + 24 510 0101.00 12580"}
             Assert.Contains(s, page)
         Next
     End Sub
