@@ -50,25 +50,32 @@ Public Class frmLTBase
     End Sub
 
     ''' <summary>
-    ''' Mono's DataGridView bound to a DataSet and a DataMember shows a blank row that belongs to no
-    ''' record (and it clears DataMember when DataSource changes); bound to the member table itself,
-    ''' it shows only the records. The screens bind their grids in Load and again later.
+    ''' The screens' grids (the geography list) rely on Windows' DataGridView in four ways where
+    ''' Mono's differs; under Mono (known by a field only its grid has) each grid is mended here:
+    ''' bound to a DataSet and a DataMember, it shows a blank line of no record (and it clears
+    ''' DataMember when DataSource changes), so it is bound to the member table itself; it adds
+    ''' records as soon as the line for a new record is entered, so that line is marked as being
+    ''' edited; it raises no CellLeave when it loses the focus; and it stores the editor's text at
+    ''' the end of an edit even after the screen has set the cell, so the editor is given the value.
     ''' </summary>
+    Private Shared ReadOnly newRowEditing As Reflection.FieldInfo = GetType(DataGridView).GetField("new_row_editing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
         MyBase.OnLoad(e)
-        If Not IsDisposed Then BindGridsToTables(Me)
+        If newRowEditing IsNot Nothing AndAlso Not IsDisposed Then MendGrids(Me)
     End Sub
 
-    Private Sub BindGridsToTables(ByVal parent As Control)
+    Private Sub MendGrids(ByVal parent As Control)
         For Each c As Control In parent.Controls
-            If TypeOf c Is DataGridView Then
-                AddHandler CType(c, DataGridView).DataMemberChanged, AddressOf BindToTable
-                AddHandler CType(c, DataGridView).CurrentCellChanged, AddressOf KeepNewRow
-                AddHandler CType(c, DataGridView).Leave, AddressOf LeaveCell
-                AddHandler CType(c, DataGridView).CellValueChanged, AddressOf ShowValueInEditor
-                BindToTable(c, EventArgs.Empty)
+            Dim grid As DataGridView = TryCast(c, DataGridView)
+            If grid IsNot Nothing Then
+                AddHandler grid.DataMemberChanged, AddressOf BindToTable
+                AddHandler grid.CurrentCellChanged, AddressOf KeepNewRow
+                AddHandler grid.Leave, AddressOf LeaveCell
+                AddHandler grid.CellValueChanged, AddressOf ShowValueInEditor
+                BindToTable(grid, EventArgs.Empty)
             End If
-            BindGridsToTables(c)
+            MendGrids(c)
         Next
     End Sub
 
@@ -77,36 +84,21 @@ Public Class frmLTBase
         If TypeOf grid.DataSource Is DataSet AndAlso grid.DataMember <> "" Then grid.DataSource = CType(grid.DataSource, DataSet).Tables(grid.DataMember)
     End Sub
 
-    ''' <summary>
-    ''' Mono's DataGridView adds records to its source as soon as the line for a new record is
-    ''' entered, where Windows waits for the user to type there; marked as being edited, the line
-    ''' stays the line for a new record. (The mark is a field of Mono's grid only.)
-    ''' </summary>
-    Private Shared ReadOnly newRowEditing As Reflection.FieldInfo = GetType(DataGridView).GetField("new_row_editing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-
     Private Sub KeepNewRow(ByVal sender As Object, ByVal e As EventArgs)
         Dim grid As DataGridView = CType(sender, DataGridView)
-        If newRowEditing IsNot Nothing AndAlso grid.CurrentRow IsNot Nothing AndAlso grid.CurrentRow.IsNewRow Then newRowEditing.SetValue(grid, True)
+        If grid.CurrentRow IsNot Nothing AndAlso grid.CurrentRow.IsNewRow Then newRowEditing.SetValue(grid, True)
     End Sub
 
-    ''' <summary>
-    ''' Windows raises CellLeave for the current cell when the grid loses the focus, so a button
-    ''' clicked next knows the cell; Mono's grid does not.
-    ''' </summary>
     Private Sub LeaveCell(ByVal sender As Object, ByVal e As EventArgs)
         Dim grid As DataGridView = CType(sender, DataGridView)
-        If newRowEditing IsNot Nothing AndAlso grid.CurrentCell IsNot Nothing Then
+        If grid.CurrentCell IsNot Nothing Then
             GetType(DataGridView).GetMethod("OnCellLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, New Object() {New DataGridViewCellEventArgs(grid.CurrentCell.ColumnIndex, grid.CurrentCell.RowIndex)})
         End If
     End Sub
 
-    ''' <summary>
-    ''' Mono's grid stores the editor's text when an edit ends, even after the screen has set the
-    ''' cell being edited (Windows keeps that value); the editor is given the value.
-    ''' </summary>
     Private Sub ShowValueInEditor(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
         Dim grid As DataGridView = CType(sender, DataGridView)
-        If newRowEditing IsNot Nothing AndAlso grid.IsCurrentCellInEditMode AndAlso grid.CurrentCellAddress = New Point(e.ColumnIndex, e.RowIndex) Then
+        If grid.IsCurrentCellInEditMode AndAlso grid.CurrentCellAddress = New Point(e.ColumnIndex, e.RowIndex) Then
             grid.EditingControl.Text = Convert.ToString(grid.CurrentCell.Value)
         End If
     End Sub

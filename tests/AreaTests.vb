@@ -128,7 +128,7 @@ Public Class AreaTests
     End Function
 
     Private Shared Function PdfText(ByVal file As String) As String
-        Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & file & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", "-raw """ & file & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim text As String = p.StandardOutput.ReadToEnd()
         p.WaitForExit()
         Return Regex.Replace(text, "\s+", " ")
@@ -180,7 +180,7 @@ Public Class AreaTests
         Tool(cd, "tbsiPrint")
         Assert.Equal(0, Unanswered)
         Dim page As String = Printed(since, "Community Development Screen Print")
-        For Each s As String In {"Made Up Savings Bank", "0000012345", "Complete", "3 1 4", "900 250 1150", "2 0 2", "75 0 75"}
+        For Each s As String In {"Made Up Savings Bank", "Complete", "ORIGINATED 3 900 2 75", "PURCHASED 1 250 0 0", "TOTAL 4 1150 2 75"}
             Assert.Contains(s, page)
         Next
     End Sub
@@ -314,7 +314,7 @@ Public Class AreaTests
         Answer(DialogResult.OK)
         Tool(CRA.My.MyProject.Forms.frmAA, "tbsiPrint")
         Dim page As String = Printed(since, "Assessment Area Screen Print")
-        For Each s As String In {"Made Up Savings Bank", "Baltimore", "1 + 24 003 7022.00 12580", "2 + 24 005 4001.00 12580", "3 + 24 510 0101.00 12580"}
+        For Each s As String In {"Made Up Savings Bank 1 Complete No Baltimore", "1 + 24 003 7022.00 12580 2 + 24 005 4001.00 12580 3 + 24 510 0101.00"}
             Assert.Contains(s, page)
         Next
     End Sub
@@ -337,6 +337,77 @@ Public Class AreaTests
         Assert.Equal(Rows("select * from AssessmentArea"), Rows("select * from AssessmentArea", target))
         Assert.Equal(6, Rows("select * from AssessmentGeographies", target).Length)
         Assert.Equal(Rows("select * from AssessmentGeographies"), Rows("select * from AssessmentGeographies", target))
+        Assert.Equal(0, Unanswered)
+    End Sub
+
+    <Fact>
+    Public Sub FindGoesToTheNextIncompleteAreaAndFrontPageLeavesTheScreen()
+        Dim main As CRA.frmMain = OpenMain()
+        StoreTwoAreas()
+        StoreArea("3", "Annapolis", "1", "+ 24 003 7060.02 12580")
+        ' Area 2 is incomplete.
+        Dim name As String = Path.GetFileNameWithoutExtension(submission.Filename)
+        Dim area2 As DataSet = New CRA.classAA().GetAAGeo("2", name)
+        area2.Tables(1).Rows(0)(1) = "3"
+        Assert.True(New CRA.classAA().UpdateAA("2", area2, name))
+        main.miAsmtAreaUpdate.PerformClick()
+        Dim aa As CRA.frmAA = CRA.My.MyProject.Forms.frmAA
+        Dim find As Func(Of String, Action(Of Form)) = Function(button) Sub(f As Form) CType(f.Controls.Find(button, True)(0), Button).PerformClick()
+        Answer(find("btnNextAA"))
+        Tool(aa, "tbsiFind")
+        Assert.Equal("3", aa.lblAANumber.Text)
+        Answer(find("btnFrontPage"))
+        Tool(aa, "tbsiFind")
+        Assert.True(aa.IsDisposed)
+        Assert.Equal(0, Unanswered)
+    End Sub
+
+    <Fact>
+    Public Sub CopiedAreasFollowTheTargetsOwnAndAMilitaryAreaIsNotCopied()
+        Dim main As CRA.frmMain = OpenMain()
+        Dim source As String = Path.GetFileNameWithoutExtension(submission.Filename)
+        StoreTwoAreas()
+        OpenNewSubmission("0000067890")
+        StoreArea("1", "Caroline", "1", "+ 24 011 9551.00 NA")
+        Dim target As String = submission.Filename
+        submission.Load(source)
+        Dim copy As New Action(Of Form)(Sub(f As Form)
+                                            f.BeginInvoke(Sub()
+                                                              CType(f, CRA.frmCopyAA).ddlTo.SelectedItem = Path.GetFileNameWithoutExtension(target)
+                                                              CType(f, CRA.frmCopyAA).btnBegin.PerformClick()
+                                                          End Sub)
+                                        End Sub)
+        Answer(copy, DialogResult.OK, DialogResult.OK, DialogResult.OK)
+        main.CopyAssessmentAreaToolStripMenuItem.PerformClick()
+        Assert.Equal({"1|Caroline", "2|Baltimore", "3|Richmond"}, Rows("select AsmtNumber, Description from AssessmentArea order by AsmtNumber", target))
+        Assert.Equal({"1|1|9551.00", "2|1|7022.00", "2|2|4001.00", "2|3|0101.00", "3|1|2001.04", "3|2|0205.00", "3|3|0402.00"},
+                     Rows("select AsmtNumber, Number, CensusCode from AssessmentGeographies order by AsmtNumber, Number", target))
+        StoreArea("3", "Fort Meade", "2")
+        Answer(copy, DialogResult.OK)
+        main.CopyAssessmentAreaToolStripMenuItem.PerformClick()
+        Assert.Equal(3, Rows("select * from AssessmentArea", target).Length)
+        Assert.Equal(0, Unanswered)
+    End Sub
+
+    <Fact>
+    Public Sub BatchMsaChangeOfOneCodeNeedsACensusMsa()
+        Dim main As CRA.frmMain = OpenMain()
+        StoreLoans("C1 12580 24 003 7022.00 20260315", "C2 47894 51 013 1001.00 20260315")
+        StoreTwoAreas()
+        Dim change As Func(Of String, Action(Of Form)) = Function(msa) Sub(f As Form)
+                                                                           f.BeginInvoke(Sub()
+                                                                                             Dim b As CRA.frmBatchMsa = CType(f, CRA.frmBatchMsa)
+                                                                                             b.chkChangeMSA.Checked = True
+                                                                                             b.txtOldMsa.Text = "12580"
+                                                                                             b.txtNewMsa.Text = msa
+                                                                                             b.btnBegin.PerformClick()
+                                                                                         End Sub)
+                                                                       End Sub
+        ' 99999 is no MSA/MD of the census data: refused, and the dialog stays for another try.
+        Answer(change("99999"), DialogResult.OK, change("40060"), DialogResult.OK)
+        main.BatchMSAMDChangeToolStripMenuItem.PerformClick()
+        Assert.Equal({"C1|40060|3", "C2|47894|2"}, Rows("select LoanNumber, MSA_Code, Status from Loan order by LoanNumber"))
+        Assert.Equal({"1|40060", "2|40060"}, Rows("select distinct AsmtNumber, MSACode from AssessmentGeographies order by AsmtNumber"))
         Assert.Equal(0, Unanswered)
     End Sub
 

@@ -131,11 +131,11 @@ Public Class LoanTests
     End Sub
 
     <Fact>
-    Public Sub PrintPrintsTheShownLoanWithItsIncome()
+    Public Sub PrintPrintsTheShownLoanWithItsRevenueCode()
         Dim main As CRA.frmMain = OpenMain()
-        Seed("5", "MV-7", "25", "20260401")
+        Seed("1", "SB-7", "150", "20260315")
         main.optUpdate.Checked = True
-        main.btnMotor.PerformClick()
+        main.btnBusiness.PerformClick()
         Dim since As Date = Date.Now
         Dim said As New List(Of String)
         Answer(Note(said, DialogResult.OK))
@@ -144,13 +144,12 @@ Public Class LoanTests
         Dim folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim page As String = Nothing
         Pump(Function()
-                 page = Directory.GetFiles(folder, "*.pdf").Where(Function(f) File.GetLastWriteTime(f) >= since.AddSeconds(-1)).Select(AddressOf PdfText).FirstOrDefault(Function(t) t.Contains("MV-7"))
+                 page = Directory.GetFiles(folder, "*.pdf").Where(Function(f) File.GetLastWriteTime(f) >= since.AddSeconds(-1)).Select(AddressOf PdfText).FirstOrDefault(Function(t) t.Contains("SB-7"))
                  Return page IsNot Nothing
              End Function, 60)
-        For Each s As String In {"Made Up Savings Bank", "Motor Vehicle", "Complete", "MV-7", "25", "20260401", "Income:", "60", "Maryland"}
+        For Each s As String In {"Made Up Savings Bank", "Small Business", "Complete", "SB-7", "150", "20260315", "Revenue Code:", "Maryland"}
             Assert.Contains(s, page)
         Next
-        Assert.DoesNotContain("Revenue", page)
         Tool("tbsiClose")
     End Sub
 

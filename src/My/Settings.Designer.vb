@@ -46,7 +46,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://www.obrivo.gov/software/software/DES.txt")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8731/DES.txt")>  _
         Public Property VersionURL() As String
             Get
                 Return CType(Me("VersionURL"),String)
