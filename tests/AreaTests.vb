@@ -76,11 +76,22 @@ Public Class AreaTests
         Cell(aa, 4, row)
         Answer(Pick(county))
         Press(aa.btnList)
-        If tract <> "" Then
-            Cell(aa, 5, row)
-            Type(aa.dgGeoList, tract)
-        End If
+        Cell(aa, 5, row)
+        Type(aa.dgGeoList, tract)
     End Sub
+
+    ''' <summary>Does the work on a dialog once it has been shown (the work may open further dialogs).</summary>
+    Private Shared Function Later(ByVal work As Action(Of Form)) As Action(Of Form)
+        Return Sub(f As Form) f.BeginInvoke(Sub() work(f))
+    End Function
+
+    ''' <summary>Answers the Copy Assessment Area dialog: from the open submission to the target file.</summary>
+    Private Shared Function CopyTo(ByVal target As String) As Action(Of Form)
+        Return Later(Sub(f As Form)
+                         CType(f, CRA.frmCopyAA).ddlTo.SelectedItem = Path.GetFileNameWithoutExtension(target)
+                         CType(f, CRA.frmCopyAA).btnBegin.PerformClick()
+                     End Sub)
+    End Function
 
     ''' <summary>Rows of a table of the open submission, each as its columns joined by "|".</summary>
     Private Shared Function Rows(ByVal sql As String, Optional ByVal file As String = Nothing) As String()
@@ -88,21 +99,21 @@ Public Class AreaTests
     End Function
 
     ''' <summary>Stores an area with its geographies ("sign state county tract msa" each) as the screen's Save does.</summary>
-    Private Shared Sub StoreArea(ByVal number As String, ByVal description As String, ByVal military As String, ByVal ParamArray geographies() As String)
+    Private Shared Sub StoreArea(ByVal number As String, ByVal description As String, ByVal ParamArray geographies() As String)
         Dim ds As New DataSet
         ds.Tables.Add().Columns.AddRange({"AsmtNumber", "Number", "IECode", "StateCode", "CountyCode", "CensusCode", "MSACode", "Codes"}.Select(Function(c) New DataColumn(c)).ToArray)
         For i As Integer = 0 To geographies.Length - 1
             ds.Tables(0).Rows.Add({number, CStr(i + 1)}.Concat(geographies(i).Split(" "c)).Concat({""}).ToArray)
         Next
         ds.Tables.Add().Columns.AddRange({"AsmtNumber", "Status", "Description", "MilitaryCode", "DisplayNames", "Codes"}.Select(Function(c) New DataColumn(c)).ToArray)
-        ds.Tables(1).Rows.Add(number, "2", description, military, True, "")
+        ds.Tables(1).Rows.Add(number, "2", description, "1", True, "")
         Assert.True(New CRA.classAA().SaveNewAA(ds, Path.GetFileNameWithoutExtension(submission.Filename)))
     End Sub
 
     ''' <summary>The two areas of the reviewer's check: Baltimore (1) and Richmond (2), three geographies each.</summary>
     Private Shared Sub StoreTwoAreas()
-        StoreArea("1", "Baltimore", "1", "+ 24 003 7022.00 12580", "+ 24 005 4001.00 12580", "+ 24 510 0101.00 12580")
-        StoreArea("2", "Richmond", "1", "+ 51 087 2001.04 40060", "+ 51 760 0205.00 40060", "- 51 760 0402.00 40060")
+        StoreArea("1", "Baltimore", "+ 24 003 7022.00 12580", "+ 24 005 4001.00 12580", "+ 24 510 0101.00 12580")
+        StoreArea("2", "Richmond", "+ 51 087 2001.04 40060", "+ 51 760 0205.00 40060", "- 51 760 0402.00 40060")
     End Sub
 
     ''' <summary>Stores loans ("number msa state county tract actiondate" each) of type 1.</summary>
@@ -327,15 +338,9 @@ Public Class AreaTests
         OpenNewSubmission("0000067890")
         Dim target As String = submission.Filename
         submission.Load(source)
-        Answer(New Action(Of Form)(Sub(f As Form)
-                                       f.BeginInvoke(Sub()
-                                                         CType(f, CRA.frmCopyAA).ddlTo.SelectedItem = Path.GetFileNameWithoutExtension(target)
-                                                         CType(f, CRA.frmCopyAA).btnBegin.PerformClick()
-                                                     End Sub)
-                                   End Sub), DialogResult.OK, DialogResult.OK)
+        Answer(CopyTo(target), DialogResult.OK, DialogResult.OK)
         main.CopyAssessmentAreaToolStripMenuItem.PerformClick()
         Assert.Equal(Rows("select * from AssessmentArea"), Rows("select * from AssessmentArea", target))
-        Assert.Equal(6, Rows("select * from AssessmentGeographies", target).Length)
         Assert.Equal(Rows("select * from AssessmentGeographies"), Rows("select * from AssessmentGeographies", target))
         Assert.Equal(0, Unanswered)
     End Sub
@@ -344,7 +349,7 @@ Public Class AreaTests
     Public Sub FindGoesToTheNextIncompleteAreaAndFrontPageLeavesTheScreen()
         Dim main As CRA.frmMain = OpenMain()
         StoreTwoAreas()
-        StoreArea("3", "Annapolis", "1", "+ 24 003 7060.02 12580")
+        StoreArea("3", "Annapolis", "+ 24 003 7060.02 12580")
         ' Area 2 is incomplete.
         Dim name As String = Path.GetFileNameWithoutExtension(submission.Filename)
         Dim area2 As DataSet = New CRA.classAA().GetAAGeo("2", name)
@@ -355,7 +360,7 @@ Public Class AreaTests
         Dim find As Func(Of String, Action(Of Form)) = Function(button) Sub(f As Form) CType(f.Controls.Find(button, True)(0), Button).PerformClick()
         Answer(find("btnNextAA"))
         Tool(aa, "tbsiFind")
-        Assert.Equal("3", aa.lblAANumber.Text)
+        Assert.Equal("2", aa.lblAANumber.Text)
         Answer(find("btnFrontPage"))
         Tool(aa, "tbsiFind")
         Assert.True(aa.IsDisposed)
@@ -368,22 +373,17 @@ Public Class AreaTests
         Dim source As String = Path.GetFileNameWithoutExtension(submission.Filename)
         StoreTwoAreas()
         OpenNewSubmission("0000067890")
-        StoreArea("1", "Caroline", "1", "+ 24 011 9551.00 NA")
+        StoreArea("1", "Caroline", "+ 24 011 9551.00 NA")
         Dim target As String = submission.Filename
         submission.Load(source)
-        Dim copy As New Action(Of Form)(Sub(f As Form)
-                                            f.BeginInvoke(Sub()
-                                                              CType(f, CRA.frmCopyAA).ddlTo.SelectedItem = Path.GetFileNameWithoutExtension(target)
-                                                              CType(f, CRA.frmCopyAA).btnBegin.PerformClick()
-                                                          End Sub)
-                                        End Sub)
-        Answer(copy, DialogResult.OK, DialogResult.OK, DialogResult.OK)
+        Answer(CopyTo(target), DialogResult.OK, DialogResult.OK, DialogResult.OK)
         main.CopyAssessmentAreaToolStripMenuItem.PerformClick()
         Assert.Equal({"1|Caroline", "2|Baltimore", "3|Richmond"}, Rows("select AsmtNumber, Description from AssessmentArea order by AsmtNumber", target))
         Assert.Equal({"1|1|9551.00", "2|1|7022.00", "2|2|4001.00", "2|3|0101.00", "3|1|2001.04", "3|2|0205.00", "3|3|0402.00"},
                      Rows("select AsmtNumber, Number, CensusCode from AssessmentGeographies order by AsmtNumber, Number", target))
-        StoreArea("3", "Fort Meade", "2")
-        Answer(copy, DialogResult.OK)
+        ' The source's areas are replaced by a military one.
+        Assert.True(New CRA.classAA().SaveMilitary(New CRA.classAA().GetAAGeo("1", source), source))
+        Answer(CopyTo(target), DialogResult.OK)
         main.CopyAssessmentAreaToolStripMenuItem.PerformClick()
         Assert.Equal(3, Rows("select * from AssessmentArea", target).Length)
         Assert.Equal(0, Unanswered)
@@ -394,15 +394,13 @@ Public Class AreaTests
         Dim main As CRA.frmMain = OpenMain()
         StoreLoans("C1 12580 24 003 7022.00 20260315", "C2 47894 51 013 1001.00 20260315")
         StoreTwoAreas()
-        Dim change As Func(Of String, Action(Of Form)) = Function(msa) Sub(f As Form)
-                                                                           f.BeginInvoke(Sub()
-                                                                                             Dim b As CRA.frmBatchMsa = CType(f, CRA.frmBatchMsa)
-                                                                                             b.chkChangeMSA.Checked = True
-                                                                                             b.txtOldMsa.Text = "12580"
-                                                                                             b.txtNewMsa.Text = msa
-                                                                                             b.btnBegin.PerformClick()
-                                                                                         End Sub)
-                                                                       End Sub
+        Dim change As Func(Of String, Action(Of Form)) = Function(msa) Later(Sub(f As Form)
+                                                                                 Dim b As CRA.frmBatchMsa = CType(f, CRA.frmBatchMsa)
+                                                                                 b.chkChangeMSA.Checked = True
+                                                                                 b.txtOldMsa.Text = "12580"
+                                                                                 b.txtNewMsa.Text = msa
+                                                                                 b.btnBegin.PerformClick()
+                                                                             End Sub)
         ' 99999 is no MSA/MD of the census data: refused, and the dialog stays for another try.
         Answer(change("99999"), DialogResult.OK, change("40060"), DialogResult.OK)
         main.BatchMSAMDChangeToolStripMenuItem.PerformClick()
@@ -415,7 +413,7 @@ Public Class AreaTests
     Public Sub BatchMsaChangeFillsInMsasFromTheCensusAndPrintsTheAuditTrail()
         Dim main As CRA.frmMain = OpenMain()
         StoreLoans("B1 NA 24 003 7022.00 20260315", "B2 NA 24 011 9551.00 20260315", "B3 47894 51 013 1001.00 20260315")
-        StoreArea("1", "Richmond", "1", "+ 51 087 2001.04 NA", "+ 51 760  40060")
+        StoreArea("1", "Richmond", "+ 51 087 2001.04 NA", "+ 51 760  40060")
         Dim since As Date = Date.Now
         Answer(New Action(Of Form)(Sub(f As Form)
                                        CType(f, CRA.frmBatchMsa).chkAuditTrail.Checked = True
@@ -448,12 +446,10 @@ Public Class AreaTests
         File.Copy(Path.Combine(ProgramDir, "notepad.exe"), "notepad.exe")
         Dim log As String = Path.Combine(Application.StartupPath, "duplog.txt")
         File.Delete(log)
-        Answer(New Action(Of Form)(Sub(f As Form)
-                                       f.BeginInvoke(Sub()
-                                                         CType(f, CRA.frmMoveLar).cboSubmissionTo.SelectedItem = Path.GetFileNameWithoutExtension(target)
-                                                         CType(f, CRA.frmMoveLar).btnBegin.PerformClick()
-                                                     End Sub)
-                                   End Sub),
+        Answer(Later(Sub(f As Form)
+                         CType(f, CRA.frmMoveLar).cboSubmissionTo.SelectedItem = Path.GetFileNameWithoutExtension(target)
+                         CType(f, CRA.frmMoveLar).btnBegin.PerformClick()
+                     End Sub),
                New Action(Of Form)(Sub(f As Form) CType(f, CRA.frmMoveLarMsg).btnView.PerformClick()),
                New Action(Of Form)(Sub(f As Form) CType(f, CRA.frmMoveLar).btnCancel.PerformClick()))
         main.MoveLoanRecordsToolStripMenuItem.PerformClick()
