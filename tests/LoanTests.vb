@@ -57,11 +57,10 @@ Public Class LoanTests
         Return Application.OpenForms.OfType(Of CRA.frmLoan).All(Function(f) f.IsDisposed)
     End Function
 
-    Private Shared Function Click(ByVal f As Form, ByVal name As String) As Control
-        Dim c As Control = f.Controls.Find(name, True)(0)
-        CType(c, Object).PerformClick()
-        Return c
-    End Function
+    ''' <summary>Clicks a button of a dialog.</summary>
+    Private Shared Sub Click(ByVal f As Form, ByVal name As String)
+        CType(f.Controls.Find(name, True)(0), Button).PerformClick()
+    End Sub
 
     <Fact>
     Public Sub AddStoresSmallBusinessAndMotorVehicleLoansAndFlagsAnEmptyAmount()
