@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Text.RegularExpressions
 Imports COMMON
 
 ''' <summary>
@@ -7,14 +6,6 @@ Imports COMMON
 ''' between submissions (issue 11), each through the main window's menu and the program's screens.
 ''' </summary>
 Public Class AreaTests
-
-    ''' <summary>The main window with the made-up bank's submission open.</summary>
-    Private Shared Function OpenMain() As CRA.frmMain
-        NewWorkFolder()
-        Dim main As CRA.frmMain = ShowMainWindow()
-        OpenNewSubmission()
-        Return main
-    End Function
 
     ''' <summary>Types the text into a control key by key, as the keyboard does (key down, then the character).</summary>
     Private Shared Sub Type(ByVal c As Control, ByVal text As String)
@@ -126,25 +117,6 @@ Public Class AreaTests
         Next
     End Sub
 
-    ''' <summary>The text of the first PDF the PDF printer writes from <paramref name="since"/> on that holds the text, white space collapsed.</summary>
-    Private Shared Function Printed(ByVal since As Date, ByVal text As String) As String
-        Dim folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim found As String = Nothing
-        Pump(Function()
-                 found = If(Directory.Exists(folder), Directory.GetFiles(folder, "*.pdf").Where(Function(f) File.GetLastWriteTime(f) >= since.AddSeconds(-1)).Select(AddressOf PdfText).FirstOrDefault(Function(t) t.Contains(text)), Nothing)
-                 Return found IsNot Nothing
-             End Function, 60)
-        Assert.NotNull(found)
-        Return found
-    End Function
-
-    Private Shared Function PdfText(ByVal file As String) As String
-        Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", "-raw """ & file & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim text As String = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return Regex.Replace(text, "\s+", " ")
-    End Function
-
     <Fact>
     Public Sub CommunityDevelopmentRecordIsAddedWithItsTotalsThenUpdatedAndDeleted()
         Dim main As CRA.frmMain = OpenMain()
@@ -184,13 +156,13 @@ Public Class AreaTests
         Assert.True(submission.NewCommDevLoan(stored))
         main.miCommDevUpdate.PerformClick()
         Dim cd As CRA.frmCDloan = CRA.My.MyProject.Forms.frmCDloan
-        Dim since As Date = Date.Now
+        Dim since As Date = Date.Now.AddSeconds(-1)
         ' The record is complete, and it is printed.
         Answer(DialogResult.OK, DialogResult.OK)
         Tool(cd, "tbsiEdit")
         Tool(cd, "tbsiPrint")
         Assert.Equal(0, Unanswered)
-        Dim page As String = Printed(since, "Community Development Screen Print")
+        Dim page As String = Printed(since, "Community Development Screen Print", "-raw")
         For Each s As String In {"Made Up Savings Bank", "Complete", "ORIGINATED 3 900 2 75", "PURCHASED 1 250 0 0", "TOTAL 4 1150 2 75"}
             Assert.Contains(s, page)
         Next
@@ -321,10 +293,10 @@ Public Class AreaTests
         Dim main As CRA.frmMain = OpenMain()
         StoreTwoAreas()
         main.miAsmtAreaUpdate.PerformClick()
-        Dim since As Date = Date.Now
+        Dim since As Date = Date.Now.AddSeconds(-1)
         Answer(DialogResult.OK)
         Tool(CRA.My.MyProject.Forms.frmAA, "tbsiPrint")
-        Dim page As String = Printed(since, "Assessment Area Screen Print")
+        Dim page As String = Printed(since, "Assessment Area Screen Print", "-raw")
         For Each s As String In {"Made Up Savings Bank 1 Complete No Baltimore", "1 + 24 003 7022.00 12580 2 + 24 005 4001.00 12580 3 + 24 510 0101.00"}
             Assert.Contains(s, page)
         Next
@@ -414,7 +386,7 @@ Public Class AreaTests
         Dim main As CRA.frmMain = OpenMain()
         StoreLoans("B1 NA 24 003 7022.00 20260315", "B2 NA 24 011 9551.00 20260315", "B3 47894 51 013 1001.00 20260315")
         StoreArea("1", "Richmond", "+ 51 087 2001.04 NA", "+ 51 760  40060")
-        Dim since As Date = Date.Now
+        Dim since As Date = Date.Now.AddSeconds(-1)
         Answer(New Action(Of Form)(Sub(f As Form)
                                        CType(f, CRA.frmBatchMsa).chkAuditTrail.Checked = True
                                        CType(f, CRA.frmBatchMsa).btnBegin.PerformClick()
@@ -422,7 +394,7 @@ Public Class AreaTests
         main.BatchMSAMDChangeToolStripMenuItem.PerformClick()
         Assert.Equal({"B1|12580|3", "B2|NA|2", "B3|47894|2"}, Rows("select LoanNumber, MSA_Code, Status from Loan order by LoanNumber"))
         Assert.Equal({"1|40060", "2|40060"}, Rows("select Number, MSACode from AssessmentGeographies"))
-        Dim trail As String = Printed(since, "CHANGED LAR RECORD: B1")
+        Dim trail As String = Printed(since, "CHANGED LAR RECORD: B1", "-raw")
         For Each s As String In {"Batch MSA/MD Change Audit Trail Report", "CHANGED LAR RECORD: B1 Previous MSA/MD Value = NA New MSA/MD Value = 12580",
                                  "CHANGED ASMT AREA/GEO RECORD # 1/1: Previous MSA/MD Value = NA New MSA/MD Value = 40060",
                                  "ASMT Records changed: 1", "LOAN Records found: 3", "LOAN Records changed: 1"}

@@ -1,4 +1,3 @@
-Imports System.Text.RegularExpressions
 Imports COMMON
 
 ''' <summary>
@@ -6,14 +5,6 @@ Imports COMMON
 ''' its embedded edit scripts give, with their messages; Batch Edit edits the whole submission.
 ''' </summary>
 Public Class EditTests
-
-    ''' <summary>The main window with the made-up bank's submission open.</summary>
-    Private Shared Function OpenMain() As CRA.frmMain
-        NewWorkFolder()
-        Dim main As CRA.frmMain = ShowMainWindow()
-        OpenNewSubmission()
-        Return main
-    End Function
 
     ''' <summary>A small business loan in a known tract, taken in the activity year unless a date is given.</summary>
     Private Shared Function NewLoan(ByVal number As String, ByVal actionType As String, Optional ByVal actionDate As String = Nothing) As CRA.classLoan
@@ -186,13 +177,9 @@ Public Class EditTests
         Assert.Equal({"1 V640, "}, rows("select Status, ValidityEditCodes from CommDevLoan"))
         Assert.Equal({"2", "2"}, rows("select Status from Transmittal union all select Status from AssessmentArea"))
         ' The report, printed by the CUPS PDF printer into the user's PDF folder.
-        Dim printed As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim printout As Func(Of String) = Function() If(Directory.Exists(printed), Directory.GetFiles(printed, "*.pdf").Where(Function(f) File.GetLastWriteTime(f) >= before) _
-            .Select(Function(f) Regex.Replace(Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & f & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd, "\s+", " ")) _
-            .FirstOrDefault(Function(t) t.Contains("BATCH EDIT STATUS REPORT")), Nothing)
-        Pump(Function() printout() IsNot Nothing, 60)
+        Dim printout As String = Printed(before, "BATCH EDIT STATUS REPORT")
         For Each r In {"Transmittal 1 0", "Small Business 3 2", "Community Development Composite 1 1", "Assessment Area 1 0"}
-            Assert.Contains(r, printout())
+            Assert.Contains(r, printout)
         Next
     End Sub
 

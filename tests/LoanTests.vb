@@ -1,15 +1,6 @@
-Imports System.Text.RegularExpressions
 Imports COMMON
 
 Public Class LoanTests
-
-    ''' <summary>The main window with the made-up bank's submission open.</summary>
-    Private Shared Function OpenMain() As CRA.frmMain
-        NewWorkFolder()
-        Dim main As CRA.frmMain = ShowMainWindow()
-        OpenNewSubmission()
-        Return main
-    End Function
 
     ''' <summary>The loan screen the last menu item or button opened.</summary>
     Private Shared Function Screen() As CRA.frmLoan
@@ -135,29 +126,17 @@ Public Class LoanTests
         Seed("1", "SB-7", "150", "20260315")
         main.optUpdate.Checked = True
         main.btnBusiness.PerformClick()
-        Dim since As Date = Date.Now
+        Dim since As Date = Date.Now.AddSeconds(-1)
         Dim said As New List(Of String)
         Answer(Note(said, DialogResult.OK))
         Tool("tbsiPrint")
         Assert.Equal({"The record has been printed successfully."}, said)
-        Dim folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim page As String = Nothing
-        Pump(Function()
-                 page = Directory.GetFiles(folder, "*.pdf").Where(Function(f) File.GetLastWriteTime(f) >= since.AddSeconds(-1)).Select(AddressOf PdfText).FirstOrDefault(Function(t) t.Contains("SB-7"))
-                 Return page IsNot Nothing
-             End Function, 60)
+        Dim page As String = Printed(since, "SB-7")
         For Each s As String In {"Made Up Savings Bank", "Small Business", "Complete", "SB-7", "150", "20260315", "Revenue Code:", "Maryland"}
             Assert.Contains(s, page)
         Next
         Tool("tbsiClose")
     End Sub
-
-    Private Shared Function PdfText(ByVal file As String) As String
-        Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & file & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim text As String = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return Regex.Replace(text, "\s+", " ")
-    End Function
 
     <Fact>
     Public Sub AddRefusesALoanNumberTheTypeAlreadyHas()

@@ -47,14 +47,6 @@ Public Class ReportTests
         Return String.Join(vbLf, page.GroupBy(Function(t) Math.Round(t.Y * 16)).OrderBy(Function(g) g.Key).Select(Function(g) String.Join(" ", g.OrderBy(Function(t) t.X).Select(Function(t) t.Text))))
     End Function
 
-    ''' <summary>The text of a PDF file, its white space collapsed.</summary>
-    Private Shared Function PdfText(ByVal file As String) As String
-        Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & file & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim text As String = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return Regex.Replace(text, "\s+", " ")
-    End Function
-
     ''' <summary>The one PDF in the PDFReports folder.</summary>
     Private Shared Function ExportedPdf() As String
         Return PdfText(Directory.GetFiles("PDFReports", "*.pdf").Single())
@@ -206,7 +198,6 @@ Public Class ReportTests
     Public Sub SubmissionStatusPreviewsAndPrintsAfterAPrinterSetup()
         MakeSubmission()
         Answer(DialogResult.OK)
-        Dim printed As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim before As Date = Date.Now
         ' The printer setup picks a printer other than the default, which calls SetDefaultPrinter, a Windows call.
         Dim pickPrinter As New Action(Of Form)(Sub(d As Form)
@@ -219,10 +210,7 @@ Public Class ReportTests
                                     "Community Development Composite 0 0 1 0 1", "Total 1 1 8 0 10"}
         Has(pages.Single(), expected)
         ' The printout: a PDF that the CUPS PDF printer writes into the user's PDF folder.
-        Dim printout As Func(Of String) = Function() If(Directory.Exists(printed), Directory.GetFiles(printed, "*.pdf").Where(Function(f) File.GetLastWriteTime(f) >= before) _
-            .Select(AddressOf PdfText).FirstOrDefault(Function(t) t.Contains("Submission Status Report")), Nothing)
-        Pump(Function() printout() IsNot Nothing, 60)
-        Has(printout(), expected)
+        Has(Printed(before, "Submission Status Report"), expected)
     End Sub
 
 End Class

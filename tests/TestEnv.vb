@@ -1,3 +1,4 @@
+Imports System.Text.RegularExpressions
 Imports COMMON
 
 ''' <summary>
@@ -48,6 +49,37 @@ Public Module TestEnv
         main.Show()
         Application.DoEvents()
         Return main
+    End Function
+
+    ''' <summary>A fresh folder, a new main window and the made-up bank's submission open in it.</summary>
+    Public Function OpenMain() As CRA.frmMain
+        NewWorkFolder()
+        Dim main As CRA.frmMain = ShowMainWindow()
+        OpenNewSubmission()
+        Return main
+    End Function
+
+    ''' <summary>The text of a PDF file, its white space collapsed; layout "-raw" keeps the order the text was written in.</summary>
+    Public Function PdfText(ByVal file As String, Optional ByVal layout As String = "-layout") As String
+        Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", layout & " """ & file & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim text As String = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return Regex.Replace(text, "\s+", " ")
+    End Function
+
+    ''' <summary>
+    ''' The text of the first PDF that the CUPS PDF printer writes into the user's PDF folder from
+    ''' <paramref name="since"/> on and that holds the text, white space collapsed; waits up to a minute.
+    ''' </summary>
+    Public Function Printed(ByVal since As Date, ByVal text As String, Optional ByVal layout As String = "-layout") As String
+        Dim folder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim found As String = Nothing
+        Pump(Function()
+                 found = If(Directory.Exists(folder), Directory.GetFiles(folder, "*.pdf").Where(Function(f) File.GetLastWriteTime(f) >= since).Select(Function(f) PdfText(f, layout)).FirstOrDefault(Function(t) t.Contains(text)), Nothing)
+                 Return found IsNot Nothing
+             End Function, 60)
+        Assert.NotNull(found)
+        Return found
     End Function
 
     ''' <summary>A complete transmittal sheet for a made-up bank.</summary>
