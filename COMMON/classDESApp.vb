@@ -31,7 +31,7 @@ Public Module classDESApp
     ' The open submission changed since it was opened or backed up.
     Public subChanged As Boolean
     ' Activity year this release accepts.
-    Public validYears As String = "2026"
+    Public validYears As String = "2024"
 
     ' Options (names as in options.txt). Folders are relative to the current directory, like data\.
     Public blnBranch As Boolean = False

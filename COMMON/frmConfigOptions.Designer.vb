@@ -87,7 +87,7 @@ Partial Class frmConfigOptions
         'txtBranchPrefix
         '
         Me.txtBranchPrefix.Location = New System.Drawing.Point(300, 44)
-        Me.txtBranchPrefix.MaxLength = 10
+        Me.txtBranchPrefix.MaxLength = 4
         Me.txtBranchPrefix.Name = "txtBranchPrefix"
         Me.txtBranchPrefix.Size = New System.Drawing.Size(80, 20)
         Me.txtBranchPrefix.TabIndex = 2

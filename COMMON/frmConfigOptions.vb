@@ -41,8 +41,8 @@ Public Class frmConfigOptions
     End Function
 
     Private Sub btnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        If rbBranch.Checked And txtBranchPrefix.Text.Trim = "" Then
-            MessageBox.Show("A branch site needs a branch ID prefix.", "E R R O R", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If rbBranch.Checked And txtBranchPrefix.Text.Trim.Length <> 4 Then
+            MessageBox.Show("A branch site needs a branch ID prefix of four characters.", "E R R O R", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
         For Each folder As String In New String() {txtAutobackDir.Text, txtImExDir.Text, txtEncSubDir.Text}

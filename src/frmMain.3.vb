@@ -160,7 +160,7 @@ Partial Public Class frmMain
 
 #Region "Open Children - Menu and icons"
 
-    Private Sub Open_SubManager(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miOpenSub.Click
+    Private Sub Open_SubManager(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miOpenSub.Click, MyBase.Shown
         'Check registry to see if CRL checks are set for Software Publishing.  If they are set, set them back again
         If resetCRL Then
             ' Puts back the State value read at load, using the key kept open since then. resetCRL

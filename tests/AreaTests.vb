@@ -364,7 +364,7 @@ Public Class AreaTests
     <Fact>
     Public Sub BatchMsaChangeOfOneCodeNeedsACensusMsa()
         Dim main As CRA.frmMain = OpenMain()
-        StoreLoans("C1 12580 24 003 7022.00 20260315", "C2 47894 51 013 1001.00 20260315")
+        StoreLoans("C1 12580 24 003 7022.00 20240315", "C2 47894 51 013 1001.00 20240315")
         StoreTwoAreas()
         Dim change As Func(Of String, Action(Of Form)) = Function(msa) Later(Sub(f As Form)
                                                                                  Dim b As CRA.frmBatchMsa = CType(f, CRA.frmBatchMsa)
@@ -384,7 +384,7 @@ Public Class AreaTests
     <Fact>
     Public Sub BatchMsaChangeFillsInMsasFromTheCensusAndPrintsTheAuditTrail()
         Dim main As CRA.frmMain = OpenMain()
-        StoreLoans("B1 NA 24 003 7022.00 20260315", "B2 NA 24 011 9551.00 20260315", "B3 47894 51 013 1001.00 20260315")
+        StoreLoans("B1 NA 24 003 7022.00 20240315", "B2 NA 24 011 9551.00 20240315", "B3 47894 51 013 1001.00 20240315")
         StoreArea("1", "Richmond", "+ 51 087 2001.04 NA", "+ 51 760  40060")
         Dim since As Date = Date.Now.AddSeconds(-1)
         Answer(New Action(Of Form)(Sub(f As Form)
@@ -407,11 +407,11 @@ Public Class AreaTests
     Public Sub MoveLoanRecordsMovesTheYearsLoansAndLogsTheDuplicates()
         Dim main As CRA.frmMain = OpenMain()
         Dim source As String = Path.GetFileNameWithoutExtension(submission.Filename)
-        StoreLoans("M1 12580 24 003 7022.00 20260315", "M2 12580 24 003 7022.00 20260401", "M3 12580 24 003 7022.00 20250615")
+        StoreLoans("M1 12580 24 003 7022.00 20240315", "M2 12580 24 003 7022.00 20240401", "M3 12580 24 003 7022.00 20230615")
         Answer(DialogResult.OK)
         main.MoveLoanRecordsToolStripMenuItem.PerformClick()
         OpenNewSubmission("0000067890")
-        StoreLoans("M2 40060 51 087 2001.04 20260101")
+        StoreLoans("M2 40060 51 087 2001.04 20240101")
         Dim target As String = submission.Filename
         submission.Load(source)
         ' The program's folder holds its stand-in for Notepad, which View starts.
@@ -425,9 +425,9 @@ Public Class AreaTests
                New Action(Of Form)(Sub(f As Form) CType(f, CRA.frmMoveLarMsg).btnView.PerformClick()),
                New Action(Of Form)(Sub(f As Form) CType(f, CRA.frmMoveLar).btnCancel.PerformClick()))
         main.MoveLoanRecordsToolStripMenuItem.PerformClick()
-        Assert.Equal({"M2|20260401", "M3|20250615"}, Rows("select LoanNumber, ActionDate from Loan order by LoanNumber"))
-        Assert.Equal({"M1|20260315|3", "M2|20260101|2"}, Rows("select LoanNumber, ActionDate, Status from Loan order by LoanNumber", target))
-        Assert.Contains("Duplicate loan number encountered: M2" & vbCrLf & "1,M2,100,1,20260401,12580,24,003,7022.00,1,0000,2,", File.ReadAllText(log))
+        Assert.Equal({"M2|20240401", "M3|20230615"}, Rows("select LoanNumber, ActionDate from Loan order by LoanNumber"))
+        Assert.Equal({"M1|20240315|3", "M2|20240101|2"}, Rows("select LoanNumber, ActionDate, Status from Loan order by LoanNumber", target))
+        Assert.Contains("Duplicate loan number encountered: M2" & vbCrLf & "1,M2,100,1,20240401,12580,24,003,7022.00,1,0000,2,", File.ReadAllText(log))
         Dim notepad As Process = Nothing
         Pump(Function()
                  notepad = Process.GetProcesses.FirstOrDefault(Function(p) File.Exists("/proc/" & p.Id & "/cmdline") AndAlso File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("notepad.exe" & vbNullChar & log))

@@ -199,7 +199,7 @@ Public Class EditTests
     <InlineData("1", "loanNumber", " ", "V900, ")>
     <InlineData("1", "actionTakenType", "3", "V915, ")>
     <InlineData("1", "actionTakenDate", "20190315", "V925, ")>
-    <InlineData("1", "actionTakenDate", "2026031", "V920, ")>
+    <InlineData("1", "actionTakenDate", "2024031", "V920, ")>
     <InlineData("2", "revenueCode", "4", "V955, ")>
     <InlineData("5", "revenueCode", "", "")>
     <InlineData("1", "affiliateCode", "0", "V970, ")>

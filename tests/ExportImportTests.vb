@@ -12,9 +12,8 @@ Public Class ExportImportTests
     ''' the community development record and two small business loans.
     ''' </summary>
     Private Function OpenBank() As classTransmittal
-        main = ShowMainWindow()
-        NewWorkFolder()
-        Dim ts As classTransmittal = OpenNewSubmission()
+        main = OpenMain()
+        Dim ts As classTransmittal = submission.Transmittal
         ts.status = classTransmittal.TSStatus.Complete
         Assert.True(submission.UpdateTransmittal(ts))
         AddLoans("SB-0001", "SB-0002")
@@ -32,7 +31,7 @@ Public Class ExportImportTests
     Private Shared Sub AddLoans(ByVal ParamArray numbers() As String)
         For Each n As String In numbers
             Assert.True(submission.AddLoan(New CRA.classLoan With {.loanType = "1", .loanNumber = n, .loanAmount = "00150",
-                .actionTakenType = "1", .actionTakenDate = "20260115", .msa = "12580", .state = "24", .county = "003",
+                .actionTakenType = "1", .actionTakenDate = "20240115", .msa = "12580", .state = "24", .county = "003",
                 .tract = "7061.01", .revenueCode = "1", .incomeAmount = "0000", .affiliateCode = "1", .status = classLoan.LoanStatus.Complete}))
         Next
     End Sub
@@ -122,7 +121,7 @@ Public Class ExportImportTests
         Dim lines() As String = File.ReadAllLines(target)
         Assert.Equal(3, lines.Length)
         Assert.StartsWith("""3""|""0000012345""|""1""|", lines(0))
-        Assert.Equal("""9""|""0000012345""|""1""|""2026""|""SB-0002""|""01""|""00150""|""1""|""20260115""|""12580""|""24""|""003""|""7061.01""|""1""|""0000""|""1""", lines(2))
+        Assert.Equal("""9""|""0000012345""|""1""|""2024""|""SB-0002""|""01""|""00150""|""1""|""20240115""|""12580""|""24""|""003""|""7061.01""|""1""|""0000""|""1""", lines(2))
         ' An export for other purposes does not mark the records exported.
         Assert.Equal({"2", "2"}, Rows(submission.Filename, "SELECT Status FROM Loan"))
     End Sub
@@ -136,7 +135,7 @@ Public Class ExportImportTests
         If way = 1 Then main.miExportPostal.PerformClick() Else main.miExportEmail.PerformClick()
         Assert.Equal(0, Unanswered)
 
-        Assert.Equal({Path.Combine(strEncSubDir, "C0000012345-1-2026.ENC")}, Directory.GetFiles(strEncSubDir))
+        Assert.Equal({Path.Combine(strEncSubDir, "C0000012345-1-2024.ENC")}, Directory.GetFiles(strEncSubDir))
         Assert.Equal({"4", "4"}, Rows(submission.Filename, "SELECT Status FROM Loan"))
         Assert.Equal({"4"}, Rows(submission.Filename, "SELECT Status FROM Transmittal"))
     End Sub
@@ -149,7 +148,7 @@ Public Class ExportImportTests
         Answer(Choose("btnOk", "optHome"), Click("btnBegin"), DialogResult.OK, DialogResult.OK, After(Of CRA.frmExportStatus)(DialogResult.No))
         main.btnExport.PerformClick()
         Assert.Equal(0, Unanswered)
-        Dim dat As String = Path.GetFullPath(Path.Combine(strImExDir, "C0000012345-1-2026.DAT"))
+        Dim dat As String = Path.GetFullPath(Path.Combine(strImExDir, "C0000012345-1-2024.DAT"))
         Dim lines() As String = File.ReadAllLines(dat)
         Assert.Equal("BR01", lines(0).Substring(314))
         Assert.Equal({"BR01SB-0001", "BR01SB-0002"}, lines.Skip(1).Select(Function(l) l.Substring(16, 25).Trim))
@@ -186,7 +185,7 @@ Public Class ExportImportTests
         Answer(Click("btnOk"), Click("btnBegin"), DialogResult.OK, DialogResult.Yes, After(Of CRA.frmImportStatus)(DialogResult.OK))
         main.btnImport.PerformClick()
         Assert.Equal(0, Unanswered)
-        Assert.Equal(Path.Combine("data", "0000012345-1-2026.sdf"), submission.Filename)
+        Assert.Equal(Path.Combine("data", "0000012345-1-2024.sdf"), submission.Filename)
         For Each table As String In {"Transmittal", "Loan", "CommDevLoan", "AssessmentArea", "AssessmentGeographies"}
             Assert.Equal(Rows(exported, "SELECT * FROM " & table), Rows(submission.Filename, "SELECT * FROM " & table))
         Next
@@ -248,13 +247,13 @@ Public Class ExportImportTests
         Dim lines() As String = File.ReadAllLines("fixed.dat")
         Assert.All(lines, Sub(l) Assert.Equal(314, l.Length))
         Assert.Equal("300000123451", lines(0).Substring(0, 12))
-        Assert.Equal(" 2026Made Up Savings Bank          1 Main Street", lines(0).Substring(24, 48))
+        Assert.Equal(" 2024Made Up Savings Bank          1 Main Street", lines(0).Substring(24, 48))
         Assert.Equal("12-34567890000003", lines(0).Substring(256, 17))
         ' Small business composite of the tract: the two loans of 150 in the over 100 to 250 class.
-        Assert.Equal("400000123451202612580240037061.01" & "000000" & "00000000" & "000000" & "00000000" & "000002" & "00000300", lines(1).Substring(0, 75))
-        Assert.Equal("6000001234512026" & "000002" & "00000300" & "000000" & "00000000" & "000001" & "00000100" & "000001" & "00000200", lines(2).Substring(0, 72))
-        Assert.Equal("8000001234512026" & "1" & "0001" & "I" & "12580" & "24" & "003" & "7061.01", lines(3).TrimEnd)
-        Assert.Equal("9000001234512026" & "SB-0001".PadRight(25) & "01" & "00150" & "1" & "20260115" & "12580" & "24" & "003" & "7061.01" & "1" & "0000" & "1", lines(4).TrimEnd)
+        Assert.Equal("400000123451202412580240037061.01" & "000000" & "00000000" & "000000" & "00000000" & "000002" & "00000300", lines(1).Substring(0, 75))
+        Assert.Equal("6000001234512024" & "000002" & "00000300" & "000000" & "00000000" & "000001" & "00000100" & "000001" & "00000200", lines(2).Substring(0, 72))
+        Assert.Equal("8000001234512024" & "1" & "0001" & "I" & "12580" & "24" & "003" & "7061.01", lines(3).TrimEnd)
+        Assert.Equal("9000001234512024" & "SB-0001".PadRight(25) & "01" & "00150" & "1" & "20240115" & "12580" & "24" & "003" & "7061.01" & "1" & "0000" & "1", lines(4).TrimEnd)
     End Sub
 
     ''' <summary>
@@ -270,9 +269,9 @@ Public Class ExportImportTests
     Public Sub ImportReplacesOrKeepsDuplicatesAsChosen(ByVal style As String, ByVal prompts As String, ByVal afterwards As String,
                                                        ByVal contact As String, ByVal loans As String)
         OpenBank()
-        Dim loan As Func(Of String, String, String) = Function(n, amount) "9000001234512026" & n.PadRight(25) & "01" & amount & "12026011512580240037061.01100001"
+        Dim loan As Func(Of String, String, String) = Function(n, amount) "9000001234512024" & n.PadRight(25) & "01" & amount & "12024011512580240037061.01100001"
         File.WriteAllLines(Path.Combine(strImExDir, "CRA.DAT"), {
-            ("300000123451202601011200 2026" & "Made Up Savings Bank".PadRight(30) & "1 Main Street".PadRight(77) & "Lee Smith").PadRight(256) & "12-3456789",
+            ("300000123451202401011200 2024" & "Made Up Savings Bank".PadRight(30) & "1 Main Street".PadRight(77) & "Lee Smith").PadRight(256) & "12-3456789",
             loan("SB-0001", "00999"), loan("SB-0003", "00200")})
         ' The other questions ask whether to take the file's areas and composite records: No.
         Answer(New Object() {Click("btnOk"), Choose("btnBegin", style, "chkPrtAuditTrail")}.Concat(Results(prompts)).Concat(

@@ -58,10 +58,10 @@ Public Class LoanTests
         Dim main As CRA.frmMain = OpenMain()
         main.optUpdate.Checked = True
         main.miBusAdd.PerformClick()
-        Fill("SB-1", "150", "1", "20260315", "12580", "24", "003", "7022.00", "1", "2")
+        Fill("SB-1", "150", "1", "20240315", "12580", "24", "003", "7022.00", "1", "2")
         Answer(DialogResult.OK, DialogResult.Yes)
         Tool("tbsiSave")
-        Fill("SB-2", "", "1", "20260210", "12580", "24", "003", "7060.02", "2", "2")
+        Fill("SB-2", "", "1", "20240210", "12580", "24", "003", "7060.02", "2", "2")
         Dim edits As New List(Of String)
         Answer(DialogResult.OK, New Action(Of Form)(Sub(f As Form)
                                                           edits.AddRange(CType(f.Controls.Find("dgvErrorMessage", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)))
@@ -74,20 +74,20 @@ Public Class LoanTests
         main.optAdd.Checked = True
         main.btnMotor.PerformClick()
         Assert.Equal("Income (000's)", Screen.lblRevCode.Text)
-        Fill("MV-1", "25", "6", "20260401", "47894", "51", "059", "4216.00", "85", "1")
+        Fill("MV-1", "25", "6", "20240401", "47894", "51", "059", "4216.00", "85", "1")
         Answer(DialogResult.OK, DialogResult.No)
         Tool("tbsiSave")
-        Assert.Equal({"1|1|SB-1|150|1|20260315|12580|24|003|7022.00|1|0000|2||||2",
-                      "1|2|SB-2||1|20260210|12580|24|003|7060.02|2|0000|2|||V910, |1",
-                      "5|1|MV-1|25|6|20260401|47894|51|059|4216.00||85|1||||2"}, Rows("select * from Loan order by TypeCode, LnEntryNumber"))
+        Assert.Equal({"1|1|SB-1|150|1|20240315|12580|24|003|7022.00|1|0000|2||||2",
+                      "1|2|SB-2||1|20240210|12580|24|003|7060.02|2|0000|2|||V910, |1",
+                      "5|1|MV-1|25|6|20240401|47894|51|059|4216.00||85|1||||2"}, Rows("select * from Loan order by TypeCode, LnEntryNumber"))
         Assert.Equal(0, Unanswered)
     End Sub
 
     <Fact>
     Public Sub UpdateFindsALoanByNumberAndStoresItsNewAmount()
         Dim main As CRA.frmMain = OpenMain()
-        Seed("1", "SB-1", "150", "20260315")
-        Seed("1", "SB-2", "90", "20260210")
+        Seed("1", "SB-1", "150", "20240315")
+        Seed("1", "SB-2", "90", "20240210")
         main.optUpdate.Checked = True
         main.btnBusiness.PerformClick()
         Assert.Equal({"SB-1", "1 of 2"}, {Screen.txtLoanNumber.Text, main.lblRecord.Text})
@@ -108,8 +108,8 @@ Public Class LoanTests
     <Fact>
     Public Sub DeleteRemovesTheShownOtherSecuredLoanOnly()
         Dim main As CRA.frmMain = OpenMain()
-        Seed("1", "L-1", "150", "20260315")
-        Seed("7", "L-1", "20", "20260315")
+        Seed("1", "L-1", "150", "20240315")
+        Seed("7", "L-1", "20", "20240315")
         Answer(DialogResult.Yes, DialogResult.OK)
         main.miOtherSecDel.PerformClick()
         Assert.False(Screen.grpLoan.Enabled)
@@ -123,7 +123,7 @@ Public Class LoanTests
     <Fact>
     Public Sub PrintPrintsTheShownLoanWithItsRevenueCode()
         Dim main As CRA.frmMain = OpenMain()
-        Seed("1", "SB-7", "150", "20260315")
+        Seed("1", "SB-7", "150", "20240315")
         main.optUpdate.Checked = True
         main.btnBusiness.PerformClick()
         Dim since As Date = Date.Now.AddSeconds(-1)
@@ -132,7 +132,7 @@ Public Class LoanTests
         Tool("tbsiPrint")
         Assert.Equal({"The record has been printed successfully."}, said)
         Dim page As String = Printed(since, "SB-7")
-        For Each s As String In {"Made Up Savings Bank", "Small Business", "Complete", "SB-7", "150", "20260315", "Revenue Code:", "Maryland"}
+        For Each s As String In {"Made Up Savings Bank", "Small Business", "Complete", "SB-7", "150", "20240315", "Revenue Code:", "Maryland"}
             Assert.Contains(s, page)
         Next
         Tool("tbsiClose")
@@ -141,9 +141,9 @@ Public Class LoanTests
     <Fact>
     Public Sub AddRefusesALoanNumberTheTypeAlreadyHas()
         Dim main As CRA.frmMain = OpenMain()
-        Seed("1", "SB-1", "150", "20260315")
+        Seed("1", "SB-1", "150", "20240315")
         main.miBusAdd.PerformClick()
-        Fill("SB-1", "90", "1", "20260210", "12580", "24", "003", "7022.00", "1", "2")
+        Fill("SB-1", "90", "1", "20240210", "12580", "24", "003", "7022.00", "1", "2")
         Dim said As New List(Of String)
         Answer(Note(said, DialogResult.OK))
         Tool("tbsiSave")
@@ -160,7 +160,7 @@ Public Class LoanTests
         classDESApp.blnSaveIncomplete = False
         Try
             main.miBusAdd.PerformClick()
-            Fill("SB-1", "150", "3", "20260315", "12580", "24", "003", "7022.00", "1", "2")
+            Fill("SB-1", "150", "3", "20240315", "12580", "24", "003", "7022.00", "1", "2")
             Dim said As New List(Of String)
             Answer(DialogResult.OK, DialogResult.OK, Note(said, DialogResult.OK))
             Tool("tbsiSave")
@@ -180,9 +180,9 @@ Public Class LoanTests
     <Fact>
     Public Sub SortByDateReordersTheLoansAndKeepsTheShownOne()
         Dim main As CRA.frmMain = OpenMain()
-        Seed("1", "A", "10", "20260501")
-        Seed("1", "B", "20", "20260105")
-        Seed("1", "C", "30", "20260320")
+        Seed("1", "A", "10", "20240501")
+        Seed("1", "B", "20", "20240105")
+        Seed("1", "C", "30", "20240320")
         main.optUpdate.Checked = True
         main.btnBusiness.PerformClick()
         Assert.Equal({"A", "1 of 3", "Entry Order"}, {Screen.txtLoanNumber.Text, main.lblRecord.Text, main.lblSort.Text})
@@ -201,8 +201,8 @@ Public Class LoanTests
     <Fact>
     Public Sub UndoPutsBackTheStoredLoanAndMovingAwayFromAChangeAsksFirst()
         Dim main As CRA.frmMain = OpenMain()
-        Seed("1", "A", "10", "20260501")
-        Seed("1", "B", "20", "20260105")
+        Seed("1", "A", "10", "20240501")
+        Seed("1", "B", "20", "20240105")
         main.optUpdate.Checked = True
         main.btnBusiness.PerformClick()
         Screen.txtLoanAmount.Text = "99"
@@ -220,9 +220,9 @@ Public Class LoanTests
     <Fact>
     Public Sub FindGoesToTheNextIncompleteLoan()
         Dim main As CRA.frmMain = OpenMain()
-        Seed("1", "A", "10", "20260501")
-        Seed("1", "B", "", "20260105")
-        Seed("1", "C", "30", "20260320")
+        Seed("1", "A", "10", "20240501")
+        Seed("1", "B", "", "20240105")
+        Seed("1", "C", "30", "20240320")
         main.optUpdate.Checked = True
         main.btnBusiness.PerformClick()
         Answer(New Action(Of Form)(Sub(f As Form)

@@ -126,8 +126,8 @@ Public Class ReportTests
     Public Sub DataListingPreviewsAndExportsTheLoansOfAType()
         MakeSubmission()
         Dim pages = RunReport(CRA.My.MyProject.Forms.frmMain.miDataListingRpt, {"Small Business"}, "btnPreview", "view", "btnExport", DialogResult.OK)
-        Dim expected() As String = {"SB1 1 100 1 03/15/2026 12580 24 003 7022.00 1 0000 2", "SB3 1 50 1 03/15/2026 40060 51 087 2001.04 1",
-                                    "SB4 1 70 3 03/15/2026 12580 24 003 7022.00 1 0000 2 E", "Total number of Small Business records: 4"}
+        Dim expected() As String = {"SB1 1 100 1 03/15/2024 12580 24 003 7022.00 1 0000 2", "SB3 1 50 1 03/15/2024 40060 51 087 2001.04 1",
+                                    "SB4 1 70 3 03/15/2024 12580 24 003 7022.00 1 0000 2 E", "Total number of Small Business records: 4"}
         Assert.Equal(1, pages.Count)
         Has(pages(0), expected)
         Assert.DoesNotContain("SF1", pages(0))

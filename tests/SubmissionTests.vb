@@ -41,18 +41,22 @@ Public Class SubmissionTests
     End Function
 
     ''' <summary>
-    ''' A new user's round: the Transmittal button in Add mode makes the submission, File > Open
-    ''' Submission reopens it from the manager, Edit > Transmittal Update changes the contact, the
+    ''' A new user's round: the program starts at the Submission Manager, whose New makes the
+    ''' submission, File > Open Submission reopens it from the manager, Edit > Transmittal Update changes the contact, the
     ''' sheet is printed, and Exit takes the automatic backup.
     ''' </summary>
     <Fact>
     Public Sub SubmissionIsCreatedReopenedUpdatedPrintedAndBackedUpOnExit()
         NewWorkFolder()
-        Dim main As CRA.frmMain = ShowMainWindow()
         Dim bank As classTransmittal = MadeUpBank()
         Dim name As String = bank.RID & "-1-" & bank.year
-        Answer(DialogResult.OK)
-        main.btnTransmittal.PerformClick()
+        Dim atStart As String = ""
+        Dim main As CRA.frmMain = ShowMainWindow(New Action(Of Form)(Sub(f)
+                                                                         atStart = CType(f.Controls.Find("lbSubmissions", True)(0), ListBox).Items.Count & " listed, panel " & CRA.My.MyProject.Forms.frmMain.panelMain.Visible
+                                                                         Answer(DialogResult.OK)
+                                                                         Click("btnNew")(f)
+                                                                     End Sub))
+        Assert.Equal("0 listed, panel False", atStart)
         Tool(SaveSheet(bank, DialogResult.OK, DialogResult.OK), "tbsiClose").PerformClick()
         Assert.True(File.Exists(Path.Combine("data", name & ".sdf")))
         Assert.Equal({bank.RID, bank.institutionName}, {main.lblRIDTxt.Text, main.lblNameTxt.Text})
@@ -90,9 +94,7 @@ Public Class SubmissionTests
     ''' </summary>
     <Fact>
     Public Sub DeleteKeepsTheFileOnNoAndDeletesOnYesAndAdvancedAddsACopyBack()
-        NewWorkFolder()
-        Dim main As CRA.frmMain = ShowMainWindow()
-        OpenNewSubmission()
+        Dim main As CRA.frmMain = OpenMain()
         Dim file As String = submission.Filename, kept As String = Path.Combine(strImExDir, Path.GetFileName(file))
         IO.File.Copy(file, kept)
         Answer(Click("OK_Button"), DialogResult.No)
@@ -128,9 +130,9 @@ Public Class SubmissionTests
     ''' submission: after its edits are listed, no file is made. Closing it then offers the manager.
     ''' </summary>
     <Theory>
-    <InlineData("12345", "1", "2026")>
-    <InlineData("0000054321", "", "2026")>
-    <InlineData("0000054321", "1", "2019")>
+    <InlineData("12345", "1", "2024")>
+    <InlineData("0000054321", "", "2024")>
+    <InlineData("0000054321", "1", "2026")>
     Public Sub ASheetWithABadKeyIsNotStored(ByVal rid As String, ByVal agency As String, ByVal year As String)
         NewWorkFolder()
         Dim main As CRA.frmMain = ShowMainWindow()

@@ -34,11 +34,12 @@ Public Module TestEnv
     End Function
 
     ''' <summary>
-    ''' Shows a new main window as the program's default instance (the one its code reaches as
+    ''' Starts a new main window as the program's default instance (the one its code reaches as
     ''' frmMain); the registry value its Load reads is seeded first by the program's stand-in.
-    ''' Its Load gives the program a new, empty submission object.
+    ''' Its Load gives the program a new, empty submission object, and once shown it opens the
+    ''' Submission Manager, which <paramref name="atManager"/> answers (by default it is closed).
     ''' </summary>
-    Public Function ShowMainWindow() As CRA.frmMain
+    Public Function ShowMainWindow(Optional ByVal atManager As Action(Of Form) = Nothing) As CRA.frmMain
         Static seeded As Boolean
         If Not seeded Then
             Process.Start("mono", """" & Path.Combine(ProgramDir, "RegistrySeed.exe") & """").WaitForExit()
@@ -46,16 +47,33 @@ Public Module TestEnv
         End If
         CRA.My.MyProject.Forms.frmMain = Nothing
         Dim main As CRA.frmMain = CRA.My.MyProject.Forms.frmMain
+        Dim managerSeen As Boolean
+        Answer(New Action(Of Form)(Sub(f As Form)
+                                       managerSeen = TypeOf f Is CRA.frmSubmissionManager
+                                       If atManager Is Nothing Then f.DialogResult = DialogResult.Cancel Else atManager(f)
+                                   End Sub))
         main.Show()
-        Application.DoEvents()
+        Pump(Function() managerSeen AndAlso Not CRA.My.MyProject.Forms.frmSubmissionManager.Visible)
+        Assert.True(managerSeen)
         Return main
     End Function
 
-    ''' <summary>A fresh folder, a new main window and the made-up bank's submission open in it.</summary>
+    ''' <summary>Answers the Submission Manager by opening the listed submission <paramref name="name"/>.</summary>
+    Public Function OpenFromManager(ByVal name As String) As Action(Of Form)
+        Return Sub(f As Form)
+                   CType(f.Controls.Find("lbSubmissions", True)(0), ListBox).SelectedItem = name
+                   f.BeginInvoke(New MethodInvoker(AddressOf CType(f.Controls.Find("btnOpen", True)(0), Button).PerformClick))
+               End Sub
+    End Function
+
+    ''' <summary>A fresh folder with the made-up bank's submission, and a new main window in which it is opened from the manager.</summary>
     Public Function OpenMain() As CRA.frmMain
         NewWorkFolder()
-        Dim main As CRA.frmMain = ShowMainWindow()
-        OpenNewSubmission()
+        Dim ts As classTransmittal = MadeUpBank()
+        Assert.True(classSubmission.CreateSubmissionFile(ts))
+        Assert.True(submission.AddTransmittal(ts))
+        Dim main As CRA.frmMain = ShowMainWindow(OpenFromManager(ts.RID & "-1-" & ts.year))
+        Assert.NotNull(submission.Transmittal)
         Return main
     End Function
 

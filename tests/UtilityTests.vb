@@ -19,9 +19,8 @@ Public Class UtilityTests
 
     <Fact>
     Public Sub BackupIsRestoredOverTheChangedSubmissionAndDeleted()
-        NewWorkFolder()
-        Dim main As CRA.frmMain = ShowMainWindow()
-        Dim ts As classTransmittal = OpenNewSubmission()
+        Dim main As CRA.frmMain = OpenMain()
+        Dim ts As classTransmittal = submission.Transmittal
         Dim seen As New List(Of String)
         Answer(Later(Sub(f As Form)
                          Dim m As CRA.frmBackupMaintenance = CType(f, CRA.frmBackupMaintenance)
@@ -53,9 +52,7 @@ Public Class UtilityTests
 
     <Fact>
     Public Sub ChangedSubmissionIsBackedUpOnLeavingItUnlessTurnedOff()
-        NewWorkFolder()
-        Dim main As CRA.frmMain = ShowMainWindow()
-        OpenNewSubmission()
+        Dim main As CRA.frmMain = OpenMain()
         Dim kept As String = strAutoBack
         Try
             strAutoBack = "AB"
@@ -96,12 +93,14 @@ Public Class UtilityTests
         Try
             Dim main As CRA.frmMain = ShowMainWindow()
             MenusAre(False, main)
-            ' A branch site needs its ID prefix: without one the options are refused.
+            ' A branch site needs its ID prefix of four characters: with three the options are refused.
             Answer(Later(Sub(f As Form)
                              CType(f.Controls.Find("rbBranch", True)(0), RadioButton).Checked = True
+                             CType(f.Controls.Find("txtBranchPrefix", True)(0), TextBox).Text = "BR7"
                              Answer(DialogResult.OK)
                              CType(f.Controls.Find("btnOK", True)(0), Button).PerformClick()
-                             CType(f.Controls.Find("txtBranchPrefix", True)(0), TextBox).Text = "BR"
+                             Assert.False(blnBranch)
+                             CType(f.Controls.Find("txtBranchPrefix", True)(0), TextBox).Text = "BR07"
                              CType(f.Controls.Find("btnOK", True)(0), Button).PerformClick()
                          End Sub))
             main.miConfigOpts.PerformClick()
