@@ -51,6 +51,8 @@ Public Module classDESApp
         "blnWarnBeforeSave", "blnEditBeforeSave", "blnSaveIncomplete", "strAutoBack", "strAutobackDir", "strEncSubDir", "strImExDir"}
     ' Declared last so that the defaults above are set before the file is read.
     Private ReadOnly optionsLoaded As Boolean = LoadOptions()
+    ' Dialogs that dispose themselves end as on Windows also under Mono.
+    Private ReadOnly modalDialogsRepaired As Boolean = ModalDialogRepair.Install()
 
     Private Function OptionsFile() As String
         Return Path.Combine(Application.StartupPath, "options.txt")

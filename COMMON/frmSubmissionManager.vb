@@ -86,6 +86,18 @@ Public Class frmSubmissionManager
     End Sub
 
     ''' <summary>
+    ''' A Close from a dialog above the manager (the import started here closes it once the
+    ''' submission is made) is ignored by Mono, which has disabled the manager under that dialog;
+    ''' Windows carries it out. The result Cancel closes the manager then, and its ShowDialog
+    ''' returns once the dialogs above it have. Windows keeps the manager enabled, so this is
+    ''' Mono's case only.
+    ''' </summary>
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        If m.Msg = &H10 AndAlso Modal AndAlso Not Enabled Then DialogResult = DialogResult.Cancel
+        MyBase.WndProc(m)
+    End Sub
+
+    ''' <summary>
     ''' Exit leaves the program. That waits until this dialog has returned to its caller, since
     ''' Mono ends only the innermost message loop on exit.
     ''' </summary>

@@ -91,6 +91,7 @@ Public Class EditTests
             End Sub))
         CRA.My.MyProject.Forms.frmMain.btnBatchEdit.PerformClick()
         Assert.Equal(0, Unanswered)
+        Assert.True(CRA.My.MyProject.Forms.frmMain.Enabled AndAlso CRA.My.MyProject.Forms.frmMain.panelMain.Visible)
         Return rows
     End Function
 
@@ -188,6 +189,10 @@ Public Class EditTests
         OpenMain()
         Assert.True(submission.AddLoan(NewLoan("DENIED", "3")))
         Assert.True(submission.NewCommDevLoan(CommDev("10", "InstTotal=5")))
+        ' Cancel before a run goes back to the Front Page.
+        Answer(New Action(Of Form)(Sub(f) f.BeginInvoke(New MethodInvoker(AddressOf CType(f.Controls.Find("btnCancel", True)(0), Button).PerformClick))))
+        CRA.My.MyProject.Forms.frmMain.btnBatchEdit.PerformClick()
+        Assert.True(CRA.My.MyProject.Forms.frmMain.Enabled AndAlso CRA.My.MyProject.Forms.frmMain.panelMain.Visible)
         Assert.Equal({"1 SELECTED", "Small Business 1 1"}, BatchEdit({"Small Business"}, False))
         ' The community development record is left as it was stored (not edited).
         Assert.Equal("3", Query(submission.Filename, "select Status from CommDevLoan").Rows(0)(0))

@@ -180,11 +180,18 @@ Public Class ExportImportTests
         Assert.Equal(0, Unanswered)
         Dim exported As String = Path.GetFullPath(submission.Filename)
 
+        ' Imported from the Submission Manager at the program's start, which closes for the new submission.
         NewWorkFolder()
         File.Copy(dat, Path.Combine(strImExDir, "CRA.DAT"))
-        Answer(Click("btnOk"), Click("btnBegin"), DialogResult.OK, DialogResult.Yes, After(Of CRA.frmImportStatus)(DialogResult.OK))
-        main.btnImport.PerformClick()
-        Assert.Equal(0, Unanswered)
+        main.Dispose()
+        main = ShowMainWindow(New Action(Of Form)(
+            Sub(f)
+                ' The last answer is for the manager, should it stay open.
+                Answer(Click("btnOk"), Click("btnBegin"), DialogResult.OK, DialogResult.Yes, After(Of CRA.frmImportStatus)(DialogResult.OK), DialogResult.Cancel)
+                Click("btnImport")(f)
+            End Sub))
+        Assert.Equal(1, Unanswered)
+        Assert.Equal({"0000012345", "Made Up Savings Bank", "True", "True"}, {main.lblRIDTxt.Text, main.lblNameTxt.Text, CStr(main.Enabled), CStr(main.panelMain.Visible)})
         Assert.Equal(Path.Combine("data", "0000012345-1-2024.sdf"), submission.Filename)
         For Each table As String In {"Transmittal", "Loan", "CommDevLoan", "AssessmentArea", "AssessmentGeographies"}
             Assert.Equal(Rows(exported, "SELECT * FROM " & table), Rows(submission.Filename, "SELECT * FROM " & table))

@@ -194,6 +194,23 @@ Public Class ReportTests
         Has(pages(1), "Assessment Area: 2", "All loans 0 0 1 1", "Revenue over $1 million 0 0 1 1", "All loans 0 0 300 300")
     End Sub
 
+    ''' <summary>
+    ''' Each report form's Cancel goes back to the Front Page: the main window is enabled again and
+    ''' shows its panel, and the next report opens.
+    ''' </summary>
+    <Fact>
+    Public Sub CancelReturnsToAnEnabledFrontPage()
+        Dim main As CRA.frmMain = OpenMain()
+        For Each item In {main.miErrorRpt, main.miDataListingRpt, main.miIRS, main.miSubListRpt, main.miCompSumRpt, main.miInVsOutRpt,
+                          main.miTractRpt, main.miBorrowerRpt, main.miBusFarmRpt, main.miSubStatusRpt}
+            ' The Submission Status report asks first.
+            If item Is main.miSubStatusRpt Then Answer(DialogResult.OK)
+            Answer(New Action(Of Form)(Sub(f) f.BeginInvoke(New MethodInvoker(AddressOf CType(f.Controls.Find("btnCancel", True)(0), Button).PerformClick))))
+            item.PerformClick()
+            Assert.True(main.Enabled AndAlso main.panelMain.Visible, item.Text)
+        Next
+    End Sub
+
     <Fact>
     Public Sub SubmissionStatusPreviewsAndPrintsAfterAPrinterSetup()
         MakeSubmission()

@@ -122,6 +122,7 @@ Public Class UtilityTests
 
     <Fact>
     Public Sub PrinterSetupTakesAnotherPrinter()
+        NewWorkFolder()
         Dim main As CRA.frmMain = ShowMainWindow()
         Dim picked As String = ""
         ' The last printer listed is picked: when it is not the default one, SetDefaultPrinter, a Windows call, is made.
@@ -150,6 +151,7 @@ Public Class UtilityTests
     <InlineData(0, "notepad.exe /error.log")>
     <InlineData(1, "Encryption Utility.exe")>
     Public Sub UtilityStartsItsProgram(ByVal item As Integer, ByVal program As String)
+        NewWorkFolder()
         Dim main As CRA.frmMain = ShowMainWindow()
         ' The program runs from its own folder, where its stand-ins for the Windows programs are.
         Dim here As String = Directory.GetCurrentDirectory
@@ -172,6 +174,7 @@ Public Class UtilityTests
 
     <Fact>
     Public Sub AboutShowsTheProgramsNameVersionAndPath()
+        NewWorkFolder()
         Dim main As CRA.frmMain = ShowMainWindow()
         Dim shown As String = ""
         Answer(New Action(Of Form)(Sub(f As Form)
