@@ -121,7 +121,8 @@ Partial Class frmFind
         'frmFind
         '
         Me.AcceptButton = Me.btnOk
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        ' AutoScaleDimensions are set by the program's designer for this form: setting them here too
+        ' would scale the controls twice where the font differs from the designer's.
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(499, 183)
         Me.Controls.Add(Me.grpFind)

@@ -187,7 +187,7 @@ Partial Class frmLTBase
         '
         'tsLT
         '
-        Me.tsLT.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tbsiSave, Me.tbsiUndo, Me.tbsiEdit, Me.save_undo_separator, Me.tbsiDelete, Me.del_prev_separator, Me.tbsiPrev, Me.tbsiNext, Me.tbsiFind, Me.tbsiSort, Me.ToolStripSeparator5, Me.tbsiPrint, Me.tbsiHelp, Me.tbsiClose})
+        Me.tsLT.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tbsiSave, Me.tbsiUndo, Me.tbsiEdit, Me.save_undo_separator, Me.tbsiDelete, Me.del_prev_separator, Me.tbsiPrev, Me.tbsiNext, Me.tbsiFind, Me.tbsiSort, Me.ToolStripSeparator5, Me.tbsiPrint, Me.tbsiHelp, Me.tbsiClose, Me.lblStatus})
         Me.tsLT.Location = New System.Drawing.Point(0, 24)
         Me.tsLT.Name = "tsLT"
         Me.tsLT.TabIndex = 1
@@ -261,12 +261,12 @@ Partial Class frmLTBase
         '
         'ssLT
         '
-        Me.ssLT.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.lblStatus})
         Me.ssLT.Name = "ssLT"
         Me.ssLT.TabIndex = 2
         '
         'lblStatus
         '
+        Me.lblStatus.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
         Me.lblStatus.Name = "lblStatus"
         Me.lblStatus.Text = ""
         '
@@ -283,6 +283,8 @@ Partial Class frmLTBase
         Me.Controls.Add(Me.ssLT)
         Me.Controls.Add(Me.tsLT)
         Me.Controls.Add(Me.menuLT)
+        Me.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.MainMenuStrip = Me.menuLT
         Me.Name = "frmLTBase"
         Me.menuLT.ResumeLayout(False)

@@ -2,6 +2,8 @@
 ''' Base of the data-entry screens: a menu, a toolbar and a status label. Each menu item and toolbar
 ''' button calls its Overridable handler with the item itself as sender, so derived screens can
 ''' compare sender.Name. The handlers here do nothing beyond that; the screens decide.
+''' A screen fills the main window's MDI area without a frame, and its status label sits at the
+''' right of the toolbar: the main window's header strip covers the foot of that area.
 ''' </summary>
 Public Class frmLTBase
 

@@ -92,7 +92,8 @@ Partial Class frmSort
         'frmSort
         '
         Me.AcceptButton = Me.OK_Button
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        ' AutoScaleDimensions are set by the program's designer for this form: setting them here too
+        ' would scale the controls twice where the font differs from the designer's.
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.Cancel_Button
         Me.ClientSize = New System.Drawing.Size(353, 137)

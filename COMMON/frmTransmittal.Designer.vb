@@ -58,7 +58,7 @@ Partial Class frmTransmittal
         Me.grpRespInfo.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblRID, Me.txtRID, Me.lblAgencyCode, Me.ddlAgencyCode, Me.lblYear, Me.txtYear, Me.lblTaxID, Me.txtTaxID, Me.lblInstName, Me.txtInstName})
         Me.grpRespInfo.Location = New System.Drawing.Point(12, 56)
         Me.grpRespInfo.Name = "grpRespInfo"
-        Me.grpRespInfo.Size = New System.Drawing.Size(676, 110)
+        Me.grpRespInfo.Size = New System.Drawing.Size(600, 110)
         Me.grpRespInfo.TabIndex = 0
         Me.grpRespInfo.TabStop = False
         Me.grpRespInfo.Text = "Respondent Information"
@@ -81,7 +81,7 @@ Partial Class frmTransmittal
         'lblAgencyCode
         '
         Me.lblAgencyCode.AutoSize = True
-        Me.lblAgencyCode.Location = New System.Drawing.Point(260, 25)
+        Me.lblAgencyCode.Location = New System.Drawing.Point(250, 25)
         Me.lblAgencyCode.Name = "lblAgencyCode"
         Me.lblAgencyCode.Text = "Agency Code"
         '
@@ -89,22 +89,22 @@ Partial Class frmTransmittal
         '
         Me.ddlAgencyCode.DisplayMember = "Display"
         Me.ddlAgencyCode.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ddlAgencyCode.Location = New System.Drawing.Point(350, 22)
+        Me.ddlAgencyCode.Location = New System.Drawing.Point(330, 22)
         Me.ddlAgencyCode.Name = "ddlAgencyCode"
-        Me.ddlAgencyCode.Size = New System.Drawing.Size(150, 20)
+        Me.ddlAgencyCode.Size = New System.Drawing.Size(110, 20)
         Me.ddlAgencyCode.TabIndex = 2
         Me.ddlAgencyCode.ValueMember = "Id"
         '
         'lblYear
         '
         Me.lblYear.AutoSize = True
-        Me.lblYear.Location = New System.Drawing.Point(530, 25)
+        Me.lblYear.Location = New System.Drawing.Point(460, 25)
         Me.lblYear.Name = "lblYear"
         Me.lblYear.Text = "Activity Year"
         '
         'txtYear
         '
-        Me.txtYear.Location = New System.Drawing.Point(610, 22)
+        Me.txtYear.Location = New System.Drawing.Point(540, 22)
         Me.txtYear.MaxLength = 4
         Me.txtYear.Name = "txtYear"
         Me.txtYear.Size = New System.Drawing.Size(50, 20)
@@ -145,7 +145,7 @@ Partial Class frmTransmittal
         Me.grpRespAddress.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblInstAddress, Me.txtInstAddress, Me.lblInstCity, Me.txtInstCity, Me.lblInstState, Me.txtInstState, Me.lblInstZipCode, Me.txtInstZipCode})
         Me.grpRespAddress.Location = New System.Drawing.Point(12, 172)
         Me.grpRespAddress.Name = "grpRespAddress"
-        Me.grpRespAddress.Size = New System.Drawing.Size(676, 85)
+        Me.grpRespAddress.Size = New System.Drawing.Size(600, 85)
         Me.grpRespAddress.TabIndex = 6
         Me.grpRespAddress.TabStop = False
         Me.grpRespAddress.Text = "Respondent Address"
@@ -204,10 +204,10 @@ Partial Class frmTransmittal
         '
         'txtInstZipCode
         '
-        Me.txtInstZipCode.Location = New System.Drawing.Point(520, 50)
+        Me.txtInstZipCode.Location = New System.Drawing.Point(505, 50)
         Me.txtInstZipCode.MaxLength = 10
         Me.txtInstZipCode.Name = "txtInstZipCode"
-        Me.txtInstZipCode.Size = New System.Drawing.Size(90, 20)
+        Me.txtInstZipCode.Size = New System.Drawing.Size(85, 20)
         Me.txtInstZipCode.TabIndex = 10
         '
         'grpContactInfo
@@ -215,7 +215,7 @@ Partial Class frmTransmittal
         Me.grpContactInfo.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblContactName, Me.txtContactName, Me.lblContactPhone, Me.txtContactPhone, Me.lblContactFax, Me.txtContactFax, Me.lblContactEmail, Me.txtContactEmail})
         Me.grpContactInfo.Location = New System.Drawing.Point(12, 263)
         Me.grpContactInfo.Name = "grpContactInfo"
-        Me.grpContactInfo.Size = New System.Drawing.Size(676, 110)
+        Me.grpContactInfo.Size = New System.Drawing.Size(600, 110)
         Me.grpContactInfo.TabIndex = 11
         Me.grpContactInfo.TabStop = False
         Me.grpContactInfo.Text = "Contact Information"

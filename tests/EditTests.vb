@@ -121,7 +121,7 @@ Public Class EditTests
         Answer(Listed(rows), DialogResult.OK)
         Tool(l, "tbsiEdit").PerformClick()
         Assert.Equal({"V910 Loan amount must be a whole number above zero (in thousands) or NA.", "V915 Action taken must be 1 (originated) or 6 (purchased)."}, rows)
-        Assert.Equal("Error(s)", CType(l.Controls.Find("ssLT", True)(0), StatusStrip).Items("lblStatus").Text)
+        Assert.Equal("Error(s)", Tool(l, "lblStatus").Text)
         l.Close()
         Assert.Equal(0, Unanswered)
     End Sub

@@ -132,6 +132,8 @@ Public Class LoanTests
         Tool("tbsiPrint")
         Assert.Equal({"The record has been printed successfully."}, said)
         Dim page As String = Printed(since, "SB-7")
+        ' The PDF printer names its file after the job's name in the queue.
+        Assert.Contains(Directory.GetFiles(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF"), "CRA_Small_Business_Loan*"), Function(f) File.GetLastWriteTime(f) >= since)
         For Each s As String In {"Made Up Savings Bank", "Small Business", "Complete", "SB-7", "150", "20240315", "Revenue Code:", "Maryland"}
             Assert.Contains(s, page)
         Next
@@ -186,11 +188,14 @@ Public Class LoanTests
         main.optUpdate.Checked = True
         main.btnBusiness.PerformClick()
         Assert.Equal({"A", "1 of 3", "Entry Order"}, {Screen.txtLoanNumber.Text, main.lblRecord.Text, main.lblSort.Text})
+        Dim whole As Boolean
         Answer(New Action(Of Form)(Sub(f As Form)
+                                       whole = Fits(f)
                                        CType(f.Controls.Find("rbtnlDate", True)(0), RadioButton).Checked = True
                                        Click(f, "OK_Button")
                                    End Sub))
         Tool("tbsiSort")
+        Assert.True(whole)
         Assert.Equal({"A", "3 of 3", "Action Taken Date Order"}, {Screen.txtLoanNumber.Text, main.lblRecord.Text, main.lblSort.Text})
         Tool("tbsiPrev")
         Assert.Equal({"C", "2 of 3"}, {Screen.txtLoanNumber.Text, main.lblRecord.Text})
@@ -225,12 +230,15 @@ Public Class LoanTests
         Seed("1", "C", "30", "20240320")
         main.optUpdate.Checked = True
         main.btnBusiness.PerformClick()
+        Dim whole As Boolean
         Answer(New Action(Of Form)(Sub(f As Form)
+                                       whole = Fits(f)
                                        Click(f, "btnNextIncomplete")
                                        Click(f, "btnOk")
                                    End Sub))
         Tool("tbsiFind")
-        Assert.Equal({"B", "2 of 3", "Error(s)"}, {Screen.txtLoanNumber.Text, main.lblRecord.Text, CType(Screen.Controls.Find("ssLT", True)(0), StatusStrip).Items(0).Text})
+        Assert.Equal({"B", "2 of 3", "Error(s)"}, {Screen.txtLoanNumber.Text, main.lblRecord.Text, CType(Screen.Controls.Find("tsLT", True)(0), ToolStrip).Items("lblStatus").Text})
+        Assert.True(whole AndAlso ShowsWhole(main, Screen))
         Tool("tbsiClose")
         Assert.Equal(0, Unanswered)
     End Sub

@@ -70,6 +70,7 @@ Public Class SubmissionTests
 
         main.miUpdateTransmittal.PerformClick()
         Dim t As Form = CRA.My.MyProject.Forms.frmTransmittal
+        Assert.True(ShowsWhole(main, t))
         t.Controls.Find("txtContactName", True)(0).Text = "Lee Smith"
         Answer(DialogResult.OK, DialogResult.OK)
         Tool(t, "tbsiSave").PerformClick()

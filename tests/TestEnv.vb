@@ -66,6 +66,22 @@ Public Module TestEnv
                End Sub
     End Function
 
+    ''' <summary>
+    ''' True when a data-entry screen's controls (its empty status strip aside) and its status label show
+    ''' whole in the main window, above the header strip that covers the foot of the MDI area.
+    ''' </summary>
+    Public Function ShowsWhole(ByVal main As CRA.frmMain, ByVal screen As Form) As Boolean
+        Dim bar As ToolStrip = CType(screen.Controls.Find("tsLT", True)(0), ToolStrip)
+        Dim room As Drawing.Rectangle = main.RectangleToScreen(New Drawing.Rectangle(0, 0, main.ClientSize.Width, main.pnlInstInfo.Top))
+        Return room.Contains(bar.RectangleToScreen(bar.Items("lblStatus").Bounds)) AndAlso
+            screen.Controls.Cast(Of Control).Where(Function(c) c.Visible AndAlso Not TypeOf c Is StatusStrip).All(Function(c) room.Contains(c.RectangleToScreen(c.ClientRectangle)))
+    End Function
+
+    ''' <summary>True when every control of a dialog lies whole inside it.</summary>
+    Public Function Fits(ByVal dialog As Form) As Boolean
+        Return dialog.Controls.Cast(Of Control).All(Function(c) dialog.ClientRectangle.Contains(c.Bounds))
+    End Function
+
     ''' <summary>A fresh folder with the made-up bank's submission, and a new main window in which it is opened from the manager.</summary>
     Public Function OpenMain() As CRA.frmMain
         NewWorkFolder()

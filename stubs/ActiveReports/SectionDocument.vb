@@ -81,6 +81,28 @@ Namespace GrapeCity.ActiveReports.Document
             e.HasMorePages = pageIndex < doc.Pages.Count
             MyBase.OnPrintPage(e)
         End Sub
+
+        ''' <summary>
+        ''' Mono's CUPS printing writes the job's name into a copy of its job record, so every job
+        ''' reaches the queue as "Untitled"; under Mono the name is put into the record itself here,
+        ''' before the job is sent.
+        ''' </summary>
+        Protected Overrides Sub OnEndPrint(e As PrintEventArgs)
+            Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Instance
+            Dim jobs As Hashtable = TryCast(GetType(PrintDocument).Assembly.GetType("System.Drawing.Printing.PrintingServicesUnix")?.GetField("doc_info", flags)?.GetValue(Nothing), Hashtable)
+            Dim context As Object = GetType(PrintEventArgs).GetProperty("GraphicsContext", flags)?.GetValue(e)
+            If jobs IsNot Nothing AndAlso context IsNot Nothing Then
+                ' The record is a structure: it is changed as a ValueType (an Object copy would be
+                ' changed instead) and stored back.
+                Dim hdc As Object = context.GetType().GetProperty("Hdc", flags).GetValue(context)
+                Dim job As ValueType = TryCast(jobs(hdc), ValueType)
+                If job IsNot Nothing Then
+                    job.GetType().GetField("title").SetValue(job, DocumentName)
+                    jobs(hdc) = job
+                End If
+            End If
+            MyBase.OnEndPrint(e)
+        End Sub
     End Class
 
     ''' <summary>One line of printed text: position and width in inches from the page's top left corner.</summary>
