@@ -4,6 +4,12 @@
 ''' </summary>
 Public Class frmBatchEdit
 
+    ''' <summary>The result grids rely on Windows' DataGridView where Mono's differs; MonoGrid mends them under Mono.</summary>
+    Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+        MyBase.OnLoad(e)
+        MonoGrid.Mend(Me)
+    End Sub
+
     Protected Overridable Sub btnBegin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBegin.Click
     End Sub
 

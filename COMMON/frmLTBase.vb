@@ -50,57 +50,12 @@ Public Class frmLTBase
     End Sub
 
     ''' <summary>
-    ''' The screens' grids (the geography list) rely on Windows' DataGridView in four ways where
-    ''' Mono's differs; under Mono (known by a field only its grid has) each grid is mended here:
-    ''' bound to a DataSet and a DataMember, it shows a blank line of no record (and it clears
-    ''' DataMember when DataSource changes), so it is bound to the member table itself; it adds
-    ''' records as soon as the line for a new record is entered, so that line is marked as being
-    ''' edited; it raises no CellLeave when it loses the focus; and it stores the editor's text at
-    ''' the end of an edit even after the screen has set the cell, so the editor is given the value.
+    ''' The screens' grids (the geography list) rely on Windows' DataGridView where Mono's differs;
+    ''' MonoGrid mends them under Mono.
     ''' </summary>
-    Private Shared ReadOnly newRowEditing As Reflection.FieldInfo = GetType(DataGridView).GetField("new_row_editing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
         MyBase.OnLoad(e)
-        If newRowEditing IsNot Nothing AndAlso Not IsDisposed Then MendGrids(Me)
-    End Sub
-
-    Private Sub MendGrids(ByVal parent As Control)
-        For Each c As Control In parent.Controls
-            Dim grid As DataGridView = TryCast(c, DataGridView)
-            If grid IsNot Nothing Then
-                AddHandler grid.DataMemberChanged, AddressOf BindToTable
-                AddHandler grid.CurrentCellChanged, AddressOf KeepNewRow
-                AddHandler grid.Leave, AddressOf LeaveCell
-                AddHandler grid.CellValueChanged, AddressOf ShowValueInEditor
-                BindToTable(grid, EventArgs.Empty)
-            End If
-            MendGrids(c)
-        Next
-    End Sub
-
-    Private Sub BindToTable(ByVal sender As Object, ByVal e As EventArgs)
-        Dim grid As DataGridView = CType(sender, DataGridView)
-        If TypeOf grid.DataSource Is DataSet AndAlso grid.DataMember <> "" Then grid.DataSource = CType(grid.DataSource, DataSet).Tables(grid.DataMember)
-    End Sub
-
-    Private Sub KeepNewRow(ByVal sender As Object, ByVal e As EventArgs)
-        Dim grid As DataGridView = CType(sender, DataGridView)
-        If grid.CurrentRow IsNot Nothing AndAlso grid.CurrentRow.IsNewRow Then newRowEditing.SetValue(grid, True)
-    End Sub
-
-    Private Sub LeaveCell(ByVal sender As Object, ByVal e As EventArgs)
-        Dim grid As DataGridView = CType(sender, DataGridView)
-        If grid.CurrentCell IsNot Nothing Then
-            GetType(DataGridView).GetMethod("OnCellLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, New Object() {New DataGridViewCellEventArgs(grid.CurrentCell.ColumnIndex, grid.CurrentCell.RowIndex)})
-        End If
-    End Sub
-
-    Private Sub ShowValueInEditor(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
-        Dim grid As DataGridView = CType(sender, DataGridView)
-        If grid.IsCurrentCellInEditMode AndAlso grid.CurrentCellAddress = New Point(e.ColumnIndex, e.RowIndex) Then
-            grid.EditingControl.Text = Convert.ToString(grid.CurrentCell.Value)
-        End If
+        If Not IsDisposed Then MonoGrid.Mend(Me)
     End Sub
 
     Protected Overridable Sub frmLTBase_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

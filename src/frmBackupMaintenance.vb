@@ -68,6 +68,7 @@ Public Class frmBackupMaintenance
 
     'Initial loading of list
     Private Sub frmBackupMaintenance_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        MonoGrid.Mend(Me)
         ' These names are read back by PopulateList and the button handlers; keep them in step.
         backupTable.Columns.Add(New DataColumn("RespID-Agency-Year", GetType(String)))
         backupTable.Columns.Add(New DataColumn("Date / Time", GetType(DateTime)))

@@ -7,15 +7,21 @@ Imports COMMON
 ''' </summary>
 Public Class AreaTests
 
-    ''' <summary>Types the text into a control key by key, as the keyboard does (key down, then the character).</summary>
+    ''' <summary>
+    ''' Types the text into a control key by key, as the keyboard does: key down, which the control
+    ''' may take as a dialog key (Tab), and then the character.
+    ''' </summary>
     Private Shared Sub Type(ByVal c As Control, ByVal text As String)
         Dim wndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
         c.Focus()
         For Each ch As Char In text
             ' A grid passes the keys on to its cell editor once editing has begun.
             Dim target As Control = If(TypeOf c Is DataGridView AndAlso CType(c, DataGridView).IsCurrentCellInEditMode, CType(c, DataGridView).EditingControl, c)
-            wndProc.Invoke(target, New Object() {Message.Create(target.Handle, &H100, New IntPtr(AscW(Char.ToUpper(ch))), IntPtr.Zero)})
-            wndProc.Invoke(target, New Object() {Message.Create(target.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)})
+            Dim down As Message = Message.Create(target.Handle, &H100, New IntPtr(If(ch = "+"c, Keys.Add, AscW(Char.ToUpper(ch)))), IntPtr.Zero)
+            If target.PreProcessControlMessage(down) <> PreProcessControlState.MessageProcessed Then
+                wndProc.Invoke(target, New Object() {down})
+                wndProc.Invoke(target, New Object() {Message.Create(target.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)})
+            End If
             Application.DoEvents()
         Next
     End Sub
@@ -28,7 +34,6 @@ Public Class AreaTests
     ''' <summary>Clicks a cell of the geography list.</summary>
     Private Shared Sub Cell(ByVal aa As CRA.frmAA, ByVal column As Integer, ByVal row As Integer)
         aa.dgGeoList.Focus()
-        aa.dgGeoList(column, row).Selected = True
         aa.dgGeoList.CurrentCell = aa.dgGeoList(column, row)
     End Sub
 
@@ -225,6 +230,30 @@ Public Class AreaTests
     End Sub
 
     <Fact>
+    Public Sub AssessmentAreaIsTypedIntoTheEmptyLastLineOfTheGrid()
+        Dim main As CRA.frmMain = OpenMain()
+        main.miAsmtAreaAdd.PerformClick()
+        Dim aa As CRA.frmAA = CRA.My.MyProject.Forms.frmAA
+        Type(aa.txtAADesc, "Richmond")
+        ' The first line, in the empty grid: sign, state, county (which fills in its MSA/MD), tract, MSA/MD.
+        Cell(aa, 2, 0)
+        Type(aa.dgGeoList, "+" & vbTab & "51" & vbTab & "760" & vbTab)
+        Assert.Equal({"Virginia", "Richmond city", "Richmond, VA"}, {aa.txtState.Text, aa.txtCounty.Text, aa.txtMSA.Text})
+        Type(aa.dgGeoList, "205" & vbTab & "40060")
+        ' The second, in the empty last line below it, started with the state.
+        Cell(aa, 3, 1)
+        Type(aa.dgGeoList, "51" & vbTab & "87" & vbTab & "200104")
+        Cell(aa, 2, 1)
+        Type(aa.dgGeoList, "+")
+        Answer(DialogResult.Yes, DialogResult.OK, DialogResult.No)
+        Tool(aa, "tbsiSave")
+        Assert.True(aa.IsDisposed)
+        Assert.Equal({"1|2|Richmond|1|1|"}, Rows("select * from AssessmentArea"))
+        Assert.Equal({"1|1|+|51|760|0205.00|40060|", "1|2|+|51|087|2001.04|40060|"}, Rows("select * from AssessmentGeographies"))
+        Assert.Equal(0, Unanswered)
+    End Sub
+
+    <Fact>
     Public Sub MilitaryAreaReplacesTheOthersAndNoMoreAreasCanBeAdded()
         Dim main As CRA.frmMain = OpenMain()
         StoreTwoAreas()
@@ -257,12 +286,15 @@ Public Class AreaTests
         Assert.Equal("2 Richmond 3", shown())
         Tool(aa, "tbsiPrev")
         Assert.Equal("1 Baltimore 3", shown())
+        ' Found from the empty last line, the area shows all its lines and that line.
+        Cell(aa, 3, 3)
         Answer(New Action(Of Form)(Sub(f As Form)
                                        CType(f, CRA.frmFindAA).txtAANumber.Text = "2"
                                        CType(f, CRA.frmFindAA).btnFind.PerformClick()
                                    End Sub))
         Tool(aa, "tbsiFind")
         Assert.Equal("2 Richmond 3", shown())
+        Assert.Equal({"2001.04", "0205.00", "0402.00", ""}, aa.dgGeoList.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells(5).Value)))
         ' The second geography goes and the description changes.
         Cell(aa, 3, 1)
         Press(aa.btnRemove)

@@ -51,9 +51,23 @@ Public Class EditTests
     End Function
 
     ''' <summary>
+    ''' Whether a grid's row is on screen: wholly inside the grid, with its text drawn (dark
+    ''' pixels where the grid, drawn as the screen shows it, has the row).
+    ''' </summary>
+    Private Shared Function Drawn(ByVal g As DataGridView, ByVal r As DataGridViewRow) As Boolean
+        Dim band As Drawing.Rectangle = g.GetRowDisplayRectangle(r.Index, True)
+        If band.Height < r.Height Then Return False
+        Using shot As New Drawing.Bitmap(g.Width, g.Height)
+            g.DrawToBitmap(shot, New Drawing.Rectangle(Drawing.Point.Empty, g.Size))
+            Return Enumerable.Range(band.Top, band.Height).Any(Function(y) Enumerable.Range(band.Left, band.Width).Any(Function(x) shot.GetPixel(x, y).GetBrightness() < 0.5))
+        End Using
+    End Function
+
+    ''' <summary>
     ''' Batch Edit from the main window: picks the record types (Nothing: all, as it opens with),
     ''' begins, answers its closing message, prints if asked and goes back to the Front Page.
-    ''' Returns the selection label (when picked) and the rows of its result grids.
+    ''' Returns the selection label (when picked) and the rows of its result grids that are on
+    ''' screen.
     ''' </summary>
     Private Shared Function BatchEdit(ByVal pick() As String, ByVal print As Boolean) As List(Of String)
         Dim rows As New List(Of String)
@@ -79,7 +93,7 @@ Public Class EditTests
                                       click(be, "btnBegin")
                                       Pump(Function() Not be.bgWorker.IsBusy AndAlso Unanswered = 0, 60)
                                       For Each g In {be.dgvMicroLoans, be.dgvAssessment}
-                                          For Each r As DataGridViewRow In g.Rows
+                                          For Each r As DataGridViewRow In g.Rows.Cast(Of DataGridViewRow).Where(Function(row) Drawn(g, row))
                                               rows.Add(String.Join(" ", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value)).Trim)
                                           Next
                                       Next

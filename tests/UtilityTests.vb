@@ -35,17 +35,26 @@ Public Class UtilityTests
                          submission.UpdateTransmittal(ts)
                          submission.Load(ts.RID & "-1-" & ts.year)
                          seen.Add(submission.Transmittal.institutionName)
-                         ' The user picks the backup in the list.
-                         m.dgBackup.CurrentCell = m.dgBackup.Rows(0).Cells(0)
+                         ' Restore right after the new backup restores the first listed, as does Delete
+                         ' right after another new backup.
                          Answer(DialogResult.Yes, DialogResult.OK)
                          m.btnRestore.PerformClick()
                          Answer(DialogResult.Yes, DialogResult.OK)
                          m.btnDelete.PerformClick()
                          seen.Add(m.dgBackup.Rows.Count & " backups")
+                         Answer(Later(Sub(b As Form)
+                                          CType(b, CRA.frmBackup).lbSubmissions.SelectedIndex = 0
+                                          CType(b, CRA.frmBackup).btnBackup.PerformClick()
+                                      End Sub), DialogResult.OK)
+                         m.btnBackup.PerformClick()
+                         Dim listed As String = CStr(m.dgBackup.Rows(0).Cells("File Name").Value)
+                         Answer(DialogResult.Yes, DialogResult.OK)
+                         m.btnDelete.PerformClick()
+                         seen.Add(m.dgBackup.Rows.Count & " backups, " & If(File.Exists(listed), "kept", "deleted"))
                      End Sub))
         main.BackupMaintenanceToolStripMenuItem.PerformClick()
         Assert.Equal(0, Unanswered)
-        Assert.Equal({"0 backups", "1 backups", "Changed Name Bank", "0 backups"}, seen.ToArray)
+        Assert.Equal({"0 backups", "1 backups", "Changed Name Bank", "0 backups", "0 backups, deleted"}, seen.ToArray)
         Assert.Empty(Directory.GetFiles(strAutobackDir))
         Assert.Equal("Made Up Savings Bank", submission.Transmittal.institutionName)
     End Sub
@@ -122,6 +131,7 @@ Public Class UtilityTests
 
     <Fact>
     Public Sub PrinterSetupTakesAnotherPrinter()
+        NewWorkFolder()
         Dim main As CRA.frmMain = ShowMainWindow()
         Dim picked As String = ""
         ' The last printer listed is picked: when it is not the default one, SetDefaultPrinter, a Windows call, is made.
@@ -150,6 +160,7 @@ Public Class UtilityTests
     <InlineData(0, "notepad.exe /error.log")>
     <InlineData(1, "Encryption Utility.exe")>
     Public Sub UtilityStartsItsProgram(ByVal item As Integer, ByVal program As String)
+        NewWorkFolder()
         Dim main As CRA.frmMain = ShowMainWindow()
         ' The program runs from its own folder, where its stand-ins for the Windows programs are.
         Dim here As String = Directory.GetCurrentDirectory
@@ -172,6 +183,7 @@ Public Class UtilityTests
 
     <Fact>
     Public Sub AboutShowsTheProgramsNameVersionAndPath()
+        NewWorkFolder()
         Dim main As CRA.frmMain = ShowMainWindow()
         Dim shown As String = ""
         Answer(New Action(Of Form)(Sub(f As Form)

@@ -1,0 +1,121 @@
+Imports System.ComponentModel
+Imports System.Reflection
+
+''' <summary>
+''' The program's grids rely on Windows' DataGridView where Mono's differs. Under Mono (known by a
+''' field only its grid has) Mend repairs each grid of a form; under Windows it does nothing.
+''' Mono's grid:
+''' - bound to a DataSet and a DataMember, shows a blank line of no record (and clears DataMember
+'''   when DataSource changes), so it is bound to the member table itself;
+''' - entering the line for a new record of an empty list, adds records to the list and keeps them,
+'''   so that line is marked as being edited once it is current; the mark is dropped as the grid is
+'''   bound to another table, whose rows would otherwise lack the line for a new record;
+''' - reads Nothing from the line for a new record, where Windows reads DBNull from the record it
+'''   adds for that line, so the line's cells give DBNull;
+''' - rebuilding its rows while a key typed into that line inserts a record above it (the screen
+'''   then removes the line below the record, Windows' added record), stores the editor's text into
+'''   the inserted record and has no line below it, so the edit is dropped as the record comes and
+'''   a line is put below it once the rows are rebuilt;
+''' - refilled through its list (the list emptied, then records added), moves the list to the first
+'''   record before it has the record's row and so is left with no current row, so it follows the
+'''   list's position once the row is there;
+''' - selects a cell only after making it current, so a cell is selected as it is entered;
+''' - raises no CellLeave when it loses the focus;
+''' - stores the editor's text at the end of an edit even after the screen has set the cell, so the
+'''   editor is given the value;
+''' - draws no text in a row lower than a line of it (Windows draws what fits), so rows are at
+'''   least a line high.
+''' </summary>
+Public NotInheritable Class MonoGrid
+
+    Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+    Private Shared ReadOnly newRowEditing As FieldInfo = GetType(DataGridView).GetField("new_row_editing", Hidden)
+
+    Private ReadOnly grid As DataGridView
+    Private list As CurrencyManager
+    Private lineBelow As Boolean
+
+    ''' <summary>Repairs the grids among the control's children, at any depth.</summary>
+    Public Shared Sub Mend(ByVal parent As Control)
+        If newRowEditing Is Nothing Then Return
+        For Each c As Control In parent.Controls
+            If TypeOf c Is DataGridView Then Call New MonoGrid(CType(c, DataGridView)).Follow(c, EventArgs.Empty)
+            Mend(c)
+        Next
+    End Sub
+
+    Private Sub New(ByVal g As DataGridView)
+        grid = g
+        For Each col As DataGridViewColumn In g.Columns
+            If g.AllowUserToAddRows AndAlso TypeOf col Is DataGridViewTextBoxColumn Then col.CellTemplate = New NewLineCell
+        Next
+        Dim fonts As IEnumerable(Of Font) = g.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.DefaultCellStyle.Font).Concat({g.DefaultCellStyle.Font, g.Font})
+        g.RowTemplate.MinimumHeight = fonts.Where(Function(f) f IsNot Nothing).Max(Function(f) f.Height) + 4
+        AddHandler g.DataMemberChanged, AddressOf BindToTable
+        AddHandler g.DataMemberChanged, AddressOf Follow
+        AddHandler g.DataSourceChanged, AddressOf Follow
+        AddHandler g.CellEnter, AddressOf SelectCell
+        AddHandler g.CurrentCellChanged, AddressOf KeepNewRow
+        AddHandler g.Leave, AddressOf LeaveCell
+        AddHandler g.CellValueChanged, AddressOf ShowValueInEditor
+        BindToTable(g, EventArgs.Empty)
+    End Sub
+
+    Private Sub BindToTable(ByVal sender As Object, ByVal e As EventArgs)
+        If TypeOf grid.DataSource Is DataSet AndAlso grid.DataMember <> "" Then
+            newRowEditing.SetValue(grid, False)
+            grid.DataSource = CType(grid.DataSource, DataSet).Tables(grid.DataMember)
+        End If
+    End Sub
+
+    ''' <summary>Listens to the list the grid is bound to, after the grid itself.</summary>
+    Private Sub Follow(ByVal sender As Object, ByVal e As EventArgs)
+        If list IsNot Nothing Then RemoveHandler list.ListChanged, AddressOf ListChanged
+        list = If(grid.DataSource Is Nothing OrElse grid.BindingContext Is Nothing, Nothing, TryCast(grid.BindingContext(grid.DataSource, grid.DataMember), CurrencyManager))
+        If list IsNot Nothing Then AddHandler list.ListChanged, AddressOf ListChanged
+    End Sub
+
+    Private Sub ListChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs)
+        If e.ListChangedType = ListChangedType.ItemAdded AndAlso grid.CurrentCell Is Nothing AndAlso list.Position >= 0 Then
+            GetType(DataGridView).GetMethod("OnListPositionChanged", Hidden).Invoke(grid, New Object() {list, EventArgs.Empty})
+        ElseIf e.ListChangedType = ListChangedType.ItemAdded AndAlso grid.IsCurrentCellInEditMode Then
+            lineBelow = grid.CurrentRow.IsNewRow
+            grid.CancelEdit()
+        ElseIf e.ListChangedType = ListChangedType.Reset AndAlso lineBelow Then
+            lineBelow = False
+            GetType(DataGridViewRowCollection).GetMethod("AddInternal", Hidden).Invoke(grid.Rows, New Object() {grid.RowTemplate.Clone(), False})
+        End If
+    End Sub
+
+    Private Sub SelectCell(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+        If grid.SelectionMode = DataGridViewSelectionMode.CellSelect Then grid(e.ColumnIndex, e.RowIndex).Selected = True
+    End Sub
+
+    Private Sub KeepNewRow(ByVal sender As Object, ByVal e As EventArgs)
+        If grid.CurrentRow IsNot Nothing AndAlso grid.CurrentRow.IsNewRow Then newRowEditing.SetValue(grid, True)
+    End Sub
+
+    Private Sub LeaveCell(ByVal sender As Object, ByVal e As EventArgs)
+        If grid.CurrentCell IsNot Nothing Then
+            GetType(DataGridView).GetMethod("OnCellLeave", Hidden).Invoke(grid, New Object() {New DataGridViewCellEventArgs(grid.CurrentCell.ColumnIndex, grid.CurrentCell.RowIndex)})
+        End If
+    End Sub
+
+    Private Sub ShowValueInEditor(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+        If grid.IsCurrentCellInEditMode AndAlso grid.CurrentCellAddress = New Point(e.ColumnIndex, e.RowIndex) Then
+            grid.EditingControl.Text = Convert.ToString(grid.CurrentCell.Value)
+        End If
+    End Sub
+
+    ''' <summary>A text cell that reads DBNull on the line for a new record.</summary>
+    Private Class NewLineCell
+        Inherits DataGridViewTextBoxCell
+
+        Public Overrides ReadOnly Property DefaultNewRowValue() As Object
+            Get
+                Return DBNull.Value
+            End Get
+        End Property
+    End Class
+
+End Class
