@@ -23,8 +23,14 @@ Imports System.Reflection
 ''' - raises no CellLeave when it loses the focus;
 ''' - stores the editor's text at the end of an edit even after the screen has set the cell, so the
 '''   editor is given the value;
-''' - draws no text in a row lower than a line of it (Windows draws what fits), so rows are at
-'''   least a line high.
+''' - draws no text in a row lower than a line of it and the cell's margins (Windows draws what
+'''   fits), so rows are at least that high;
+''' - leaves the focus nowhere when it takes away the editor that has it (as an edit ends), where
+'''   Windows gives it back to the grid, so the grid takes it;
+''' - takes Tab as a dialog key in the program's message loop, so its KeyDown and KeyPress never see
+'''   it (Windows raises them, and the screens act on Tab there), and tabs into hidden columns too,
+'''   which leaves it with no current cell, so Tab is passed on as a key and goes on to the next
+'''   visible cell, or the first of the next line, as on Windows (backwards with Shift).
 ''' </summary>
 Public NotInheritable Class MonoGrid
 
@@ -34,6 +40,7 @@ Public NotInheritable Class MonoGrid
     Private ReadOnly grid As DataGridView
     Private list As CurrencyManager
     Private lineBelow As Boolean
+    Private tabTo As DataGridViewCell
 
     ''' <summary>Repairs the grids among the control's children, at any depth.</summary>
     Public Shared Sub Mend(ByVal parent As Control)
@@ -50,13 +57,17 @@ Public NotInheritable Class MonoGrid
             If g.AllowUserToAddRows AndAlso TypeOf col Is DataGridViewTextBoxColumn Then col.CellTemplate = New NewLineCell
         Next
         Dim fonts As IEnumerable(Of Font) = g.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.DefaultCellStyle.Font).Concat({g.DefaultCellStyle.Font, g.Font})
-        g.RowTemplate.MinimumHeight = fonts.Where(Function(f) f IsNot Nothing).Max(Function(f) f.Height) + 4
+        g.RowTemplate.MinimumHeight = fonts.Where(Function(f) f IsNot Nothing).Max(Function(f) f.Height) + 6
         AddHandler g.DataMemberChanged, AddressOf BindToTable
         AddHandler g.DataMemberChanged, AddressOf Follow
         AddHandler g.DataSourceChanged, AddressOf Follow
         AddHandler g.CellEnter, AddressOf SelectCell
         AddHandler g.CurrentCellChanged, AddressOf KeepNewRow
+        AddHandler g.PreviewKeyDown, AddressOf TabAsKey
+        AddHandler g.KeyDown, AddressOf NoteTabTarget
+        AddHandler g.CurrentCellChanged, AddressOf GoToTabTarget
         AddHandler g.Leave, AddressOf LeaveCell
+        AddHandler g.ControlRemoved, AddressOf KeepFocus
         AddHandler g.CellValueChanged, AddressOf ShowValueInEditor
         BindToTable(g, EventArgs.Empty)
     End Sub
@@ -93,6 +104,40 @@ Public NotInheritable Class MonoGrid
 
     Private Sub KeepNewRow(ByVal sender As Object, ByVal e As EventArgs)
         If grid.CurrentRow IsNot Nothing AndAlso grid.CurrentRow.IsNewRow Then newRowEditing.SetValue(grid, True)
+    End Sub
+
+    Private Sub TabAsKey(ByVal sender As Object, ByVal e As PreviewKeyDownEventArgs)
+        If e.KeyCode = Keys.Tab AndAlso Not e.Control AndAlso Not e.Alt Then e.IsInputKey = True
+    End Sub
+
+    ''' <summary>On Tab, after the screen's own KeyDown, notes the cell Windows goes to.</summary>
+    Private Sub NoteTabTarget(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode <> Keys.Tab OrElse e.Control OrElse e.Alt OrElse grid.CurrentCell Is Nothing Then Return
+        Dim columns As List(Of DataGridViewColumn) = grid.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList
+        If e.Shift Then columns.Reverse()
+        Dim i As Integer = columns.IndexOf(grid.CurrentCell.OwningColumn)
+        Dim row As Integer = grid.CurrentCellAddress.Y + If(e.Shift, -1, 1)
+        If i + 1 < columns.Count Then
+            tabTo = grid(columns(i + 1).Index, grid.CurrentCellAddress.Y)
+        ElseIf row >= 0 AndAlso row < grid.Rows.Count Then
+            tabTo = grid(columns(0).Index, row)
+        End If
+    End Sub
+
+    ''' <summary>Once Mono has moved on Tab (to a hidden column, that is to no cell), the grid is put on the noted cell.</summary>
+    Private Sub GoToTabTarget(ByVal sender As Object, ByVal e As EventArgs)
+        If tabTo Is Nothing Then Return
+        Dim cell As DataGridViewCell = tabTo
+        tabTo = Nothing
+        If grid.CurrentCell Is Nothing OrElse Not grid.CurrentCell.Visible Then grid.CurrentCell = cell
+    End Sub
+
+    Private Sub KeepFocus(ByVal sender As Object, ByVal e As ControlEventArgs)
+        If TypeOf e.Control Is IDataGridViewEditingControl AndAlso e.Control.Focused Then grid.BeginInvoke(New MethodInvoker(AddressOf TakeFocus))
+    End Sub
+
+    Private Sub TakeFocus()
+        If Not grid.ContainsFocus Then grid.Focus()
     End Sub
 
     Private Sub LeaveCell(ByVal sender As Object, ByVal e As EventArgs)

@@ -229,22 +229,44 @@ Public Class AreaTests
         Assert.Equal(0, Unanswered)
     End Sub
 
+    ''' <summary>
+    ''' Presses keys on the keyboard (xdotool, into the focused window), each handled before the
+    ''' next. Tab goes to the grid as Type sends it, through the key preprocessing that the
+    ''' program's message loop does and Application.DoEvents, which the test waits with, does not.
+    ''' </summary>
+    Private Shared Sub TypeOnKeyboard(ByVal grid As DataGridView, ByVal keys As String)
+        For Each k As String In keys.Split(" "c)
+            If k = "Tab" Then
+                Type(grid, vbTab)
+            Else
+                Process.Start(New ProcessStartInfo("xdotool", "key " & k) With {.UseShellExecute = False}).WaitForExit()
+            End If
+            For i As Integer = 1 To 5
+                Threading.Thread.Sleep(30)
+                Application.DoEvents()
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A user clicks the sign of the grid's empty last line and types two geographies on the
+    ''' keyboard, tabbing from cell to cell and on to the next line (past the hidden columns and
+    ''' the line's number): each line starts where typed, codes are padded, the census names and
+    ''' the MSA/MD fill in, the lines show, and the area is saved with them.
+    ''' </summary>
     <Fact>
     Public Sub AssessmentAreaIsTypedIntoTheEmptyLastLineOfTheGrid()
         Dim main As CRA.frmMain = OpenMain()
         main.miAsmtAreaAdd.PerformClick()
         Dim aa As CRA.frmAA = CRA.My.MyProject.Forms.frmAA
         Type(aa.txtAADesc, "Richmond")
-        ' The first line, in the empty grid: sign, state, county (which fills in its MSA/MD), tract, MSA/MD.
-        Cell(aa, 2, 0)
-        Type(aa.dgGeoList, "+" & vbTab & "51" & vbTab & "760" & vbTab)
+        Pump(Nothing, 1)
+        Dim sign As Drawing.Rectangle = aa.dgGeoList.RectangleToScreen(aa.dgGeoList.GetCellDisplayRectangle(2, 0, False))
+        Process.Start(New ProcessStartInfo("xdotool", "mousemove " & sign.X + sign.Width \ 2 & " " & sign.Y + sign.Height \ 2 & " click 1") With {.UseShellExecute = False}).WaitForExit()
+        TypeOnKeyboard(aa.dgGeoList, "plus Tab 5 1 Tab 7 6 0 Tab 0 2 0 5")
         Assert.Equal({"Virginia", "Richmond city", "Richmond, VA"}, {aa.txtState.Text, aa.txtCounty.Text, aa.txtMSA.Text})
-        Type(aa.dgGeoList, "205" & vbTab & "40060")
-        ' The second, in the empty last line below it, started with the state.
-        Cell(aa, 3, 1)
-        Type(aa.dgGeoList, "51" & vbTab & "87" & vbTab & "200104")
-        Cell(aa, 2, 1)
-        Type(aa.dgGeoList, "+")
+        TypeOnKeyboard(aa.dgGeoList, "Tab Tab Tab plus Tab 5 1 Tab 8 7 Tab 2 0 0 1 0 4 Tab")
+        Assert.True(Drawn(aa.dgGeoList, aa.dgGeoList.Rows(0), 3) AndAlso Drawn(aa.dgGeoList, aa.dgGeoList.Rows(1), 3))
         Answer(DialogResult.Yes, DialogResult.OK, DialogResult.No)
         Tool(aa, "tbsiSave")
         Assert.True(aa.IsDisposed)

@@ -51,19 +51,6 @@ Public Class EditTests
     End Function
 
     ''' <summary>
-    ''' Whether a grid's row is on screen: wholly inside the grid, with its text drawn (dark
-    ''' pixels where the grid, drawn as the screen shows it, has the row).
-    ''' </summary>
-    Private Shared Function Drawn(ByVal g As DataGridView, ByVal r As DataGridViewRow) As Boolean
-        Dim band As Drawing.Rectangle = g.GetRowDisplayRectangle(r.Index, True)
-        If band.Height < r.Height Then Return False
-        Using shot As New Drawing.Bitmap(g.Width, g.Height)
-            g.DrawToBitmap(shot, New Drawing.Rectangle(Drawing.Point.Empty, g.Size))
-            Return Enumerable.Range(band.Top, band.Height).Any(Function(y) Enumerable.Range(band.Left, band.Width).Any(Function(x) shot.GetPixel(x, y).GetBrightness() < 0.5))
-        End Using
-    End Function
-
-    ''' <summary>
     ''' Batch Edit from the main window: picks the record types (Nothing: all, as it opens with),
     ''' begins, answers its closing message, prints if asked and goes back to the Front Page.
     ''' Returns the selection label (when picked) and the rows of its result grids that are on

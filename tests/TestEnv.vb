@@ -77,6 +77,19 @@ Public Module TestEnv
             screen.Controls.Cast(Of Control).Where(Function(c) c.Visible AndAlso Not TypeOf c Is StatusStrip).All(Function(c) room.Contains(c.RectangleToScreen(c.ClientRectangle)))
     End Function
 
+    ''' <summary>
+    ''' Whether a grid's row (or its cell in the column) is on screen: wholly inside the grid, with
+    ''' its text drawn (dark pixels where the grid, drawn as the screen shows it, has it).
+    ''' </summary>
+    Public Function Drawn(ByVal g As DataGridView, ByVal r As DataGridViewRow, Optional ByVal column As Integer = -1) As Boolean
+        Dim band As Drawing.Rectangle = If(column < 0, g.GetRowDisplayRectangle(r.Index, True), g.GetCellDisplayRectangle(column, r.Index, True))
+        If band.Height < r.Height Then Return False
+        Using shot As New Drawing.Bitmap(g.Width, g.Height)
+            g.DrawToBitmap(shot, New Drawing.Rectangle(Drawing.Point.Empty, g.Size))
+            Return Enumerable.Range(band.Top, band.Height).Any(Function(y) Enumerable.Range(band.Left, band.Width).Any(Function(x) shot.GetPixel(x, y).GetBrightness() < 0.5))
+        End Using
+    End Function
+
     ''' <summary>True when every control of a dialog lies whole inside it.</summary>
     Public Function Fits(ByVal dialog As Form) As Boolean
         Return dialog.Controls.Cast(Of Control).All(Function(c) dialog.ClientRectangle.Contains(c.Bounds))
