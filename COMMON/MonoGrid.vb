@@ -23,8 +23,8 @@ Imports System.Reflection
 ''' - raises no CellLeave when it loses the focus;
 ''' - stores the editor's text at the end of an edit even after the screen has set the cell, so the
 '''   editor is given the value;
-''' - draws no text in a row lower than a line of it and the cell's margins (Windows draws what
-'''   fits), so rows are at least that high;
+''' - draws no text in a row lower than a line of it, the cell's margins and its borders (Windows
+'''   draws what fits), so rows are at least that high;
 ''' - leaves the focus nowhere when it takes away the editor that has it (as an edit ends), where
 '''   Windows gives it back to the grid, so the grid takes it;
 ''' - takes Tab as a dialog key in the program's message loop, so its KeyDown and KeyPress never see
@@ -57,7 +57,7 @@ Public NotInheritable Class MonoGrid
             If g.AllowUserToAddRows AndAlso TypeOf col Is DataGridViewTextBoxColumn Then col.CellTemplate = New NewLineCell
         Next
         Dim fonts As IEnumerable(Of Font) = g.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.DefaultCellStyle.Font).Concat({g.DefaultCellStyle.Font, g.Font})
-        g.RowTemplate.MinimumHeight = fonts.Where(Function(f) f IsNot Nothing).Max(Function(f) f.Height) + 6
+        g.RowTemplate.MinimumHeight = fonts.Where(Function(f) f IsNot Nothing).Max(Function(f) f.Height) + If(g.CellBorderStyle = DataGridViewCellBorderStyle.None, 4, 6)
         AddHandler g.DataMemberChanged, AddressOf BindToTable
         AddHandler g.DataMemberChanged, AddressOf Follow
         AddHandler g.DataSourceChanged, AddressOf Follow

@@ -63,7 +63,8 @@ Partial Class frmBatchEdit
         '
         'frmBatchEdit
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        ' AutoScaleDimensions are set by the program's designer for this form: setting them here too
+        ' would scale the controls twice where the font differs from the designer's.
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(576, 356)
         Me.Controls.Add(Me.btnBegin)

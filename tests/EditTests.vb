@@ -170,7 +170,7 @@ Public Class EditTests
         Assert.True(New CRA.classAA().SaveNewAA(Area("1", "Area 1", "+"), Path.GetFileNameWithoutExtension(submission.Filename)))
         Dim before As Date = Date.Now
         Dim grid As List(Of String) = BatchEdit(Nothing, True)
-        Dim expected() As String = {"Transmittal 1 0", "Small Business 3 2", "Small Farm None", "Community Development Composite 1 1", "Assessment Area(s) 1 0"}
+        Dim expected() As String = {"Transmittal 1 0", "Small Business 3 2", "Small Farm None", "Community Development Composite 1 1", "Consortium/Third Party Composite None", "Assessment Area(s) 1 0"}
         For Each r In expected
             Assert.Contains(r, grid)
         Next
