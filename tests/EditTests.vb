@@ -191,7 +191,7 @@ Public Class EditTests
         Assert.True(submission.AddLoan(NewLoan("DENIED", "3")))
         Assert.True(submission.NewCommDevLoan(CommDev("10", "InstTotal=5")))
         ' Cancel before a run goes back to the Front Page.
-        Answer(New Action(Of Form)(Sub(f) f.BeginInvoke(New MethodInvoker(AddressOf CType(f.Controls.Find("btnCancel", True)(0), Button).PerformClick))))
+        Answer(Click("btnCancel"))
         CRA.My.MyProject.Forms.frmMain.btnBatchEdit.PerformClick()
         Assert.True(CRA.My.MyProject.Forms.frmMain.Enabled AndAlso CRA.My.MyProject.Forms.frmMain.panelMain.Visible)
         Assert.Equal({"1 SELECTED", "Small Business 1 1"}, BatchEdit({"Small Business"}, False))

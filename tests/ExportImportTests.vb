@@ -51,11 +51,6 @@ Public Class ExportImportTests
         Return t.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).OrderBy(Function(r) r).ToArray
     End Function
 
-    ''' <summary>Clicks a button of the answered window once its handler has returned.</summary>
-    Private Shared Function Click(ByVal name As String) As Action(Of Form)
-        Return Sub(f) f.BeginInvoke(New MethodInvoker(AddressOf CType(f.Controls.Find(name, True)(0), Button).PerformClick))
-    End Function
-
     ''' <summary>Checks options or boxes of the answered window, then clicks a button.</summary>
     Private Shared Function Choose(ByVal button As String, ByVal ParamArray boxes() As String) As Action(Of Form)
         Return Sub(f)

@@ -205,7 +205,7 @@ Public Class ReportTests
                           main.miTractRpt, main.miBorrowerRpt, main.miBusFarmRpt, main.miSubStatusRpt}
             ' The Submission Status report asks first.
             If item Is main.miSubStatusRpt Then Answer(DialogResult.OK)
-            Answer(New Action(Of Form)(Sub(f) f.BeginInvoke(New MethodInvoker(AddressOf CType(f.Controls.Find("btnCancel", True)(0), Button).PerformClick))))
+            Answer(Click("btnCancel"))
             item.PerformClick()
             Assert.True(main.Enabled AndAlso main.panelMain.Visible, item.Text)
         Next

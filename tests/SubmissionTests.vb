@@ -15,11 +15,6 @@ Public Class SubmissionTests
         Assert.False(classSubmission.CreateSubmissionFile(MadeUpBank()))
     End Sub
 
-    ''' <summary>Clicks a button of the answered window once its handler has returned.</summary>
-    Private Shared Function Click(ByVal name As String) As Action(Of Form)
-        Return Sub(f) f.BeginInvoke(New MethodInvoker(AddressOf CType(f.Controls.Find(name, True)(0), Button).PerformClick))
-    End Function
-
     Private Shared Function Tool(ByVal f As Form, ByVal name As String) As ToolStripItem
         Return CType(f.Controls.Find("tsLT", True)(0), ToolStrip).Items(name)
     End Function

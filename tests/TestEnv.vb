@@ -58,11 +58,16 @@ Public Module TestEnv
         Return main
     End Function
 
+    ''' <summary>Clicks a button of the answered window once its handler has returned.</summary>
+    Public Function Click(ByVal name As String) As Action(Of Form)
+        Return Sub(f) f.BeginInvoke(New MethodInvoker(AddressOf CType(f.Controls.Find(name, True)(0), Button).PerformClick))
+    End Function
+
     ''' <summary>Answers the Submission Manager by opening the listed submission <paramref name="name"/>.</summary>
     Public Function OpenFromManager(ByVal name As String) As Action(Of Form)
         Return Sub(f As Form)
                    CType(f.Controls.Find("lbSubmissions", True)(0), ListBox).SelectedItem = name
-                   f.BeginInvoke(New MethodInvoker(AddressOf CType(f.Controls.Find("btnOpen", True)(0), Button).PerformClick))
+                   Click("btnOpen")(f)
                End Sub
     End Function
 
