@@ -30,7 +30,13 @@ Imports System.Reflection
 ''' - takes Tab as a dialog key in the program's message loop, so its KeyDown and KeyPress never see
 '''   it (Windows raises them, and the screens act on Tab there), and tabs into hidden columns too,
 '''   which leaves it with no current cell, so Tab is passed on as a key and goes on to the next
-'''   visible cell, or the first of the next line, as on Windows (backwards with Shift).
+'''   visible cell, or the first of the next line, as on Windows (backwards with Shift);
+''' - begins an edit as a key is released too, so a cell the screen has just ended an edit in is in
+'''   edit again, and Tab there is taken by the editor, past the screen's KeyDown and this Tab
+'''   repair; such an edit, begun with nothing typed, is dropped;
+''' - has no record behind the line for a new record, where Windows has added one, so what the
+'''   screen writes into that line (a refused key writes the cell's value back) is not stored, and
+'''   the edit is dropped instead of committed (a commit there fails, and leaves the edit on).
 ''' </summary>
 Public NotInheritable Class MonoGrid
 
@@ -41,6 +47,7 @@ Public NotInheritable Class MonoGrid
     Private list As CurrencyManager
     Private lineBelow As Boolean
     Private tabTo As DataGridViewCell
+    Private editBegun As Boolean
 
     ''' <summary>Repairs the grids among the control's children, at any depth.</summary>
     Public Shared Sub Mend(ByVal parent As Control)
@@ -69,6 +76,9 @@ Public NotInheritable Class MonoGrid
         AddHandler g.Leave, AddressOf LeaveCell
         AddHandler g.ControlRemoved, AddressOf KeepFocus
         AddHandler g.CellValueChanged, AddressOf ShowValueInEditor
+        AddHandler g.CellBeginEdit, Sub() editBegun = True
+        AddHandler g.KeyDown, Sub() editBegun = False
+        AddHandler g.KeyUp, AddressOf DropEditBegunByKeyUp
         BindToTable(g, EventArgs.Empty)
     End Sub
 
@@ -132,6 +142,12 @@ Public NotInheritable Class MonoGrid
         If grid.CurrentCell Is Nothing OrElse Not grid.CurrentCell.Visible Then grid.CurrentCell = cell
     End Sub
 
+    ''' <summary>An edit begun as a key is released (no KeyDown since), with nothing typed, is dropped.</summary>
+    Private Sub DropEditBegunByKeyUp(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If editBegun AndAlso grid.IsCurrentCellInEditMode Then grid.CancelEdit()
+        editBegun = False
+    End Sub
+
     Private Sub KeepFocus(ByVal sender As Object, ByVal e As ControlEventArgs)
         If TypeOf e.Control Is IDataGridViewEditingControl AndAlso e.Control.Focused Then grid.BeginInvoke(New MethodInvoker(AddressOf TakeFocus))
     End Sub
@@ -161,6 +177,27 @@ Public NotInheritable Class MonoGrid
                 Return DBNull.Value
             End Get
         End Property
+
+        Private committing As Boolean
+
+        ''' <summary>Parsing the editor's text begins the commit of an edit (Mono parses there only).</summary>
+        Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As TypeConverter, ByVal valueTypeConverter As TypeConverter) As Object
+            committing = True
+            Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
+        End Function
+
+        ''' <summary>
+        ''' The line for a new record has no record to store into: committing an edit there fails as
+        ''' before (the edit stays until the screen starts the line); what the screen writes into it
+        ''' (a refused key writes the cell's value back) is not stored, and the edit is dropped.
+        ''' </summary>
+        Protected Overrides Function SetValue(ByVal rowIndex As Integer, ByVal value As Object) As Boolean
+            Dim commit As Boolean = committing
+            committing = False
+            If commit OrElse DataGridView Is Nothing OrElse rowIndex <> DataGridView.NewRowIndex Then Return MyBase.SetValue(rowIndex, value)
+            If DataGridView.IsCurrentCellInEditMode Then DataGridView.CancelEdit()
+            Return True
+        End Function
     End Class
 
 End Class

@@ -249,10 +249,11 @@ Public Class AreaTests
     End Sub
 
     ''' <summary>
-    ''' A user clicks the sign of the grid's empty last line and types two geographies on the
+    ''' A user clicks the sign of the grid's empty last line and types three geographies on the
     ''' keyboard, tabbing from cell to cell and on to the next line (past the hidden columns and
-    ''' the line's number): each line starts where typed, codes are padded, the census names and
-    ''' the MSA/MD fill in, the lines show, and the area is saved with them.
+    ''' the line's number), also out of a typed MSA/MD: each line starts where typed, a key the
+    ''' screen refuses as the first of a line is refused and typing goes on, codes are padded, the
+    ''' census names and the MSA/MD fill in, the lines show, and the area is saved with them.
     ''' </summary>
     <Fact>
     Public Sub AssessmentAreaIsTypedIntoTheEmptyLastLineOfTheGrid()
@@ -265,13 +266,14 @@ Public Class AreaTests
         Process.Start(New ProcessStartInfo("xdotool", "mousemove " & sign.X + sign.Width \ 2 & " " & sign.Y + sign.Height \ 2 & " click 1") With {.UseShellExecute = False}).WaitForExit()
         TypeOnKeyboard(aa.dgGeoList, "plus Tab 5 1 Tab 7 6 0 Tab 0 2 0 5")
         Assert.Equal({"Virginia", "Richmond city", "Richmond, VA"}, {aa.txtState.Text, aa.txtCounty.Text, aa.txtMSA.Text})
-        TypeOnKeyboard(aa.dgGeoList, "Tab Tab Tab plus Tab 5 1 Tab 8 7 Tab 2 0 0 1 0 4 Tab")
-        Assert.True(Drawn(aa.dgGeoList, aa.dgGeoList.Rows(0), 3) AndAlso Drawn(aa.dgGeoList, aa.dgGeoList.Rows(1), 3))
+        ' The third line is reached by Tab from the second's typed MSA/MD, and its first key is refused.
+        TypeOnKeyboard(aa.dgGeoList, "Tab Tab Tab x plus Tab 5 1 Tab 8 7 Tab 2 0 0 1 0 4 Tab 4 0 0 6 0 Tab Tab x plus Tab 2 4 Tab 5 Tab n Tab 1 2 5 8 0 Tab")
+        Assert.True(Enumerable.Range(0, 3).All(Function(i) Drawn(aa.dgGeoList, aa.dgGeoList.Rows(i), 3)))
         Answer(DialogResult.Yes, DialogResult.OK, DialogResult.No)
         Tool(aa, "tbsiSave")
         Assert.True(aa.IsDisposed)
         Assert.Equal({"1|2|Richmond|1|1|"}, Rows("select * from AssessmentArea"))
-        Assert.Equal({"1|1|+|51|760|0205.00|40060|", "1|2|+|51|087|2001.04|40060|"}, Rows("select * from AssessmentGeographies"))
+        Assert.Equal({"1|1|+|51|760|0205.00|40060|", "1|2|+|51|087|2001.04|40060|", "1|3|+|24|005|NA|12580|"}, Rows("select * from AssessmentGeographies"))
         Assert.Equal(0, Unanswered)
     End Sub
 
