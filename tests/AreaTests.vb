@@ -425,13 +425,18 @@ Public Class AreaTests
                                                                                  b.chkChangeMSA.Checked = True
                                                                                  b.txtOldMsa.Text = "12580"
                                                                                  b.txtNewMsa.Text = msa
+                                                                                 b.chkAuditTrail.Checked = True
                                                                                  b.btnBegin.PerformClick()
                                                                              End Sub)
+        Dim since As Date = Date.Now.AddSeconds(-1)
         ' 99999 is no MSA/MD of the census data: refused, and the dialog stays for another try.
         Answer(change("99999"), DialogResult.OK, change("40060"), DialogResult.OK)
         main.BatchMSAMDChangeToolStripMenuItem.PerformClick()
         Assert.Equal({"C1|40060|3", "C2|47894|2"}, Rows("select LoanNumber, MSA_Code, Status from Loan order by LoanNumber"))
         Assert.Equal({"1|40060", "2|40060"}, Rows("select distinct AsmtNumber, MSACode from AssessmentGeographies order by AsmtNumber"))
+        ' The audit trail's job is named after its title; the whole title and the run date show on its page.
+        Assert.Matches("the CRA Batch MSA/MD Change Audit Trail Report.*" & Text.RegularExpressions.Regex.Escape(Date.Today.ToShortDateString) & " \d+:\d\d:\d\d", Printed(since, "CHANGED LAR RECORD: C1"))
+        Assert.Contains(Directory.GetFiles(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF"), "the_CRA_Batch_MSA*"), Function(f) File.GetLastWriteTime(f) >= since)
         Assert.Equal(0, Unanswered)
     End Sub
 

@@ -82,12 +82,17 @@ Namespace GrapeCity.ActiveReports.Document
             MyBase.OnPrintPage(e)
         End Sub
 
+        Protected Overrides Sub OnEndPrint(e As PrintEventArgs)
+            NameJob(Me, e)
+            MyBase.OnEndPrint(e)
+        End Sub
+
         ''' <summary>
         ''' Mono's CUPS printing writes the job's name into a copy of its job record, so every job
         ''' reaches the queue as "Untitled"; under Mono the name is put into the record itself here,
-        ''' before the job is sent.
+        ''' before the job is sent. An EndPrint handler of any PrintDocument (COMMON's audit trail too).
         ''' </summary>
-        Protected Overrides Sub OnEndPrint(e As PrintEventArgs)
+        Public Shared Sub NameJob(sender As Object, e As PrintEventArgs)
             Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Instance
             Dim jobs As Hashtable = TryCast(GetType(PrintDocument).Assembly.GetType("System.Drawing.Printing.PrintingServicesUnix")?.GetField("doc_info", flags)?.GetValue(Nothing), Hashtable)
             Dim context As Object = GetType(PrintEventArgs).GetProperty("GraphicsContext", flags)?.GetValue(e)
@@ -97,11 +102,10 @@ Namespace GrapeCity.ActiveReports.Document
                 Dim hdc As Object = context.GetType().GetProperty("Hdc", flags).GetValue(context)
                 Dim job As ValueType = TryCast(jobs(hdc), ValueType)
                 If job IsNot Nothing Then
-                    job.GetType().GetField("title").SetValue(job, DocumentName)
+                    job.GetType().GetField("title").SetValue(job, CType(sender, PrintDocument).DocumentName)
                     jobs(hdc) = job
                 End If
             End If
-            MyBase.OnEndPrint(e)
         End Sub
     End Class
 
