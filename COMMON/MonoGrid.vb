@@ -30,7 +30,9 @@ Imports System.Reflection
 ''' - takes Tab as a dialog key in the program's message loop, so its KeyDown and KeyPress never see
 '''   it (Windows raises them, and the screens act on Tab there), and tabs into hidden columns too,
 '''   which leaves it with no current cell, so Tab is passed on as a key and goes on to the next
-'''   visible cell, or the first of the next line, as on Windows (backwards with Shift).
+'''   visible cell, or the first of the next line, as on Windows (backwards with Shift);
+''' - fits columns that are to fit all their cells (the backup list's) to their headers only, so they
+'''   are fitted to the cells as the grid is bound and as its list changes.
 ''' </summary>
 Public NotInheritable Class MonoGrid
 
@@ -84,6 +86,7 @@ Public NotInheritable Class MonoGrid
         If list IsNot Nothing Then RemoveHandler list.ListChanged, AddressOf ListChanged
         list = If(grid.DataSource Is Nothing OrElse grid.BindingContext Is Nothing, Nothing, TryCast(grid.BindingContext(grid.DataSource, grid.DataMember), CurrencyManager))
         If list IsNot Nothing Then AddHandler list.ListChanged, AddressOf ListChanged
+        FitColumns()
     End Sub
 
     Private Sub ListChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs)
@@ -96,6 +99,11 @@ Public NotInheritable Class MonoGrid
             lineBelow = False
             GetType(DataGridViewRowCollection).GetMethod("AddInternal", Hidden).Invoke(grid.Rows, New Object() {grid.RowTemplate.Clone(), False})
         End If
+        FitColumns()
+    End Sub
+
+    Private Sub FitColumns()
+        If grid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells Then grid.AutoResizeColumns()
     End Sub
 
     Private Sub SelectCell(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)

@@ -91,8 +91,10 @@ Public Class classSubmission
     Public Shared Function CreateBackupFile(ByVal submissionName As String, ByVal isManual As Boolean) As BackupReturn
         If Not Directory.Exists(strAutobackDir) Then Return BackupReturn.UnknownLocation
         Try
-            File.Copy(Path.Combine("data", submissionName & ".sdf"), _
-                Path.Combine(strAutobackDir, submissionName & "-" & Date.Now.ToString("yyyyMMddHHmmssfff") & If(isManual, ".mbk", ".abk")))
+            Dim backup As String = Path.Combine(strAutobackDir, submissionName & "-" & Date.Now.ToString("yyyyMMddHHmmssfff") & If(isManual, ".mbk", ".abk"))
+            File.Copy(Path.Combine("data", submissionName & ".sdf"), backup)
+            ' Mono's copy keeps the submission's last write time; Mono's creation time is the earlier of a file's last write and status change times.
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then File.SetLastWriteTime(backup, Date.Now)
             Return BackupReturn.Successful
         Catch ex As Exception
             LogError(Date.Now.ToShortDateString & " CreateBackupFile failed - " & ex.Message)

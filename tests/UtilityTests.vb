@@ -42,11 +42,17 @@ Public Class UtilityTests
                          Answer(DialogResult.Yes, DialogResult.OK)
                          m.btnDelete.PerformClick()
                          seen.Add(m.dgBackup.Rows.Count & " backups")
-                         Answer(Later(Sub(b As Form)
-                                          CType(b, CRA.frmBackup).lbSubmissions.SelectedIndex = 0
-                                          CType(b, CRA.frmBackup).btnBackup.PerformClick()
-                                      End Sub), DialogResult.OK)
-                         m.btnBackup.PerformClick()
+                         For Each pause As Integer In {0, 2000}
+                             Threading.Thread.Sleep(pause)
+                             Answer(Later(Sub(b As Form)
+                                              CType(b, CRA.frmBackup).lbSubmissions.SelectedIndex = 0
+                                              CType(b, CRA.frmBackup).btnBackup.PerformClick()
+                                          End Sub), DialogResult.OK)
+                             m.btnBackup.PerformClick()
+                         Next
+                         ' Backups two seconds apart are each listed at the time they were made (the time in their names).
+                         Dim made = m.dgBackup.Rows.Cast(Of DataGridViewRow).Select(Function(r) (CDate(r.Cells("Date / Time").Value) - Date.ParseExact(Path.GetFileName(CStr(r.Cells("File Name").Value)).Substring(18, 14), "yyyyMMddHHmmss", Nothing)).TotalSeconds)
+                         seen.Add(m.dgBackup.Rows.Count & " made then: " & made.All(Function(d) d >= 0 AndAlso d <= 1) & ", whole: " & (m.dgBackup.Columns("Date / Time").Width >= m.dgBackup.Rows(0).Cells("Date / Time").PreferredSize.Width))
                          Dim listed As String = CStr(m.dgBackup.Rows(0).Cells("File Name").Value)
                          Answer(DialogResult.Yes, DialogResult.OK)
                          m.btnDelete.PerformClick()
@@ -54,8 +60,8 @@ Public Class UtilityTests
                      End Sub))
         main.BackupMaintenanceToolStripMenuItem.PerformClick()
         Assert.Equal(0, Unanswered)
-        Assert.Equal({"0 backups", "1 backups", "Changed Name Bank", "0 backups", "0 backups, deleted"}, seen.ToArray)
-        Assert.Empty(Directory.GetFiles(strAutobackDir))
+        Assert.Equal({"0 backups", "1 backups", "Changed Name Bank", "0 backups", "2 made then: True, whole: True", "1 backups, deleted"}, seen.ToArray)
+        Assert.Single(Directory.GetFiles(strAutobackDir))
         Assert.Equal("Made Up Savings Bank", submission.Transmittal.institutionName)
     End Sub
 
