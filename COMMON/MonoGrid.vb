@@ -36,7 +36,9 @@ Imports System.Reflection
 '''   repair; such an edit, begun with nothing typed, is dropped;
 ''' - has no record behind the line for a new record, where Windows has added one, so what the
 '''   screen writes into that line (a refused key writes the cell's value back) is not stored, and
-'''   the edit is dropped instead of committed (a commit there fails, and leaves the edit on).
+'''   the edit is dropped instead of committed (a commit there fails, and leaves the edit on);
+''' - fits columns that are to fit all their cells (the backup list's) to their headers only, so they
+'''   are fitted to the cells as the grid is bound and as its list changes.
 ''' </summary>
 Public NotInheritable Class MonoGrid
 
@@ -94,6 +96,7 @@ Public NotInheritable Class MonoGrid
         If list IsNot Nothing Then RemoveHandler list.ListChanged, AddressOf ListChanged
         list = If(grid.DataSource Is Nothing OrElse grid.BindingContext Is Nothing, Nothing, TryCast(grid.BindingContext(grid.DataSource, grid.DataMember), CurrencyManager))
         If list IsNot Nothing Then AddHandler list.ListChanged, AddressOf ListChanged
+        FitColumns()
     End Sub
 
     Private Sub ListChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs)
@@ -106,6 +109,11 @@ Public NotInheritable Class MonoGrid
             lineBelow = False
             GetType(DataGridViewRowCollection).GetMethod("AddInternal", Hidden).Invoke(grid.Rows, New Object() {grid.RowTemplate.Clone(), False})
         End If
+        FitColumns()
+    End Sub
+
+    Private Sub FitColumns()
+        If grid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells Then grid.AutoResizeColumns()
     End Sub
 
     Private Sub SelectCell(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
