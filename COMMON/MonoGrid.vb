@@ -15,7 +15,9 @@ Imports System.Reflection
 ''' - rebuilding its rows while a key typed into that line inserts a record above it (the screen
 '''   then removes the line below the record, Windows' added record), stores the editor's text into
 '''   the inserted record and has no line below it, so the edit is dropped as the record comes and
-'''   a line is put below it once the rows are rebuilt;
+'''   a line is put below it once the rows are rebuilt; it rebuilds them with no line for a new
+'''   record while that line is marked as being edited, and the last record would show as that
+'''   line, so a line is put below the records then too;
 ''' - refilled through its list (the list emptied, then records added), moves the list to the first
 '''   record before it has the record's row and so is left with no current row, so it follows the
 '''   list's position once the row is there;
@@ -105,7 +107,7 @@ Public NotInheritable Class MonoGrid
         ElseIf e.ListChangedType = ListChangedType.ItemAdded AndAlso grid.IsCurrentCellInEditMode Then
             lineBelow = grid.CurrentRow.IsNewRow
             grid.CancelEdit()
-        ElseIf e.ListChangedType = ListChangedType.Reset AndAlso lineBelow Then
+        ElseIf e.ListChangedType = ListChangedType.Reset AndAlso (lineBelow OrElse grid.AllowUserToAddRows AndAlso grid.Rows.Count = list.Count) Then
             lineBelow = False
             GetType(DataGridViewRowCollection).GetMethod("AddInternal", Hidden).Invoke(grid.Rows, New Object() {grid.RowTemplate.Clone(), False})
         End If

@@ -332,6 +332,24 @@ Public Class AreaTests
         Assert.Equal(0, Unanswered)
     End Sub
 
+    ''' <summary>
+    ''' In Update mode a line typed into the empty last line stays listed above that line as the
+    ''' area is checked with Edit, which rebuilds the list.
+    ''' </summary>
+    <Fact>
+    Public Sub LineTypedIntoAnAreaBeingUpdatedStaysListed()
+        Dim main As CRA.frmMain = OpenMain()
+        StoreTwoAreas()
+        main.miAsmtAreaUpdate.PerformClick()
+        Dim aa As CRA.frmAA = CRA.My.MyProject.Forms.frmAA
+        Cell(aa, 2, 3)
+        Type(aa.dgGeoList, "+")
+        Answer(DialogResult.OK, DialogResult.OK)
+        Tool(aa, "tbsiEdit")
+        Assert.Equal({"+", "+", "+", "+", ""}, aa.dgGeoList.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells(2).Value)))
+        Assert.Equal(0, Unanswered)
+    End Sub
+
     <Fact>
     Public Sub DeletingAnAssessmentAreaRenumbersTheOneAfterIt()
         Dim main As CRA.frmMain = OpenMain()
