@@ -137,6 +137,8 @@ Public Class LoanTests
         For Each s As String In {"Made Up Savings Bank", "Small Business", "Complete", "SB-7", "150", "20240315", "Revenue Code:", "Maryland"}
             Assert.Contains(s, page)
         Next
+        ' The text is printed at its size, so a label keeps clear of the value beside it.
+        Assert.Contains("Respondent ID: 0000012345", page)
         Tool("tbsiClose")
     End Sub
 

@@ -32,13 +32,13 @@ Namespace GrapeCity.ActiveReports.Document
         End Function
 
         ''' <summary>Draws page <paramref name="index"/> with its top left corner at (left, top) in inches;
-        ''' <paramref name="scale"/> is the graphics' units per inch.</summary>
-        Friend Sub DrawPage(g As Graphics, index As Integer, left As Single, top As Single, scale As Single)
+        ''' <paramref name="scale"/> is the graphics' units per inch, <paramref name="fontScale"/> scales the text.</summary>
+        Friend Sub DrawPage(g As Graphics, index As Integer, left As Single, top As Single, scale As Single, Optional fontScale As Single = 1)
             g.FillRectangle(Brushes.White, left * scale, top * scale, PaperWidth * scale, PaperHeight * scale)
             Using fmt As New StringFormat(StringFormatFlags.NoWrap Or StringFormatFlags.NoClip)
                 For Each t In Pages(index)
                     fmt.Alignment = CType(t.Align, StringAlignment)
-                    Using f As New Font("Arial", t.Size, If(t.Bold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Point)
+                    Using f As New Font("Arial", t.Size * fontScale, If(t.Bold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Point)
                         g.DrawString(t.Text, f, Brushes.Black, New RectangleF((left + t.X) * scale, (top + t.Y) * scale, t.Width * scale, t.Height * 2 * scale), fmt)
                     End Using
                 Next
@@ -76,7 +76,8 @@ Namespace GrapeCity.ActiveReports.Document
 
         Protected Overrides Sub OnPrintPage(e As PrintPageEventArgs)
             e.Graphics.PageUnit = GraphicsUnit.Point
-            doc.DrawPage(e.Graphics, pageIndex, -e.PageSettings.HardMarginX / 100, -e.PageSettings.HardMarginY / 100, 72)
+            ' Mono's printer graphics draw text a third larger than its size (as at 96 rather than 72 to the inch).
+            doc.DrawPage(e.Graphics, pageIndex, -e.PageSettings.HardMarginX / 100, -e.PageSettings.HardMarginY / 100, 72, If(Type.GetType("Mono.Runtime") Is Nothing, 1, 0.75F))
             pageIndex += 1
             e.HasMorePages = pageIndex < doc.Pages.Count
             MyBase.OnPrintPage(e)
