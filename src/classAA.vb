@@ -59,7 +59,7 @@ Public Class classAA
             cmd.CommandText = "select asmtnumber, status, description, militarycode, convert(bit,displaynames) as DisplayNames, validityeditcodes from  AssessmentArea where AsmtNumber = ? "
             da.Fill(ds, "AssessmentArea")
         Catch ex As Exception
-
+            classSubmission.LogError(" GetAAGeo - " & ex.Message)
         Finally
             conn.Close()
 
@@ -294,9 +294,8 @@ Public Class classAA
         Dim MilitaryFlag1 As Boolean = False
         Dim MilitaryFlag2 As Boolean = False
 
+        Dim afconbefore As SqlServerCe.SqlCeConnection = New SqlServerCe.SqlCeConnection("Data Source=" & "data\" & filenamefrom & " ;" & "Max Database Size =" & 4000 & ";")
         Try
-
-            Dim afconbefore As SqlServerCe.SqlCeConnection = New SqlServerCe.SqlCeConnection("Data Source=" & "data\" & filenamefrom & " ;" & "Max Database Size =" & 4000 & ";")
             cmdget = afconbefore.CreateCommand
             cmdget.CommandText = "select * from assessmentgeographies order by convert(int,asmtnumber) asc "
             afconbefore.Open()
@@ -501,6 +500,9 @@ Public Class classAA
             classSubmission.LogError(DateTime.Now.ToShortDateString & " CopyAA - " & ex.Message)
             MessageBox.Show("Copy Assessment Area(s) has encountered an error. " & System.Environment.NewLine & "Please try again or contact CRA Technical Support.", "Copy Assessment Area", MessageBoxButtons.OK)
             Return False
+        Finally
+            afconbefore.Close()
+            If cnto IsNot Nothing Then cnto.Close()
         End Try
     End Function
     ''' <summary>
@@ -1486,11 +1488,13 @@ Public Class classAA
             Dim cm As SqlServerCe.SqlCeCommand = cn.CreateCommand
 
             Dim resourceStream As Stream = Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream("CRA.spAAedits.txt")
-            Dim ResourceReader As New StreamReader(resourceStream)
+            Dim stringSplitter() As String
+            Using ResourceReader As New StreamReader(resourceStream)
 
-            ' Statements are split on ";", so no statement in the resource may contain a semicolon
-            ' inside text. The empty piece after a trailing ";" is skipped below.
-            Dim stringSplitter() As String = ResourceReader.ReadToEnd.Split(";")
+                ' Statements are split on ";", so no statement in the resource may contain a semicolon
+                ' inside text. The empty piece after a trailing ";" is skipped below.
+                stringSplitter = ResourceReader.ReadToEnd.Split(";")
+            End Using
             Dim CommandText As String
             For Each CommandText In stringSplitter
                 ' Each statement fails on its own, so the statements after it still run.
