@@ -79,6 +79,7 @@ Public Class classBatchEdit
                             sr = New IO.StreamReader(asm.GetManifestResourceStream("CRA.LoanEdits_SP.txt"))
                             str = sr.ReadToEnd
                     End Select
+                    sr.Close()
                     ' Statements are split on every ';', so a semicolon inside a string literal in
                     ' a script would cut that statement in two. A trailing ';' leaves an empty
                     ' last entry, which the q <> "" test skips.
@@ -510,6 +511,12 @@ Public Class classBatchEdit
                     Dim msa_code As String
                     Dim tract_code As String
 
+                    cmd1 = New SqlServerCe.SqlCeCommand
+                    cmd2 = New SqlServerCe.SqlCeCommand
+                    cmd3 = New SqlServerCe.SqlCeCommand
+                    cmd3_2 = New SqlServerCe.SqlCeCommand
+                    cmd4 = New SqlServerCe.SqlCeCommand
+
                     ' "NA" becomes "00000", which is looked up in StateCountyMSANames rather than
                     ' MSA. A missing combination then gives V947 instead of V945.
                     If drLoan.Item("MSA_Code") = "NA" Then
@@ -640,17 +647,17 @@ Public Class classBatchEdit
                 Loop
 
             Catch ex As Exception
-
+                LogError(" CheckCensusData in classBatchEdit failed - " & ex.Message)
+                Return False
             Finally
-                drLoan.Close()
+                If drLoan IsNot Nothing Then drLoan.Close()
                 cnCensus.Close()
             End Try
         Else
             Try
                 If cnLoan.State = ConnectionState.Closed Then cnLoan.Open()
                 Dim cmd7 As SqlServerCe.SqlCeCommand = cnLoan.CreateCommand
-                cmd7.CommandText = "Update TempLoan Set ValidityEditCodes = ValidityEditCodes + 'V930, V935, 'Where LoanNumber = ? and TypeCode = ?"
-                cmd7.Parameters.AddWithValue("loanNumber", drLoan.Item("LoanNumber"))
+                cmd7.CommandText = "Update TempLoan Set ValidityEditCodes = ValidityEditCodes + 'V930, V935, 'Where TypeCode = ?"
                 cmd7.Parameters.AddWithValue("loanType", lnType)
                 cmd7.ExecuteNonQuery()
             Catch ex As Exception
@@ -696,6 +703,9 @@ Public Class classBatchEdit
         Try
             cn.Open()
             transaction = cn.BeginTransaction()
+            For Each c As SqlServerCe.SqlCeCommand In New SqlServerCe.SqlCeCommand() {cmd1, cmd2, cmd3, cmd4, cmd5, cmd6, cmd7, cmd8}
+                c.Transaction = transaction
+            Next
 
             'Write loan data from temp to real
             cnt = cmd1.ExecuteNonQuery
@@ -723,6 +733,9 @@ Public Class classBatchEdit
                 ' Commit is reached only when the loan counts match. The later count checks decide
                 ' only whether their temp tables are cleared.
                 transaction.Commit()
+            Else
+                transaction.Rollback()
+                Return False
             End If
         Catch ex As Exception
             If transaction IsNot Nothing Then transaction.Rollback()
