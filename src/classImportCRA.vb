@@ -804,6 +804,9 @@ Public Class classImportCRA
                 If worker.CancellationPending Then
                     sqlCETransaction.Rollback()
                     sqlCEConnection.Close()
+                    If fsFileStream IsNot Nothing Then
+                        fsFileStream.Close()
+                    End If
                     If bDeleteFlag AndAlso System.IO.File.Exists(subFilePath) Then
                         System.IO.File.Delete(subFilePath)
                     End If
