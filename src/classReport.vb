@@ -172,10 +172,10 @@ Public Class classReport
             dbAdapter.Fill(dsEdits, "Edits")
 
             ' see if we need to restrict by date
-            If actionDate = selectRange.ActionTaken And reportType <> "Assessment Area" Then
+            If actionDate = selectRange.ActionTaken And dsEdits.Tables(0).Columns.Contains("ActionDate") Then
                 ' The date filter reads column 2 by position, so it depends on ActionDate being
-                ' the third field selected. It is skipped for Assessment Area because that query
-                ' has no ActionDate.
+                ' the third field selected. It is skipped for every report whose query has no
+                ' ActionDate.
                 For Each r As DataRow In dsEdits.Tables(0).Rows()
                     ' we have to format the action date since it is stored yyyymmdd
                     Dim testDate As String = r(2).ToString.PadRight(8, " ")
