@@ -854,7 +854,7 @@ Public Class classSubmission
         End Try
 
         'Check count of loans with passed in number
-        If count = 1 Then
+        If count >= 1 Then
             'Loan number exists
             Return True
         Else
@@ -882,6 +882,7 @@ Public Class classSubmission
 
             cmd.CommandText = "update CommDevLoan set status = '" & CInt(classLoan.LoanStatus.NoSet).ToString & "'"
             cmd.ExecuteNonQuery()
+            Return True
         Catch ex As Exception
             LogError("SetAllLoansToIncomplete Failed - " & ex.Message)
             Return False
@@ -922,17 +923,25 @@ Public Class classSubmission
         Select Case loanTemp.loanType
             Case 10, 11
                 'Comm Dev Loans
-                CreateNewTempCDTable(cn, loanTemp)
+                Try
+                    CreateNewTempCDTable(cn, loanTemp)
+                Catch ex As Exception
+                    Return False
+                End Try
 
                 ' Type 10 uses CRA.spCommDevEdits.txt and type 11 uses CRA.spConsortiumEdits.txt.
                 ' A resource name that does not match an embedded file returns Nothing, and the
                 ' StreamReader constructor then throws.
                 If loanTemp.loanType = 10 Then
                     asm = System.Reflection.Assembly.GetExecutingAssembly
-                    editCodesList = New System.IO.StreamReader(asm.GetManifestResourceStream("CRA.spCommDevEdits.txt")).ReadToEnd()
+                    Using editReader As New System.IO.StreamReader(asm.GetManifestResourceStream("CRA.spCommDevEdits.txt"))
+                        editCodesList = editReader.ReadToEnd()
+                    End Using
                 Else
                     asm = System.Reflection.Assembly.GetExecutingAssembly
-                    editCodesList = New System.IO.StreamReader(asm.GetManifestResourceStream("CRA.spConsortiumEdits.txt")).ReadToEnd()
+                    Using editReader As New System.IO.StreamReader(asm.GetManifestResourceStream("CRA.spConsortiumEdits.txt"))
+                        editCodesList = editReader.ReadToEnd()
+                    End Using
                 End If
 
             ' For type 99 no script text is loaded, no scratch row is built, and none of the
@@ -940,13 +949,20 @@ Public Class classSubmission
             Case 99
                 asm = System.Reflection.Assembly.GetExecutingAssembly
                 Dim editReader As New System.IO.StreamReader(asm.GetManifestResourceStream("CRA.LoanEdits_SP.txt"))
+                editReader.Close()
                 editCodesList = ""
 
             Case Else
-                CreateNewTempTable(loanTemp, cn)
+                Try
+                    CreateNewTempTable(loanTemp, cn)
+                Catch ex As Exception
+                    Return False
+                End Try
 
                 asm = System.Reflection.Assembly.GetExecutingAssembly
-                editCodesList = New System.IO.StreamReader(asm.GetManifestResourceStream("CRA.LoanEdits_SP.txt")).ReadToEnd()
+                Using editReader As New System.IO.StreamReader(asm.GetManifestResourceStream("CRA.LoanEdits_SP.txt"))
+                    editCodesList = editReader.ReadToEnd()
+                End Using
         End Select
 
         ' The script is split on semicolons, so no statement in it may hold a semicolon inside a
@@ -1545,10 +1561,11 @@ Public Class classSubmission
             cmd.ExecuteNonQuery()
 
         Catch ex As Exception
-            ' On failure the scratch row is cleared and the error is only logged. LoanEdit carries
-            ' on, and its updates then match no row.
+            ' On failure the scratch row is cleared, the error is logged and passed on, and
+            ' LoanEdit then reports the check as failed.
             TempDelete(cn)
             LogError("Error in CreateNewTempTable - " & ex.Message)
+            Throw
             'Bail out 
         Finally
             If cn.State = ConnectionState.Open Then cn.Close()
@@ -1558,7 +1575,7 @@ Public Class classSubmission
 
     ''' <summary>
     ''' Replaces the one TempCommDevLoan row with this loan and clears the loan's edit fields,
-    ''' leaving cn closed. Failures are only logged.
+    ''' leaving cn closed. Failures are logged and passed on.
     ''' </summary>
     Private Sub CreateNewTempCDTable(ByVal cn As SqlCeConnection, ByRef loan As classLoan)
 
@@ -1649,6 +1666,7 @@ Public Class classSubmission
         Catch ex As Exception
             TempDeleteCD(cn)
             LogError("Error in CreateNewTempCDTable - " & ex.Message)
+            Throw
             'Bail out 
         Finally
             cn.Close()
