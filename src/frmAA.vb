@@ -59,7 +59,7 @@ Public Class frmAA
     End Sub
 
     Private Sub frmAA_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        frmMain.Text = frmMain.Text & " - [Assessment Area]"
+        If Not frmMain.Text.EndsWith(" - [Assessment Area]") Then frmMain.Text = frmMain.Text & " - [Assessment Area]"
     End Sub
 
     ''' <summary>
@@ -284,6 +284,7 @@ Public Class frmAA
         ' editing TextBox so typed keys are filtered while editing.
         If dgGeoList.CurrentCell.ColumnIndex <> 0 And Not (e.Control Is Nothing) Then
             myKeyPress = True
+            RemoveHandler CType(e.Control, TextBox).KeyPress, AddressOf dgGeoList_KeyPress
             AddHandler CType(e.Control, TextBox).KeyPress, AddressOf dgGeoList_KeyPress
         End If
     End Sub
@@ -297,7 +298,7 @@ Public Class frmAA
         ' X is -1 when the grid has no current cell.
         If iX <> -1 Then
             ColName = dgGeoList.Columns(iX).Name
-            strval = dgGeoList.Item(iX, iY).Value.ToString
+            strval = Convert.ToString(dgGeoList.Item(iX, iY).Value)
             If strval Is Nothing Then strval = ""
             If ColName <> "Number" Then
                 Select Case e.KeyCode
@@ -1751,8 +1752,9 @@ Public Class frmAA
                 ' dropped before storing.
                 If dsGeo.Tables(0).Rows(i).Item(0) Is DBNull.Value Then
                     dsGeo.Tables(0).Rows.RemoveAt(i)
+                Else
+                    i = i + 1
                 End If
-                i = i + 1
             End While
         End If
         dsGeo.AcceptChanges()
@@ -1866,8 +1868,9 @@ Public Class frmAA
                 While ((dsGeo.Tables(0).Rows.Count - 1) >= i)
                     If dsGeo.Tables(0).Rows(i).Item(0) Is DBNull.Value Then
                         dsGeo.Tables(0).Rows.RemoveAt(i)
+                    Else
+                        i = i + 1
                     End If
-                    i = i + 1
                 End While
             End If
             dsGeo.AcceptChanges()
@@ -1875,7 +1878,7 @@ Public Class frmAA
             Dim str As String = assessment.EditSingleAA(dsGeo)
 
             Dim aaEdit As New frmEditErrors
-            If Not str = "" Then
+            If Not str = "" AndAlso Not str = "error" Then
                 AAComplete = False
                 assessment.status = classAA.AssessmentStatus.Errors
                 aaEdit.AAEdits = str
@@ -2149,7 +2152,7 @@ Public Class frmAA
             Dim r As New rptAAScreenPrint
             r = PrintScreen()
 
-            r.Document.Printer.PrinterName = ""
+            r.Document.Printer.PrinterName = printSetup.PrinterSettings.PrinterName
             r.Document.Printer.DocumentName = r.Document.Name
             r.Run()
             r.Document.Print(False, True)
