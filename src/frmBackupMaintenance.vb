@@ -99,15 +99,15 @@ Public Class frmBackupMaintenance
         backupTimeStamp = CStr(dgBackup.CurrentRow.Cells("Date / Time").FormattedValue)
 
         If MessageBox.Show("Are you sure you want to delete backup " & backupRespIdAgencyYear & ", " & backupTimeStamp & "?", "W A R N I N G", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = DialogResult.Yes Then
-            ' Failures are caught without a message; the reload below rebuilds the list from disk
+            ' Failures are reported in a message; the reload below rebuilds the list from disk
             ' either way.
             Try
                 'Delete the backup file from the backup directory
                 File.Delete(CStr(dgBackup.CurrentRow.Cells("File Name").Value))
                 MessageBox.Show("Backup File Deleted.", "M E S S A G E", MessageBoxButtons.OK)
                 dgBackup.Rows.RemoveAt(dgBackup.CurrentRow.Index)
-            Catch
-                'Do nothing
+            Catch ex As Exception
+                MessageBox.Show("Unable to delete the backup file: " & ex.Message, "E R R O R", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
             Call PopulateList()
         End If
