@@ -201,8 +201,8 @@ Public Class frmBatchEdit
             ' twice.
             editList.Clear()
             nameEditList.Clear()
-        ElseIf Not e.Error Is Nothing Then
-            MessageBox.Show(String.Format("An error occurred: {0}", e.Error.Message))
+        ElseIf Not e.Error Is Nothing OrElse e.Result Is Nothing Then
+            MessageBox.Show(String.Format("An error occurred: {0}", If(e.Error Is Nothing, "The loan record edits could not be completed.", e.Error.Message)))
             grpRecord.Visible = True
             lblText.Visible = True
             lblHelp.Visible = True
@@ -552,9 +552,9 @@ Public Class frmBatchEdit
                                         Else
                                             ' When loanEdits reports failure, Nothing is returned
                                             ' without setting e.Cancel. The completed handler then
-                                            ' takes the success branch, shows no grids or message,
-                                            ' and still switches the buttons to the finished
-                                            ' state.
+                                            ' treats the missing result as an error, shows a
+                                            ' message and restores the form so Begin can be
+                                            ' pressed again.
                                             Return Nothing
                                         End If
                                     End If
