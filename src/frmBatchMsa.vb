@@ -74,7 +74,9 @@ Public Class frmBatchMsa
 
         ' CancelFlag is still False if the run finished, or if the user answered No to the cancel
         ' prompt. Both cases report success.
-        If CancelFlag = False Then
+        If e.Error IsNot Nothing Then
+            Me.Close()
+        ElseIf CancelFlag = False Then
             gbxProcess.Visible = True
             lblRecordChanged.Text = "Total number of ASMT records changed: " & UpdateGeoCount & vbLf & vbCr & "Total number of ASMT records read: " & TotalGeoRecords & Environment.NewLine & Environment.NewLine & "Total number of LOAN records changed: " & UpdateCount & vbLf & vbCr & "Total number of LOAN records read: " & TotalRecords
             MessageBox.Show("Batch MSA/MD completed successfully", "M E S S A G E", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -279,7 +281,7 @@ Public Class frmBatchMsa
                                     ' A cancel during the geography pass undoes both lists: loans
                                     ' from the first pass and geographies changed so far. Both are
                                     ' written back to the old code.
-                                    If intRow > 1 Then
+                                    If intRow > 0 Then
                                         Dim cmdUpdateCensus As SqlCeCommand = LarCountConn.CreateCommand()
                                         If ArrayMaster.Count > 0 Then
                                             For Each objTemp As TempLoanObject In ArrayMaster
@@ -291,7 +293,7 @@ Public Class frmBatchMsa
                                             Next
                                         End If
                                     End If
-                                    If intRow > 1 Then
+                                    If intGeoRow > 1 Then
                                         Dim AstUpdateCommand As SqlCeCommand = LarCountConn.CreateCommand()
                                         If AstMaster.Count > 0 Then
                                             For Each objTemp As TempAstObject In AstMaster
@@ -328,6 +330,7 @@ Public Class frmBatchMsa
                             AreaCmd.CommandText = "Update AssessmentArea Set Status = '" & Status & "' where AsmtNumber = '" & CensusRead.Item("AsmtNumber") & "'"
 
                             Cmd.ExecuteScalar()
+                            AreaCmd.ExecuteNonQuery()
 
                             AstRecord = New TempAstObject
                             AstRecord.AstNumber = CensusRead.Item("AsmtNumber")
@@ -414,9 +417,12 @@ Public Class frmBatchMsa
             MessageBox.Show("There was an error performing the Batch MSA/MD." & Environment.NewLine & "The change cannot be accomplished at this time.", "E R R O R", MessageBoxButtons.OK, MessageBoxIcon.Error)
             ' Only the exception message is logged. The user sees the generic text above.
             classSubmission.LogError(" Batch MSA/MD Error: - " & ex.Message)
+            RollbackChanges(LarCountConn, ArrayMaster, AstMaster, txtOldMsa.Text)
+            Throw
         Finally
+            CensusConn.Dispose()
             ' On a confirmed cancel the connection was already disposed, so it is no longer Open
-            ' and this block does nothing.
+            ' and the check below skips it.
             If LarCountConn.State = ConnectionState.Open Then
                 LarCountConn.Close()
                 If LarRead IsNot Nothing Then
@@ -426,6 +432,25 @@ Public Class frmBatchMsa
             End If
         End Try
 
+    End Sub
+
+    Private Sub RollbackChanges(ByVal conn As SqlCeConnection, ByVal loans As ArrayList, ByVal geos As ArrayList, ByVal oldCode As String)
+        Dim RbCmd As SqlCeCommand = conn.CreateCommand()
+        For Each objTemp As TempLoanObject In loans
+            RbCmd.Parameters.Clear()
+            RbCmd.CommandText = "update Loan set msa_Code = ? where LoanNumber = ?"
+            RbCmd.Parameters.AddWithValue("msa_Code", oldCode)
+            RbCmd.Parameters.AddWithValue("loanNum", objTemp.LoanNumber)
+            RbCmd.ExecuteNonQuery()
+        Next
+        For Each objTemp As TempAstObject In geos
+            RbCmd.Parameters.Clear()
+            RbCmd.CommandText = "update AssessmentGeographies set MsaCode = ? where AsmtNumber = ? And Number = ?"
+            RbCmd.Parameters.AddWithValue("msaCode", oldCode)
+            RbCmd.Parameters.AddWithValue("asmtNumber", objTemp.AstNumber)
+            RbCmd.Parameters.AddWithValue("number", objTemp.GeoNumber)
+            RbCmd.ExecuteNonQuery()
+        Next
     End Sub
 
 #Region " Update Method "
@@ -610,7 +635,7 @@ Public Class frmBatchMsa
                             If CancelFlag = True Then
                                 msg = "Are you sure you want to cancel the batch process?"
                                 If MsgBox(msg, vbYesNo, "Batch MSA/MD") = MsgBoxResult.Yes Then
-                                    If intRow > 1 Then
+                                    If intRow > 0 Then
                                         Dim cmdUpdateCensus As SqlCeCommand = LarCountConn.CreateCommand()
                                         If ArrayMaster.Count > 0 Then
                                             For Each objTemp As TempLoanObject In ArrayMaster
@@ -624,7 +649,7 @@ Public Class frmBatchMsa
                                     ' Geographies changed before the cancel go back to 'NA'. They
                                     ' are matched by the pair AsmtNumber and Number, which is the
                                     ' same key used to update them.
-                                    If intRow > 1 Then
+                                    If intGeoRow > 1 Then
                                         Dim AstUpdateCommand As SqlCeCommand = LarCountConn.CreateCommand()
                                         If AstMaster.Count > 0 Then
                                             For Each objTemp As TempAstObject In AstMaster
@@ -676,6 +701,7 @@ Public Class frmBatchMsa
                             Dim AreaCmd As SqlCeCommand = LarCountConn.CreateCommand
                             AreaCmd.CommandText = "Update AssessmentArea Set Status = '" & Status & "' where AsmtNumber = '" & CensusRead.Item("AsmtNumber") & "'"
                             CmdAstGeo.ExecuteScalar()
+                            AreaCmd.ExecuteNonQuery()
 
                             AstRecord = New TempAstObject
                             AstRecord.AstNumber = CensusRead.Item("AsmtNumber")
@@ -753,7 +779,10 @@ Public Class frmBatchMsa
         Catch ex As Exception
             MessageBox.Show("There was an error performing the Batch MSA/MD." & Environment.NewLine & "The change cannot be accomplished at this time.", "E R R O R", MessageBoxButtons.OK, MessageBoxIcon.Error)
             classSubmission.LogError(" Batch MSA/MD Error: - " & ex.Message)
+            RollbackChanges(LarCountConn, ArrayMaster, AstMaster, "NA")
+            Throw
         Finally
+            CensusConn.Dispose()
             If LarCountConn.State = ConnectionState.Open Then
                 LarCountConn.Close()
                 If LarRead IsNot Nothing Then
