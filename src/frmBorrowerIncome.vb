@@ -189,6 +189,7 @@ Public Class frmBorrowerIncome
     Private Declare Auto Function SetDefaultPrinter Lib "winspool.drv" (ByVal name As String) As Boolean
 
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.Click
+        frmMain.panelMain.Visible = True
         ' frmRecordType is disposed together with this form, so a later opening starts without the
         ' old selection.
         frmRecordType.Dispose()
@@ -655,14 +656,14 @@ Public Class frmBorrowerIncome
                                                                             lolTotalAmt += amt
                                                                             ttlCnt += 1
                                                                             ttlAmt += amt
-                                                                            'code 2
-                                                                        Case 2
+                                                                            'code 3
+                                                                        Case 3
                                                                             lmiCnt += 1
                                                                             lmiTotalAmt += amt
                                                                             ttlCnt += 1
                                                                             ttlAmt += amt
-                                                                            'code 3
-                                                                        Case 3
+                                                                            'code 2
+                                                                        Case 2
                                                                             mmiCnt += 1
                                                                             mmiTotalAmt += amt
                                                                             ttlCnt += 1
@@ -822,8 +823,8 @@ Public Class frmBorrowerIncome
                                                                         noIncSumCnt, noIncSumAmt, tSumCnt, tSumAmt, lolSumPercCnt, lolSumPercAmt, lmiSumPercCnt, lmiSumPercAmt, mmiSumPercCnt, mmiSumPercAmt, _
                                                                         hmiSumPercCnt, hmiSumPercAmt, noIncSumPercCnt, noIncSumPercAmt, tSumPercCnt, tSumPercAmt)
 
-                                                '--Number of pages = number of complete AAs + 1 for summary
-                                                rpt.MaxPages = dsAA.Tables.Item(0).Rows.Count + 1
+                                                '--Number of pages = number of AAs + 1 for summary
+                                                rpt.MaxPages = ds.Tables.Item(0).Rows.Count + 1
                                             End If 'e.cancel
                                         End If 'worker.cancel
                                     Case Else
@@ -859,14 +860,14 @@ Public Class frmBorrowerIncome
                                                             lolTotalAmt += amt
                                                             ttlCnt += 1
                                                             ttlAmt += amt
-                                                            'code 2
-                                                        Case 2
+                                                            'code 3
+                                                        Case 3
                                                             lmiCnt += 1
                                                             lmiTotalAmt += amt
                                                             ttlCnt += 1
                                                             ttlAmt += amt
-                                                            'code 3
-                                                        Case 3
+                                                            'code 2
+                                                        Case 2
                                                             mmiCnt += 1
                                                             mmiTotalAmt += amt
                                                             ttlCnt += 1
@@ -1024,7 +1025,7 @@ Public Class frmBorrowerIncome
             rptList = CType(e.Result, List(Of rptTractIncome))
 
             For Each rpt As rptTractIncome In rptList
-                rpt.Document.Name = "Distribution of Loans within Assessment Area(s) by Income Level of Borrower"
+                If rpt IsNot Nothing Then rpt.Document.Name = "Distribution of Loans within Assessment Area(s) by Income Level of Borrower"
                 If isPreview Then
                     If Not rpt Is Nothing Then
                         ' Each viewer opens modally, so several reports would appear one after
@@ -1033,6 +1034,7 @@ Public Class frmBorrowerIncome
                         rptViewer.Text = rpt.Document.Name
                         rptViewer.rpt = rpt
                         rptViewer.ShowDialog()
+                        rptViewer.Dispose()
                     Else
                         MessageBox.Show("There are no records for the selected loan type(s).  The report was" & Environment.NewLine & "cancelled.", "M E S S A G E", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
