@@ -140,17 +140,17 @@ Public Class frmCDloan
                 Dim strTextAmt As String = sender.Text
                 Dim strProcessAmt As String
                 ' KeyDown fires before the control applies the key, so the total is computed from
-                ' a predicted text. That text drops the selected length, or one character, from
-                ' the end of the field.
+                ' a predicted text. That text drops the selection, or the character after the
+                ' caret when there is one.
                 Dim strSelectedLength As String = sender.SelectedText.Length
 
                 If strSelectedLength > 0 Then
-                    strTextAmt = strTextAmt.Remove(strTextAmt.Length - strSelectedLength, strSelectedLength)
+                    strTextAmt = strTextAmt.Remove(sender.SelectionStart, strSelectedLength)
                 Else
-                    If strTextAmt = "" Then
+                    If sender.SelectionStart >= strTextAmt.Length Then
                         strTextAmt = strTextAmt
                     Else
-                        strTextAmt = strTextAmt.Remove(strTextAmt.Length - 1, 1)
+                        strTextAmt = strTextAmt.Remove(sender.SelectionStart, 1)
                     End If
                 End If
 
@@ -263,12 +263,12 @@ Public Class frmCDloan
             Dim strSelectedLength As Integer = sender.SelectedText.Length
 
             If strSelectedLength > 0 Then
-                strTextAmt = strTextAmt.Remove(strTextAmt.Length - strSelectedLength, strSelectedLength)
+                strTextAmt = strTextAmt.Remove(sender.SelectionStart, strSelectedLength)
             Else
-                If strTextAmt = "" Then
+                If sender.SelectionStart = 0 Then
                     strTextAmt = strTextAmt
                 Else
-                    strTextAmt = strTextAmt.Remove(strTextAmt.Length - 1, 1)
+                    strTextAmt = strTextAmt.Remove(sender.SelectionStart - 1, 1)
                 End If
             End If
 
@@ -367,12 +367,12 @@ Public Class frmCDloan
             ' This runs even when the digit was refused just above.
             Me.FormChanged = True
 
-            ' When this digit fills the field, it is appended by hand and focus moves to the next
+            ' When this digit fills the field, it is inserted at the caret by hand and focus moves to the next
             ' control in tab order. For example, the 6th digit of a count jumps on. A digit
             ' refused above has already been handled, so this branch only sees fields with room
             ' left.
-            If blnAutoTab = True AndAlso sender.Text.Length + 1 = sender.MaxLength Then
-                sender.Text = sender.Text & e.KeyChar.ToString
+            If blnAutoTab = True AndAlso sender.Text.Length + 1 = sender.MaxLength AndAlso sender.SelectedText.Length = 0 Then
+                sender.SelectedText = e.KeyChar.ToString
                 e.Handled = True
                 Me.GetNextControl(sender, True).Focus()
             End If
@@ -636,10 +636,12 @@ Public Class frmCDloan
         If FormChanged And Not FormSaved Then
             If MessageBox.Show("This record has been modified, but has not been saved.  Click OK to " & Environment.NewLine & _
                 "save or Cancel to exit without saving.", "W A R N I N G", MessageBoxButtons.OKCancel, MessageBoxIcon.Information) = DialogResult.OK Then
-                ' The form closes after Save_Click returns, even if the save was cancelled or
-                ' refused.
+                ' The form closes after Save_Click returns only if the record was stored; a
+                ' cancelled or refused save leaves it open.
                 Save_Click(sender, e)
-                Me.Close()
+                If FormSaved Then
+                    Me.Close()
+                End If
             Else
                 Me.Close()
             End If
@@ -757,7 +759,7 @@ Public Class frmCDloan
         If printSetup.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim CRALoanPrint As New rptCompositeLoan
             CRALoanPrint = PrintScreen()
-            CRALoanPrint.Document.Printer.PrinterName = ""
+            CRALoanPrint.Document.Printer.PrinterName = printSetup.PrinterSettings.PrinterName
             CRALoanPrint.Document.Printer.DocumentName = CRALoanPrint.Document.Name
             CRALoanPrint.Run()
             If GrapeCity.ActiveReports.PrintExtension.Print(CRALoanPrint.Document, False, True) Then
