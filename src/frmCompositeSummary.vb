@@ -151,6 +151,7 @@ Public Class frmCompositeSummary
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
 
 
+        frmMain.panelMain.Visible = True
         frmRecordType.Dispose()
         Me.Dispose()
 
@@ -376,7 +377,7 @@ Public Class frmCompositeSummary
                 End If
             End If
             Exit Sub
-        ElseIf Chr >= 0 And Chr <= 9 Then
+        ElseIf e.KeyChar >= "0"c And e.KeyChar <= "9"c Then
             'check the length of text box for numbers
             If Str.Length > sender.MaxLength Then
                 Beep()
@@ -589,6 +590,7 @@ Public Class frmCompositeSummary
             repView.rpt = rpt(0)
             Cursor.Current = Cursors.Arrow
             repView.ShowDialog()
+            repView.Dispose()
         Else
 
             ' Each report is run before its document is printed. Reports go out one after another
