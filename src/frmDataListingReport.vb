@@ -117,6 +117,7 @@ Public Class frmDataListingReport
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        frmMain.panelMain.Visible = True
         Me.Dispose()
         frmRecordType.Dispose()
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
@@ -128,7 +129,7 @@ Public Class frmDataListingReport
         'if ok, empty label contents and re-enter current selection
         If frmRecordType.DialogResult = Windows.Forms.DialogResult.OK Then
             'enable selector buttons
-            If frmRecordType.SelectedType.Count = 12 Then
+            If frmRecordType.SelectedType.Count = recordTypes.Count Then
                 lblRecordType.Text = "<ALL SELECTED>"
             ElseIf frmRecordType.SelectedType.Count = 0 Then
                 lblRecordType.Text = "<NONE SELECTED>"
@@ -317,6 +318,7 @@ Public Class frmDataListingReport
                         rptv.Text = reports(0).Document.Name & " " & index
                         rptv.rpt = reports(0)
                         rptv.ShowDialog()
+                        rptv.Dispose()
 
                     ElseIf isExport Then
                         ' Run builds the pages. Document has nothing to export until Run has been
