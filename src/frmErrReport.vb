@@ -116,6 +116,7 @@ Public Class frmErrReport
     ''' selection.
     ''' </summary>
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        frmMain.panelMain.Visible = True
         Me.Dispose()
         frmRecordType.Dispose()
         Me.Close()
@@ -126,9 +127,8 @@ Public Class frmErrReport
 
         'overrides if some selection has been made
         If frmRecordType.DialogResult = DialogResult.OK Then
-            ' 12 is the length of the non-branch list built in Load. A branch user who selects all
-            ' 9 types sees "9 SELECTED".
-            If frmRecordType.SelectedType.Count = 12 Then
+            ' All are selected when the count is that of the list built in Load, branch or not.
+            If frmRecordType.SelectedType.Count = recordTypes.Count Then
                 lblRecordType.Text = "<ALL SELECTED>"
             ElseIf frmRecordType.SelectedType.Count = 0 Then
                 lblRecordType.Text = "<NONE SELECTED>"
@@ -288,6 +288,7 @@ Public Class frmErrReport
                         pReport.Text = item.Document.Name
                         pReport.rpt = CType(item, SectionReport)
                         pReport.ShowDialog()
+                        pReport.Dispose()
                     ElseIf isExport Then
                         ' A section report has no pages in Document until Run has executed, so Run
                         ' must come before export.
@@ -454,6 +455,7 @@ Public Class frmErrReport
             rptLeg.lblHeader.Text = "COMMUNITY REINVESTMENT ACT" & Environment.NewLine & "ERROR REPORT LEGEND" & Environment.NewLine & "For " & classDESApp.submission.Transmittal.year & " Activity Year" & Environment.NewLine & reportType
             rptLeg.DataSource = dtLegend
             rptLeg.DataMember = dtLegend.TableName
+            rptLeg.lblType.Text = reportType
 
             'track progress for first page (transmittal info)
             x = x + 1
@@ -547,8 +549,11 @@ Public Class frmErrReport
                     Dim bBegDate As Boolean = False
                     Dim bEndDate As Boolean = False
 
-                    bBegDate = IsDate(txtBeginDate.Text)
-                    bEndDate = IsDate(txtEndDate.Text)
+                    Dim strBegDate As String = CStr(Me.Invoke(New Func(Of String)(Function() txtBeginDate.Text)))
+                    Dim strEndDate As String = CStr(Me.Invoke(New Func(Of String)(Function() txtEndDate.Text)))
+
+                    bBegDate = IsDate(strBegDate)
+                    bEndDate = IsDate(strEndDate)
 
                     ' Returning Nothing drops only this record type; generateReport skips Nothing
                     ' results. Each selected type repeats the check, so a bad date shows its
@@ -565,8 +570,8 @@ Public Class frmErrReport
 
                     ' IsDate and CDate both parse with the current culture. The mm/dd order shown
                     ' on the form therefore holds only where that culture reads the month first.
-                    dtBegDate = CDate(txtBeginDate.Text)
-                    dtEndDate = CDate(txtEndDate.Text)
+                    dtBegDate = CDate(strBegDate)
+                    dtEndDate = CDate(strEndDate)
 
                     If dtBegDate > dtEndDate Then
                         dl = MessageBox.Show("This is not a valid date.  End date is earlier than begin date.  Please reenter the end date.", "M E S S A G E", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -792,7 +797,7 @@ Public Class frmErrReport
                 If e.Cancel = False Then
                     Select Case reportType
                         Case "Transmittal Sheet"
-                            If dtSort.Rows.Count > 0 Then
+                            If (selectedType = "Error Messages" AndAlso dtSort.Rows.Count > 0) OrElse (selectedType <> "Error Messages" AndAlso ds.Tables(0).Rows.Count > 0) Then
                                 If selectedType = "Error Messages" Then
                                     ' The first row's number is replaced by a label, because the
                                     ' transmittal or composite record has no loan number to show.
@@ -928,6 +933,7 @@ Public Class frmErrReport
                 Case Else
                     reportType = "REPORT"
             End Select
+            If TypeOf exList Is rptLegend Then reportType &= "LEGEND"
 
             ' The file name is the type code, then "ErrorRpt", then MMddyyyyHHmm on a 24-hour
             ' clock, then ".pdf". It changes only once a minute, so a repeat export of the same
@@ -968,18 +974,18 @@ Public Class frmErrReport
 
     End Sub
     ''' <summary>
-    ''' An 8-character entry is taken as mm/dd/yy, and "20" is inserted at index 6 to form
+    ''' An 8-character entry in the form mm/dd/yy has "20" inserted at index 6 to form
     ''' mm/dd/20yy. Two-digit years therefore always land in the 2000s.
     ''' </summary>
     Private Sub txtBeginDate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBeginDate.LostFocus
-        If txtBeginDate.Text.Length = 8 Then
+        If txtBeginDate.Text.Length = 8 AndAlso txtBeginDate.Text.Substring(5, 1) = "/" Then
             Dim fourDigitDate As String = txtBeginDate.Text.Insert(6, "20")
             txtBeginDate.Text = fourDigitDate
         End If
     End Sub
 
     Private Sub txtEndDate_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEndDate.LostFocus
-        If txtEndDate.Text.Length = 8 Then
+        If txtEndDate.Text.Length = 8 AndAlso txtEndDate.Text.Substring(5, 1) = "/" Then
             Dim fourDigitDate As String = txtEndDate.Text.Insert(6, "20")
             txtEndDate.Text = fourDigitDate
         End If
