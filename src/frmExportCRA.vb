@@ -94,9 +94,9 @@ Public Class frmExportCRA
     Private Sub btnBegin_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBegin.Click
         Dim filename As String = ""
         filename = txtFile.Text.ToString.Trim
-        ' Any dot in the whole path counts as an extension, including one in a folder name.
-        ' "C:\a.b\CFILE" gets no ".ENC".
-        If filename.LastIndexOf(".") <> -1 Then
+        ' Only a dot in the file name counts as an extension; a dot in a folder name does not.
+        ' "C:\a.b\CFILE" gets ".ENC".
+        If System.IO.Path.GetExtension(filename) <> Nothing Then
 
         Else
             filename = filename + ".ENC"
