@@ -73,6 +73,7 @@ Public Class frmExportStatus
         If e.ProgressPercentage >= 0 Then
             picProcessing.Visible = False
             btnCancel.Enabled = True
+            lblTxtPctC.Text = "Percent Complete"
             ' Throws if the value lies outside the bar's Minimum to Maximum range.
             prgExport.Value = e.ProgressPercentage
             lblPctC.Text = e.ProgressPercentage
@@ -130,7 +131,8 @@ Public Class frmExportStatus
                 Try
                     If IO.File.Exists(sFilePath) Then IO.File.Delete(sFilePath)
                 Catch ex As Exception
-
+                    MessageBox.Show("The export file could not be removed:" & System.Environment.NewLine & sFilePath & System.Environment.NewLine & System.Environment.NewLine & ex.Message, "E R R O R", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
                 End Try
             End If
 
