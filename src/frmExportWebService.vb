@@ -100,6 +100,7 @@ Public Class frmExportWebService
                                   classExportCRA.ExportMode.ExportModeEncrypted,
                                   doExRecTypes, Nothing, Nothing)
             If Not _bToProceed Then
+                DeleteExFile()
                 Me.Close()
             Else
                 bwData.RunWorkerAsync()
@@ -140,9 +141,11 @@ Public Class frmExportWebService
     Private Sub RunWorkerCompleted_bwData(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bwData.RunWorkerCompleted
         If e.Error IsNot Nothing Then
             MessageBox.Show("A web transmission file error has occurred." & Environment.NewLine & Environment.NewLine & "Export and/or web transmission will now cancel.", "E R R O R", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            DeleteExFile()
             Me.Close()
         ElseIf e.Cancelled Then
             MessageBox.Show("Web transmission canceled", "N O T I C E", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            DeleteExFile()
             Me.Close()
         Else
             lblStatus1.ForeColor = Color.Green
@@ -241,6 +244,16 @@ Public Class frmExportWebService
         End Try
         Me.Close()
 
+    End Sub
+
+    Private Sub DeleteExFile()
+        Try
+            If File.Exists(exFileName) Then
+                File.Delete(exFileName)
+            End If
+        Catch ex As Exception
+            classSubmission.LogError("ExportWebServiceForm - " & ex.Message)
+        End Try
     End Sub
 
 End Class
