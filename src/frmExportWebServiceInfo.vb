@@ -12,7 +12,7 @@ Public Class frmExportWebServiceInfo
         ' The main panel and menu stay disabled while the modal export form runs. ShowDialog
         ' blocks, so they are restored only after it closes.
         Me.Hide()
-        My.Forms.frmExportCRA.StartPosition = FormStartPosition.CenterParent
+        My.Forms.frmExportWebService.StartPosition = FormStartPosition.CenterParent
         My.Forms.frmMain.panelMain.Visible = False
         My.Forms.frmMain.menuMain.Enabled = False
         My.Forms.frmExportWebService.ShowDialog(Me)
