@@ -46,12 +46,12 @@ Public Class frmFindAA
     Private Sub btnFirstAA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFirstAA.Click
         If frmAA.AANums.IndexOf(frmAA.lblAANumber.Text) = 0 Then
             MessageBox.Show("First Assessment Area already displayed.", "M E S S A G E", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            newIndex = 0
         Else
             newIndex = 0
         End If
 
-        ' Closes with OK even when the first area is already shown, and then newIndex keeps its
-        ' earlier value.
+        ' Closes with OK even when the first area is already shown, which then stays shown.
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
@@ -59,6 +59,7 @@ Public Class frmFindAA
     Private Sub btnLastAA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLastAA.Click
         If frmAA.AANums.IndexOf(frmAA.lblAANumber.Text) = (frmAA.AANums.Count - 1) Then
             MessageBox.Show("Last Assessment Area already displayed.", "M E S S A G E", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            newIndex = frmAA.AANums.Count - 1
         Else
             newIndex = frmAA.AANums.Count - 1
         End If
@@ -158,7 +159,7 @@ Public Class frmFindAA
                             Exit For
                         End If
                     Next
-                    If CDbl(allAANums.Item(newIndex)) > findAANum Then
+                    If CDbl(allAANums.Item(newIndex)) >= findAANum Then
                         MessageBox.Show("There are no incomplete assessment areas before the current assessment area.", "M E S S A G E", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
                 Else
@@ -184,8 +185,7 @@ Public Class frmFindAA
     End Sub
 
     ''' <summary>
-    ''' A negative newIndex, left by a failed lookup, turns any later close into Cancel, including
-    ''' First or Last when already there.
+    ''' A negative newIndex, left by a failed lookup, turns any later close into Cancel.
     ''' </summary>
     Private Sub frmFindAA_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If newIndex < 0 Then
