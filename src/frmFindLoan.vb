@@ -200,14 +200,14 @@ Public Class frmFindLoan
         For i = If(findLoanNum - 1 > incompList.Count - 1, incompList.Count - 1, findLoanNum - 1) To 0 Step -1 'index for incomplete loans
             'find the index of previous previous loan in incomplist (if mult entries use highest index) that precedes current 
             'loan in completelooanlist
-            If findLoanNum <= CompLoanIndex Then
+            If findLoanNum <= CompLoanIndex OrElse CompLoanIndex < 0 Then
                 CompLoanIndex = compList.IndexOf(incompList(i))
             Else 'exit loop as incomplete loan precedes current loan in completeloanList
                 Exit For
             End If
         Next
 
-        If findLoanNum > CompLoanIndex Then
+        If findLoanNum > CompLoanIndex AndAlso CompLoanIndex >= 0 Then
             findLoanNum = CompLoanIndex
             'get previous incomplete loan
             loan = submission.GetLoan(compList(CompLoanIndex), frmMain.loanType)
