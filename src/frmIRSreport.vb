@@ -41,6 +41,7 @@ Public Class frmIRSreport
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         'cancel the submit winform
+        frmMain.panelMain.Visible = True
         Me.Dispose()
     End Sub
 
@@ -208,7 +209,7 @@ Public Class frmIRSreport
                 rpt.lblTime.Text = Now.ToShortTimeString
                 rpt.lblYear.Text = classDESApp.submission.Transmittal.year
 
-                If worker.CancellationPending Then
+                If worker.CancellationPending AndAlso dl <> Windows.Forms.DialogResult.Yes Then
                     dl = MessageBox.Show("Are you sure you want to cancel all scheduled reports?", "M E S S A G E", _
                                     MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                     'if yes, then cancel the report and return to the front page
@@ -496,9 +497,13 @@ Public Class frmIRSreport
     End Function
 
     Private Sub btnCancelReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelReport.Click
-        ' This only requests a stop. The worker sees it at its next CancellationPending check, and
-        ' RunWorkerCompleted then resets the controls.
-        bgWorker.CancelAsync()
+        ' After the user confirms, this only requests a stop. The worker sees it at its next
+        ' CancellationPending check, and RunWorkerCompleted then resets the controls.
+        dl = MessageBox.Show("Are you sure you want to cancel all scheduled reports?", "M E S S A G E", _
+                        MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        If dl = Windows.Forms.DialogResult.Yes Then
+            bgWorker.CancelAsync()
+        End If
     End Sub
 
     Private Sub bgWorker_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles bgWorker.DoWork
@@ -555,6 +560,7 @@ Public Class frmIRSreport
                 viewer.Text = rpt.Document.Name
                 viewer.rpt = rpt
                 viewer.ShowDialog()
+                viewer.Dispose()
             ElseIf Me.isExport Then
                 ' Cleared before Run so the export layout does not depend on a named printer.
                 rpt.Document.Printer.PrinterName = ""
