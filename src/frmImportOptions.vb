@@ -47,6 +47,7 @@ Public Class frmImportOptions
                     frmImportBranch.ShowDialog(Me)
                     frmMain.panelMain.Visible = True
                     frmMain.menuMain.Enabled = True
+                    Me.Close()
             End Select
         End If
 
