@@ -171,6 +171,8 @@ Public Class frmImportStatus
             ' has this been completed?
             classImportCRA.manageOutcome = True
 
+        Else
+            e.Result = False
         End If
 
     End Sub
@@ -233,7 +235,7 @@ Public Class frmImportStatus
                 classImportCRA.PrintAuditTrail()
             End If
 
-            If classImportCRA.manageOutcome = True Then
+            If classImportCRA.manageOutcome = True AndAlso e.Result Is Nothing Then
 
                 ' Transmittal is dereferenced here without a Nothing check, so a successful import
                 ' must leave a submission loaded.
