@@ -202,6 +202,7 @@ Public Class frmInVsOutAA
 
   Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
     'Closes the Assessment Area form
+    frmMain.panelMain.Visible = True
     frmRecordType.Dispose()
     Me.Dispose()
   End Sub
@@ -521,6 +522,7 @@ Public Class frmInVsOutAA
             frmRpt.Text = myReport.Document.Name
             frmRpt.rpt = CType(myReport, rptInVsOutAA)
             frmRpt.ShowDialog()
+            frmRpt.Dispose()
           Else
             MessageBox.Show("There are no records for the selected loan type(s).  The report was" & Environment.NewLine & "cancelled.", "M E S S A G E", MessageBoxButtons.OK, MessageBoxIcon.Information)
           End If
