@@ -119,6 +119,7 @@ Partial Public Class frmMain
 
         Dim regKey As Microsoft.Win32.RegistryKey = Nothing
         regKey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\WinTrust\Trust Providers\Software Publishing", True)    'open sub key
+        Try
         Dim origRegKeyState As Integer = CInt(regKey.GetValue("State"))
         'state seems to default to &H23C00 for whatever reason
 
@@ -143,6 +144,9 @@ Partial Public Class frmMain
             regKey.SetValue("State", origRegKeyState)
             regKey.Flush()
         End If
+        Finally
+            regKey.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -183,6 +187,8 @@ Partial Public Class frmMain
 
             'Read the website
             Dim versionsLog As String = readStream.ReadToEnd()
+            readStream.Close()
+            versionResponse.Close()
 
             'Parse out the current CRA YYYY release number
             Dim CRAVersionStartingIndex As Integer = 9 + versionsLog.IndexOf("CRA " & classDESApp.validYears)
