@@ -55,7 +55,7 @@ Public Class frmRevenueReport
         If frmRecordType.DialogResult = Windows.Forms.DialogResult.OK Then
             ' The label text drives which buttons are enabled in lblSelected_TextChanged, so
             ' "<NONE SELECTED>" must match exactly there.
-            If frmRecordType.SelectedType.Count = 9 Then
+            If frmRecordType.SelectedType.Count = recordTypes.Count Then
                 lblSelected.Text = "<ALL SELECTED>"
             ElseIf frmRecordType.SelectedType.Count = 0 Then
                 lblSelected.Text = "<NONE SELECTED>"
@@ -241,6 +241,7 @@ Public Class frmRevenueReport
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        frmMain.panelMain.Visible = True
         frmRecordType.Dispose()
         Me.Dispose()
     End Sub
@@ -1538,6 +1539,7 @@ Public Class frmRevenueReport
                         v.Text = rpt.Document.Name
                         v.rpt = rpt
                         v.ShowDialog()
+                        v.Dispose()
                     Else
                         MessageBox.Show("There are no records for the selected loan type(s).  The report was" _
                         & Environment.NewLine & _
