@@ -41,6 +41,9 @@ Public Class frmSubListingRpt
 #End Region
 
     Private Sub frmSubListingRpt_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        If bgWorker.IsBusy AndAlso bgWorker.WorkerSupportsCancellation Then
+            bgWorker.CancelAsync()
+        End If
         ' Undoes the hiding done in frmSubListingRpt_Load.
         frmMain.panelMain.Visible = True
         MyBase.Dispose()
@@ -84,9 +87,8 @@ Public Class frmSubListingRpt
         frmRecordType.ShowDialog()
 
         If frmRecordType.DialogResult = Windows.Forms.DialogResult.OK Then
-            ' Five is the length of the non-branch list. A branch list has four types, so
-            ' selecting all of them shows "4 SELECTED".
-            If frmRecordType.SelectedType.Count = 5 Then
+            ' All are selected when the count is that of the list built in Load, branch or not.
+            If frmRecordType.SelectedType.Count = recordTypes.Count Then
                 lblSelected.Text = "<ALL SELECTED>"
             ElseIf frmRecordType.SelectedType.Count = 0 Then
                 lblSelected.Text = "<NONE SELECTED>"
@@ -161,6 +163,10 @@ Public Class frmSubListingRpt
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         ' Same disposal as in FormClosing, so the selection does not carry over to the next time
         ' this dialog opens.
+        If bgWorker.IsBusy AndAlso bgWorker.WorkerSupportsCancellation Then
+            bgWorker.CancelAsync()
+        End If
+        frmMain.panelMain.Visible = True
         frmRecordType.Dispose()
         MyBase.Dispose()
     End Sub
@@ -214,6 +220,9 @@ Public Class frmSubListingRpt
     ''' reading Result in either case throws.
     ''' </summary>
     Private Sub bgWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgWorker.RunWorkerCompleted
+        If Me.IsDisposed Then
+            Return
+        End If
         ' First, handle the case where the user canceled the operation.
         If (e.Cancelled) Then
             MessageBox.Show("The Report has been cancelled by the user." + Environment.NewLine + "Press Print or Preview to restart or Cancel to return to the Front Page.", "W A R N I N G", _
@@ -257,6 +266,7 @@ Public Class frmSubListingRpt
                         ' *** Submission Listing report is not an exception *** 
                         rptViewer.rpt = CType(report(0), GrapeCity.ActiveReports.SectionReport) 'The section report, so that CTRL-P works. 
                         rptViewer.ShowDialog()
+                        rptViewer.Dispose()
                         'Normally ShowDialog returns something like _
                         ' Windows.Forms.DialogResult.OK when a _
                         ' button like OK, Yes, Abort, Cancel etc _
@@ -1098,7 +1108,9 @@ Public Class frmSubListingRpt
                         Next
 
                         'add the data row for the last affCD 
-                        returnDT.Rows.Add(affCD, numOrigLE100K, amtOrigLE100K, numPurchLE100K, amtPurchLE100K, numOrigGT100K, amtOrigGT100K, numPurchGT100K, amtPurchGT100K, numOrigGT250K, amtOrigGT250K, numPurchGT250K, amtPurchGT250K, numOrigRevLE1M, amtOrigRevLE1M, numPurchRevLE1M, amtPurchRevLE1M, numOrigAff, amtOrigAff, numPurchAff, amtPurchAff)
+                        If data.Tables(0).Rows.Count > 0 Then
+                            returnDT.Rows.Add(affCD, numOrigLE100K, amtOrigLE100K, numPurchLE100K, amtPurchLE100K, numOrigGT100K, amtOrigGT100K, numPurchGT100K, amtPurchGT100K, numOrigGT250K, amtOrigGT250K, numPurchGT250K, amtPurchGT250K, numOrigRevLE1M, amtOrigRevLE1M, numPurchRevLE1M, amtPurchRevLE1M, numOrigAff, amtOrigAff, numPurchAff, amtPurchAff)
+                        End If
 
                         'string set as 0 format
                         Dim dblFormat As String = "#,##0"
