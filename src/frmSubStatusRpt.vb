@@ -85,6 +85,10 @@ Partial Public Class frmSubStatusRpt
 
 #Region "Menu Buttons"
     Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
+        ' The running worker reads the selection and the flags set below.
+        If bgWorker.IsBusy Then
+            Return
+        End If
         ' A copy is taken, not a reference, because the Else branch clears SelectedType before
         ' re-adding the earlier choice from this list.
         Dim selectedTypes As New List(Of String)
@@ -106,7 +110,7 @@ Partial Public Class frmSubStatusRpt
                 "W A R N I N G", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
 
                 'Set the selected items for branch.
-                If frmRecordType.SelectedType.Count = 9 Then
+                If frmRecordType.SelectedType.Count = Me.recordTypes.Count Then
                     Me.lblSelected.Text = "<ALL SELECTED>"
                 ElseIf frmRecordType.SelectedType.Count = 0 Then
                     ' With none selected the run still starts; numberToCompute is then 1, so only
@@ -205,6 +209,7 @@ Partial Public Class frmSubStatusRpt
     Private Declare Auto Function SetDefaultPrinter Lib "winspool.drv" Alias "SetDefaultPrinter" (ByVal name As String) As Boolean
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        frmMain.panelMain.Visible = True
         frmRecordType.Dispose()
         Me.Dispose()
     End Sub
@@ -763,7 +768,7 @@ Partial Public Class frmSubStatusRpt
 
         ' If the operation was cancelled by the user,
         ' set the DoWorkEventArgs.Cancel property to true.
-        If worker.CancellationPending Then
+        If worker.CancellationPending AndAlso e.Result Is Nothing Then
             e.Cancel = True
         End If
     End Sub
@@ -819,6 +824,7 @@ Partial Public Class frmSubStatusRpt
                     interactivePreview.Text = results.Document.Name
                     interactivePreview.rpt = results
                     interactivePreview.ShowDialog()
+                    interactivePreview.Dispose()
                 Else
                     results.Document.Printer.PrinterName = ""
                     ' Run must come before Print so the Document has pages to send.
