@@ -122,6 +122,7 @@ Public Class frmSubmissionManager
             btnDelete.Enabled = False
             lblSelectedInstName.Text = ""
         End If
+        frmAdvancedOptions.Dispose()
     End Sub
 
 End Class
