@@ -218,6 +218,7 @@ Public Class frmTractIncome
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        frmMain.panelMain.Visible = True
         frmRecordType.Dispose()
         Me.Dispose()
     End Sub
@@ -789,7 +790,7 @@ Public Class frmTractIncome
                             reportDt.Rows.Add("Assessment Summary", lias, lis, mias, mis, moias, mois, uias, uis, nias, nis, rs, ras, lips, liaps, mips, miaps, moips, moiaps, uips, uiaps, nips, niaps, rps, raps)
 
                             ' The extra page holds the "Assessment Summary" row.
-                            rpt.MaxPages = dsAA.Tables(0).Rows.Count + 1
+                            rpt.MaxPages = da.Tables(0).Rows.Count + 1
                         End If
 
                     Case Else
@@ -958,6 +959,7 @@ Public Class frmTractIncome
                         preview.Text = r.Document.Name
                         preview.rpt = r
                         preview.ShowDialog()
+                        preview.Dispose()
                     Else
                         MessageBox.Show("There are no records for the selected loan type(s).  The report was" & Environment.NewLine _
                                         & "cancelled.", "M E S S A G E", MessageBoxButtons.OK, MessageBoxIcon.Information)
