@@ -15,7 +15,7 @@ Public Class frmTransmittal
 
         ' FormClosed puts back the plain main title, so the suffix is only shown while this form
         ' is open.
-        frmMain.Text = frmMain.Text + " - [Transmittal]"
+        If Not frmMain.Text.EndsWith(" - [Transmittal]") Then frmMain.Text = frmMain.Text + " - [Transmittal]"
 
     End Sub
 
@@ -214,7 +214,9 @@ Public Class frmTransmittal
         rptPrintTransmittal.Run()
         rptPrintTransmittal.Document.Printer.PrinterName = printerName
 
-        GrapeCity.ActiveReports.PrintExtension.[Print](rptPrintTransmittal.Document, False, True)
+        GrapeCity.ActiveReports.PrintExtension.[Print](rptPrintTransmittal.Document, False, True, False)
+        rptPrintTransmittal.Document.Dispose()
+        rptPrintTransmittal.Dispose()
 
     End Sub
 

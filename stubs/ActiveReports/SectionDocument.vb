@@ -31,6 +31,12 @@ Namespace GrapeCity.ActiveReports.Document
             End Try
         End Function
 
+        ''' <summary>Lets go of the pages of the last run and of the printer.</summary>
+        Public Sub Dispose()
+            Pages.Clear()
+            Printer.Dispose()
+        End Sub
+
         ''' <summary>Draws page <paramref name="index"/> with its top left corner at (left, top) in inches;
         ''' <paramref name="scale"/> is the graphics' units per inch, <paramref name="fontScale"/> scales the text.</summary>
         Friend Sub DrawPage(g As Graphics, index As Integer, left As Single, top As Single, scale As Single, Optional fontScale As Single = 1)
