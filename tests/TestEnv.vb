@@ -12,6 +12,7 @@ Public Module TestEnv
 
     Private ReadOnly answers As New Queue(Of Object)
     Private WithEvents answerTimer As Timer
+    Private shown As Form
 
     ''' <summary>
     ''' Makes a new folder with the data files and the option folders, makes it the current
@@ -186,6 +187,8 @@ Public Module TestEnv
         For i As Integer = Application.OpenForms.Count - 1 To 0 Step -1
             Dim f As Form = Application.OpenForms(i)
             If f.Modal AndAlso f.Visible Then
+                ' As a user does, a window is answered once it has shown, on the tick after it is seen.
+                If f IsNot shown Then shown = f : Return
                 Dim r As Object = answers.Dequeue()
                 If TypeOf r Is DialogResult Then
                     f.DialogResult = CType(r, DialogResult)
