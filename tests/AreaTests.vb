@@ -407,6 +407,11 @@ Public Class AreaTests
         Answer(find("btnNextAA"))
         Tool(aa, "tbsiFind")
         Assert.Equal("2", aa.lblAANumber.Text)
+        ' Last, with the last area already shown, stays there.
+        Tool(aa, "tbsiNext")
+        Answer(Click("btnLastAA"), DialogResult.OK)
+        Tool(aa, "tbsiFind")
+        Assert.Equal("3", aa.lblAANumber.Text)
         Answer(find("btnFrontPage"))
         Tool(aa, "tbsiFind")
         Assert.True(aa.IsDisposed)
@@ -454,6 +459,8 @@ Public Class AreaTests
         main.BatchMSAMDChangeToolStripMenuItem.PerformClick()
         Assert.Equal({"C1|40060|3", "C2|47894|2"}, Rows("select LoanNumber, MSA_Code, Status from Loan order by LoanNumber"))
         Assert.Equal({"1|40060", "2|40060"}, Rows("select distinct AsmtNumber, MSACode from AssessmentGeographies order by AsmtNumber"))
+        ' The area whose geographies changed is marked edited, as the changed loan is.
+        Assert.Equal({"1|3", "2|2"}, Rows("select AsmtNumber, Status from AssessmentArea order by AsmtNumber"))
         ' The audit trail's job is named after its title; the whole title and the run date show on its page.
         Assert.Matches("the CRA Batch MSA/MD Change Audit Trail Report.*" & Text.RegularExpressions.Regex.Escape(Date.Today.ToShortDateString) & " \d+:\d\d:\d\d", Printed(since, "CHANGED LAR RECORD: C1"))
         Assert.Contains(Directory.GetFiles(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF"), "the_CRA_Batch_MSA*"), Function(f) File.GetLastWriteTime(f) >= since)

@@ -13,14 +13,8 @@ Public Class ReportTests
     Private Shared Sub MakeSubmission()
         NewWorkFolder()
         Dim ts As classTransmittal = OpenNewSubmission()
-        For Each a In {New String() {"1", "12580", "24", "003"}, New String() {"2", "47894", "51", "013"}}
-            Dim ds As New DataSet
-            ds.Tables.Add().Columns.AddRange({"AsmtNumber", "Number", "IECode", "StateCode", "CountyCode", "CensusCode", "MSACode", "Codes"}.Select(Function(c) New DataColumn(c)).ToArray)
-            ds.Tables(0).Rows.Add(a(0), "1", "+", a(2), a(3), "NA", a(1), "")
-            ds.Tables.Add().Columns.AddRange({"AsmtNumber", "Status", "Description", "MilitaryCode", "DisplayNames", "Codes"}.Select(Function(c) New DataColumn(c)).ToArray)
-            ds.Tables(1).Rows.Add(a(0), "2", "Area " & a(0), "", False, "")
-            Assert.True(New CRA.classAA().SaveNewAA(ds, ts.RID & "-1-" & ts.year))
-        Next
+        StoreArea("1", "2", "12580", "24", "003")
+        StoreArea("2", "2", "47894", "51", "013")
         ' type, number, amount, action type, MSA, state, county, tract, revenue code (types 1, 2) or income
         For Each l In {"1 SB1 100 1 12580 24 003 7022.00 1", "1 SB2 300 6 47894 51 013 1017.01 2", "1 SB3 50 1 40060 51 087 2001.04 1",
                        "1 SB4 70 3 12580 24 003 7022.00 1", "2 SF1 200 1 12580 24 003 7512.00 1", "2 SF2 80 1 40060 51 760 0205.00 2",
@@ -42,6 +36,16 @@ Public Class ReportTests
         Assert.True(submission.NewCommDevLoan(cd))
     End Sub
 
+    ''' <summary>An area of status <paramref name="status"/> with one geography, the county's whole area.</summary>
+    Private Shared Sub StoreArea(ByVal number As String, ByVal status As String, ByVal msa As String, ByVal state As String, ByVal county As String)
+        Dim ds As New DataSet
+        ds.Tables.Add().Columns.AddRange({"AsmtNumber", "Number", "IECode", "StateCode", "CountyCode", "CensusCode", "MSACode", "Codes"}.Select(Function(c) New DataColumn(c)).ToArray)
+        ds.Tables(0).Rows.Add(number, "1", "+", state, county, "NA", msa, "")
+        ds.Tables.Add().Columns.AddRange({"AsmtNumber", "Status", "Description", "MilitaryCode", "DisplayNames", "Codes"}.Select(Function(c) New DataColumn(c)).ToArray)
+        ds.Tables(1).Rows.Add(number, status, "Area " & number, "", False, "")
+        Assert.True(New CRA.classAA().SaveNewAA(ds, Path.GetFileNameWithoutExtension(submission.Filename)))
+    End Sub
+
     ''' <summary>A page's text, line by line from the top, each line from the left.</summary>
     Private Shared Function PageText(ByVal page As List(Of Document.PageText)) As String
         Return String.Join(vbLf, page.GroupBy(Function(t) Math.Round(t.Y * 16)).OrderBy(Function(g) g.Key).Select(Function(g) String.Join(" ", g.OrderBy(Function(t) t.X).Select(Function(t) t.Text))))
@@ -54,9 +58,10 @@ Public Class ReportTests
 
     ''' <summary>
     ''' Opens a report form from its menu item, waits for its own start-up work, answers its record
-    ''' type dialog with <paramref name="pick"/> (Nothing: no selection) and then clicks buttons: each
-    ''' step is a button name followed by the answers to the windows it opens, "view" standing for
-    ''' the report viewer. The form is closed at the end. Returns the text of every page previewed.
+    ''' type dialog with <paramref name="pick"/> (Nothing: no selection) and then takes steps: each
+    ''' step clicks a button or option by name, or fills a box ("txtName=text"), and is followed by
+    ''' the answers to the windows it opens, "view" standing for the report viewer. The form is
+    ''' closed at the end. Returns the text of every page previewed.
     ''' </summary>
     Private Shared Function RunReport(ByVal open As ToolStripMenuItem, ByVal pick() As String, ByVal ParamArray steps() As Object) As List(Of String)
         Dim pages As New List(Of String)
@@ -82,13 +87,20 @@ Public Class ReportTests
                                       End If
                                       Dim i As Integer = 0
                                       Do While i < steps.Length
-                                          Dim button As String = CStr(steps(i))
+                                          Dim control() As String = CStr(steps(i)).Split("="c)
                                           i += 1
-                                          Do While i < steps.Length AndAlso Not (TypeOf steps(i) Is String AndAlso CStr(steps(i)).StartsWith("btn"))
+                                          Do While i < steps.Length AndAlso Not (TypeOf steps(i) Is String AndAlso {"btn", "opt", "txt"}.Contains(CStr(steps(i)).Substring(0, 3)))
                                               Answer(If("view".Equals(steps(i)), viewer, steps(i)))
                                               i += 1
                                           Loop
-                                          CType(f.Controls.Find(button, True)(0), Button).PerformClick()
+                                          Dim c As Object = f.Controls.Find(control(0), True)(0)
+                                          If control.Length > 1 Then
+                                              c.Text = control(1)
+                                          ElseIf TypeOf c Is RadioButton Then
+                                              c.Checked = True
+                                          Else
+                                              c.PerformClick()
+                                          End If
                                           Pump(Function() Unanswered = 0 AndAlso Not worker.IsBusy, 60)
                                       Loop
                                       done = True
@@ -120,6 +132,20 @@ Public Class ReportTests
         Has(pages(0), expected)
         Assert.DoesNotContain("SB1", pages(0))
         Has(ExportedPdf(), expected)
+    End Sub
+
+    ''' <summary>The transmittal's edit numbers, with the report limited to a range of action dates (and its legend).</summary>
+    <Fact>
+    Public Sub ErrorReportListsTheTransmittalsEditNumbersWithinActionDates()
+        MakeSubmission()
+        Dim ts As classTransmittal = submission.Transmittal
+        ts.contactName = ""
+        submission.EditTS(ts)
+        Assert.True(submission.UpdateTransmittal(ts))
+        Dim pages = RunReport(CRA.My.MyProject.Forms.frmMain.miErrorRpt, {"Transmittal Sheet"}, "optErrNumAndLeg", "optActionTaken",
+                              "txtBeginDate=01/01/" & ts.year, "txtEndDate=12/31/" & ts.year, "btnPreview", "view", "view")
+        Has(String.Join(vbLf, pages), "ERROR REPORT LEGEND", "1 ERRONEOUS AND/OR INCOMPLETE RECORD(S) FOUND")
+        Assert.DoesNotContain("Transmittal does not contain errors", String.Join(vbLf, pages))
     End Sub
 
     <Fact>
@@ -184,6 +210,17 @@ Public Class ReportTests
         ' 40,000 of 118,200 is low income; 120,000 of 152,100 is moderate
         Has(pages(0), "Number of Loans 1 0 0 0 0 1", "Amount of Loans (000s) 20 0 0 0 0 20")
         Has(pages(1), "Number of Loans 0 1 0 0 0 1", "Amount of Loans (000s) 0 15 0 0 0 15")
+    End Sub
+
+    ''' <summary>With the summary after the report every area has its page, an incomplete one too, and the summary follows.</summary>
+    <Fact>
+    Public Sub BorrowerIncomeSummaryFollowsThePageOfEveryArea()
+        MakeSubmission()
+        StoreArea("3", "3", "12580", "24", "003")
+        Dim pages = RunReport(CRA.My.MyProject.Forms.frmMain.miBorrowerRpt, {"Motor Vehicle"}, "optSumRptAfterRpt", "btnPreview", "view")
+        Assert.Equal(4, pages.Count)
+        Has(pages(1), "Number of Loans 0 1 0 0 0 1")
+        Has(pages(3), "Number of Loans 1 1 0 0 0 2", "Amount of Loans (000s) 20 15 0 0 0 35")
     End Sub
 
     <Fact>
