@@ -3,7 +3,7 @@ Imports COMMON
 
 ''' <summary>
 ''' Community development records, assessment areas, the batch MSA/MD change and moving loans
-''' between submissions (issue 11), each through the main window's menu and the program's screens.
+''' between submissions, each through the main window's menu and the program's screens.
 ''' </summary>
 Public Class AreaTests
 
@@ -106,7 +106,7 @@ Public Class AreaTests
         Assert.True(New CRA.classAA().SaveNewAA(ds, Path.GetFileNameWithoutExtension(submission.Filename)))
     End Sub
 
-    ''' <summary>The two areas of the reviewer's check: Baltimore (1) and Richmond (2), three geographies each.</summary>
+    ''' <summary>Two areas: Baltimore (1) and Richmond (2), three geographies each.</summary>
     Private Shared Sub StoreTwoAreas()
         StoreArea("1", "Baltimore", "+ 24 003 7022.00 12580", "+ 24 005 4001.00 12580", "+ 24 510 0101.00 12580")
         StoreArea("2", "Richmond", "+ 51 087 2001.04 40060", "+ 51 760 0205.00 40060", "- 51 760 0402.00 40060")

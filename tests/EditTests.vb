@@ -1,7 +1,7 @@
 Imports COMMON
 
 ''' <summary>
-''' The edits (issue 9): Edit on each record screen lists the codes that the program's checks and
+''' The edits: Edit on each record screen lists the codes that the program's checks and
 ''' its embedded edit scripts give, with their messages; Batch Edit edits the whole submission.
 ''' </summary>
 Public Class EditTests

@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 Imports COMMON
 
-''' <summary>Export, import and the web-service upload (issue 10), through the program's own forms.</summary>
+''' <summary>Export, import and the web-service upload, through the program's own forms.</summary>
 Public Class ExportImportTests
     Implements IDisposable
 

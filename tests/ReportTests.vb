@@ -3,7 +3,7 @@ Imports COMMON
 Imports GrapeCity.ActiveReports
 
 ''' <summary>
-''' The report jobs (issue 12), each opened from its Reports menu item on one submission: two
+''' The report jobs, each opened from its Reports menu item on one submission: two
 ''' assessment areas (1: Anne Arundel County MD, 2: Arlington County VA), loans of three types in and
 ''' out of them, a community development record and a loan with an edit error (SB4, action type 3).
 ''' </summary>

@@ -1,6 +1,6 @@
 Imports COMMON
 
-''' <summary>The submission's storage through the program's own classSubmission (issue 5).</summary>
+''' <summary>The submission's storage through the program's own classSubmission.</summary>
 Public Class SubmissionTests
 
     <Fact>

@@ -1,7 +1,7 @@
 Imports COMMON
 
 ''' <summary>
-''' The Utilities, File and Help jobs of the main window (issue 13): backup and restore, automatic
+''' The Utilities, File and Help jobs of the main window: backup and restore, automatic
 ''' backup, configuration options, printer setup, the outside programs and About.
 ''' </summary>
 Public Class UtilityTests
