@@ -184,20 +184,18 @@ Public Module TestEnv
 
     Private Sub answerTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles answerTimer.Tick
         If answers.Count = 0 Then answerTimer.Stop() : Return
-        For i As Integer = Application.OpenForms.Count - 1 To 0 Step -1
-            Dim f As Form = Application.OpenForms(i)
-            If f.Modal AndAlso f.Visible Then
-                ' As a user does, a window is answered once it has shown, on the tick after it is seen.
-                If f IsNot shown Then shown = f : Return
-                Dim r As Object = answers.Dequeue()
-                If TypeOf r Is DialogResult Then
-                    f.DialogResult = CType(r, DialogResult)
-                Else
-                    CType(r, Action(Of Form))(f)
-                End If
-                Return
-            End If
-        Next
+        If Application.OpenForms.Count = 0 Then Return
+        ' As a user does, the window opened last is answered once it has shown, on the tick after
+        ' it is seen; a window under it waits.
+        Dim f As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+        If Not (f.Modal AndAlso f.Visible) Then Return
+        If f IsNot shown Then shown = f : Return
+        Dim r As Object = answers.Dequeue()
+        If TypeOf r Is DialogResult Then
+            f.DialogResult = CType(r, DialogResult)
+        Else
+            CType(r, Action(Of Form))(f)
+        End If
     End Sub
 
     ''' <summary>Lets queued window messages and background-worker completions run for a while.</summary>
