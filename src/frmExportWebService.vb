@@ -234,14 +234,8 @@ Public Class frmExportWebService
             classSubmission.LogError("ExportWebServiceError  [SERVER SIDE RESPONSE] - " & exportResult.message.ToString)
         End If
         'deletes temp file
-        Try
-            ' Reached on every branch. A failed delete is only logged and the form still closes.
-            If File.Exists(exFileName) Then
-                File.Delete(exFileName)
-            End If
-        Catch ex As Exception
-            classSubmission.LogError("ExportWebServiceForm - " & ex.Message)
-        End Try
+        ' Reached on every branch. A failed delete is only logged and the form still closes.
+        DeleteExFile()
         Me.Close()
 
     End Sub

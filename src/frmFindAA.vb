@@ -46,10 +46,8 @@ Public Class frmFindAA
     Private Sub btnFirstAA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFirstAA.Click
         If frmAA.AANums.IndexOf(frmAA.lblAANumber.Text) = 0 Then
             MessageBox.Show("First Assessment Area already displayed.", "M E S S A G E", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            newIndex = 0
-        Else
-            newIndex = 0
         End If
+        newIndex = 0
 
         ' Closes with OK even when the first area is already shown, which then stays shown.
         Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -59,10 +57,8 @@ Public Class frmFindAA
     Private Sub btnLastAA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLastAA.Click
         If frmAA.AANums.IndexOf(frmAA.lblAANumber.Text) = (frmAA.AANums.Count - 1) Then
             MessageBox.Show("Last Assessment Area already displayed.", "M E S S A G E", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            newIndex = frmAA.AANums.Count - 1
-        Else
-            newIndex = frmAA.AANums.Count - 1
         End If
+        newIndex = frmAA.AANums.Count - 1
 
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
