@@ -256,6 +256,7 @@ Public Class classExportCRA
                                         IO.File.Delete(sfilePath)
                                     End If
                                     e.Cancel = True
+                                    Return Nothing
                                 Else
                                     srCRAFile.WriteLine(tmtlASCII(sTxtDelim, sFldSep))
                                     iRecCnt += 1
@@ -280,6 +281,7 @@ Public Class classExportCRA
                                     conn.Close()
                                     srCRAFile.Close()
                                     e.Cancel = True
+                                    Return Nothing
                                 Else
                                     srCRAFile.WriteLine(tmtlString(iExType))
                                     iRecCnt += 1
@@ -309,6 +311,7 @@ Public Class classExportCRA
                                         IO.File.Delete(sfilePath)
                                     End If
                                     e.Cancel = True
+                                    Return Nothing
                                 Else
                                     srCRAFile.WriteLine(asmtASCII(dRdr, sTxtDelim, sFldSep))
                                     iRecCnt += 1
@@ -328,6 +331,7 @@ Public Class classExportCRA
                                     conn.Close()
                                     srCRAFile.Close()
                                     e.Cancel = True
+                                    Return Nothing
                                 Else
                                     srCRAFile.WriteLine(asmtString(iExType, dRdr))
                                     iRecCnt += 1
@@ -387,6 +391,7 @@ Public Class classExportCRA
                                         IO.File.Delete(sfilePath)
                                     End If
                                     e.Cancel = True
+                                    Return Nothing
                                 Else
                                     srCRAFile.WriteLine(loanASCII(dRdr, sTxtDelim, sFldSep))
                                     iRecCnt += 1
@@ -406,6 +411,7 @@ Public Class classExportCRA
                                     conn.Close()
                                     srCRAFile.Close()
                                     e.Cancel = True
+                                    Return Nothing
                                 Else
                                     srCRAFile.WriteLine(loanString(iExType, dRdr))
                                     iRecCnt += 1
@@ -434,6 +440,7 @@ Public Class classExportCRA
                                         IO.File.Delete(sfilePath)
                                     End If
                                     e.Cancel = True
+                                    Return Nothing
                                 Else
                                     srCRAFile.WriteLine(comDevASCII(dRdr, sTxtDelim, sFldSep))
                                     iRecCnt += 1
@@ -453,6 +460,7 @@ Public Class classExportCRA
                                     conn.Close()
                                     srCRAFile.Close()
                                     e.Cancel = True
+                                    Return Nothing
                                 Else
                                     srCRAFile.WriteLine(comDevString(iExType, dRdr))
                                     iRecCnt += 1
@@ -481,6 +489,7 @@ Public Class classExportCRA
                                         IO.File.Delete(sfilePath)
                                     End If
                                     e.Cancel = True
+                                    Return Nothing
                                 Else
                                     srCRAFile.WriteLine(CstmCompASCII(dRdr, sTxtDelim, sFldSep))
                                     iRecCnt += 1
@@ -500,6 +509,7 @@ Public Class classExportCRA
                                     conn.Close()
                                     srCRAFile.Close()
                                     e.Cancel = True
+                                    Return Nothing
                                 Else
                                     srCRAFile.WriteLine(CstmCompString(iExType, dRdr))
                                     iRecCnt += 1
@@ -539,6 +549,7 @@ Public Class classExportCRA
                                 conn.Close()
                                 srCRAFile.Close()
                                 e.Cancel = True
+                                Return Nothing
                             Else
                                 srCRAFile.WriteLine(CompoString("4", liStReturnedComposite.Item(iLoanType)))
                                 iRecCnt += 1
@@ -565,6 +576,7 @@ Public Class classExportCRA
                                 conn.Close()
                                 srCRAFile.Close()
                                 e.Cancel = True
+                                Return Nothing
                             Else
                                 srCRAFile.WriteLine(CompoString("5", liStReturnedComposite.Item(iLoanType)))
                                 iRecCnt += 1
@@ -1809,8 +1821,8 @@ Public Class classExportCRA
         sbBuilder.Append(dr("County_Code").ToString.PadRight(3, " "))
         sbBuilder.Append(dr("Tract_Code").ToString.PadRight(7, " "))
         sbBuilder.Append(dr("RevenueCode").ToString.PadRight(1, " "))
-        ' IncomeAmt is padded on the right with zeros, so "12" becomes "1200".
-        sbBuilder.Append(dr("IncomeAmt").ToString.PadRight(4, "0"))
+        ' IncomeAmt is padded on the left with zeros, so "12" becomes "0012".
+        sbBuilder.Append(dr("IncomeAmt").ToString.PadLeft(4, "0"))
         sbBuilder.Append(dr("AffiliateCode").ToString.PadRight(1, " "))
         sbBuilder.Append(Space(234))
 

@@ -619,6 +619,9 @@ Public Class frmMoveLar
             ' completion handler report the error and close the form.
             classSubmission.LogError(" Move Loan Error: - " & ex.Message)
             Me.ExceptionFlag = True
+            ' Both databases are closed first, as the cancel above does, so the copies can replace them.
+            If FromDatabase.State = ConnectionState.Open Then FromDatabase.Close()
+            If ToDatabase.State = ConnectionState.Open Then ToDatabase.Close()
             File.Copy(TempFromFileName, FromConnectionText, True)
             File.Copy(TempToFileName, ToConnectionText, True)
         Finally

@@ -256,6 +256,30 @@ Public Class ExportImportTests
         Assert.Equal("6000001234512024" & "000002" & "00000300" & "000000" & "00000000" & "000001" & "00000100" & "000001" & "00000200", lines(2).Substring(0, 72))
         Assert.Equal("8000001234512024" & "1" & "0001" & "I" & "12580" & "24" & "003" & "7061.01", lines(3).TrimEnd)
         Assert.Equal("9000001234512024" & "SB-0001".PadRight(25) & "01" & "00150" & "1" & "20240115" & "12580" & "24" & "003" & "7061.01" & "1" & "0000" & "1", lines(4).TrimEnd)
+
+        ' A consumer loan's income, in thousands, is zero-filled on the left.
+        Using cn As New SqlServerCe.SqlCeConnection("Data Source=" & submission.Filename)
+            cn.Open()
+            Call New SqlServerCe.SqlCeCommand("UPDATE Loan SET TypeCode = '4', IncomeAmt = '60' WHERE LoanNumber = 'SB-0002'", cn).ExecuteNonQuery()
+        End Using
+        CRA.classExportCRA.exportProc(1, "consumer.dat", 1, New List(Of Integer) From {6}, Nothing, Nothing,
+                                      New BackgroundWorker With {.WorkerReportsProgress = True}, New DoWorkEventArgs(Nothing))
+        Assert.Equal("0060", File.ReadAllLines("consumer.dat")(0).Substring(75, 4))
+    End Sub
+
+    <Fact>
+    Public Sub CancelledExportStopsAndMarksNothingExported()
+        OpenBank()
+        Dim worker As New BackgroundWorker With {.WorkerReportsProgress = True, .WorkerSupportsCancellation = True}
+        Dim progress As New List(Of Integer)
+        AddHandler worker.ProgressChanged, Sub(s, e) progress.Add(e.ProgressPercentage)
+        worker.CancelAsync()
+        Dim args As New DoWorkEventArgs(Nothing)
+        CRA.classExportCRA.exportProc(2, "cancelled.txt", 1, New List(Of Integer) From {1, 3}, ",", """", worker, args)
+        Assert.True(args.Cancel)
+        Assert.False(File.Exists("cancelled.txt"))
+        Assert.DoesNotContain(100, progress)
+        Assert.Equal({"2", "2"}, Rows(submission.Filename, "SELECT Status FROM Loan"))
     End Sub
 
     ''' <summary>
